@@ -1,0 +1,74 @@
+Namespace gw
+Partial Class frmGWConfiguration
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtOthers7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthers8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthers9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthers10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthers11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOthers1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents txtTotalIncome As System.Windows.Forms.TextBox
+    Friend WithEvents txtBForward As System.Windows.Forms.TextBox
+    Friend WithEvents txtIncome As System.Windows.Forms.TextBox
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents txtTotExp As System.Windows.Forms.TextBox
+    Friend WithEvents txtBalance As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtGTotal1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents butLoading As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents optEdge As System.Windows.Forms.RadioButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents txtCMPath As System.Windows.Forms.TextBox
+    Friend WithEvents optNeither As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents optKamar As System.Windows.Forms.RadioButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents optMUSAC As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage15 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents txtTransport As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents lstTransport As System.Windows.Forms.ListBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents TabPage16 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents txtSchoolprovider As System.Windows.Forms.TextBox
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents txtSchoolemail As System.Windows.Forms.TextBox
+    Friend WithEvents cmdEmailsettings As System.Windows.Forms.Button
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents txtMessage As System.Windows.Forms.TextBox
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents pnlVersion As System.Windows.Forms.Panel
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents pb1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents cmdSkip As System.Windows.Forms.Button
+End Class
+End Namespace

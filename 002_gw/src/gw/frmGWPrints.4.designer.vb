@@ -1,0 +1,69 @@
+Namespace gw
+Partial Class frmGWPrints
+	Inherits System.Windows.Forms.Form
+
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents Label4 As System.Windows.Forms.Label
+	Friend WithEvents Label5 As System.Windows.Forms.Label
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+	Friend WithEvents cmdAllStudents0 As System.Windows.Forms.Button
+	Friend WithEvents cmdGenerate_Individual_documents As System.Windows.Forms.Button
+	Friend WithEvents grdKids0 As FlexCell.Grid
+	Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+	Friend WithEvents Label10 As System.Windows.Forms.Label
+	Friend WithEvents Label9 As System.Windows.Forms.Label
+	Friend WithEvents optTitles0 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label7 As System.Windows.Forms.Label
+	Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+	Friend WithEvents chkIndividuals0 As System.Windows.Forms.CheckBox
+	Friend WithEvents optGateway1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optGateway0 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label11 As System.Windows.Forms.Label
+	Friend WithEvents optTitles1 As System.Windows.Forms.RadioButton
+	Friend WithEvents chkIndividuals1 As System.Windows.Forms.CheckBox
+	Friend WithEvents chkIndividuals2 As System.Windows.Forms.CheckBox
+	Friend WithEvents chkIndividuals3 As System.Windows.Forms.CheckBox
+	Friend WithEvents chkCombined As System.Windows.Forms.CheckBox
+	Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+	Friend WithEvents Panel16 As System.Windows.Forms.Panel
+	Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+	Friend WithEvents Panel17 As System.Windows.Forms.Panel
+	Friend WithEvents cpp2 As C1.Win.C1PrintPreview.C1PrintPreview
+	Friend WithEvents cpd2 As C1.C1PrintDocument.C1PrintDocument
+	Friend WithEvents c1pBtnFilePrint1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents c1pBtnMouseZoom1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents c1pBtnGoFirst1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents c1pBtnGoPrev1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents c1pBtnGoNext1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents c1pBtnGoLast1 As C1.Win.C1PrintPreview.PreviewToolBarButton
+	Friend WithEvents Panel18 As System.Windows.Forms.Panel
+	Friend WithEvents cmdCostExport As System.Windows.Forms.Button
+	Friend WithEvents cmdCostAnalysis As System.Windows.Forms.Button
+	Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+	Friend WithEvents optFormat1 As System.Windows.Forms.RadioButton
+	Friend WithEvents optFormat0 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label12 As System.Windows.Forms.Label
+	Friend WithEvents lstGather As System.Windows.Forms.ListBox
+	Friend WithEvents Label13 As System.Windows.Forms.Label
+	Friend WithEvents Label18 As System.Windows.Forms.Label
+	Friend WithEvents Label17 As System.Windows.Forms.Label
+	Friend WithEvents lstGather2 As System.Windows.Forms.ListBox
+	Friend WithEvents Label16 As System.Windows.Forms.Label
+	Friend WithEvents Label15 As System.Windows.Forms.Label
+	Friend WithEvents txtAdvisor As System.Windows.Forms.TextBox
+	Friend WithEvents txtSubmitter As System.Windows.Forms.TextBox
+	Friend WithEvents txtEdumis As System.Windows.Forms.TextBox
+	Friend WithEvents Label14 As System.Windows.Forms.Label
+	Friend WithEvents cmdTECGenerate As System.Windows.Forms.Button
+	Friend WithEvents grdOutcomes As FlexCell.Grid
+	Friend WithEvents Label20 As System.Windows.Forms.Label
+	Friend WithEvents Label19 As System.Windows.Forms.Label
+	Friend WithEvents cmdHidedone As System.Windows.Forms.Button
+	Friend WithEvents Panel19 As System.Windows.Forms.Panel
+	Friend WithEvents cmdPrint3Month As System.Windows.Forms.Button
+	Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+End Class
+End Namespace

@@ -1,0 +1,72 @@
+Namespace gw
+Partial Class frmGWUtilities
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdEmployeremails As System.Windows.Forms.Button
+    Friend WithEvents CmdCurrentemps As System.Windows.Forms.Button
+    Friend WithEvents cmdCaregiver1 As System.Windows.Forms.Button
+    Friend WithEvents cmdCaregiver2 As System.Windows.Forms.Button
+    Friend WithEvents cmdCaregiverall As System.Windows.Forms.Button
+    Friend WithEvents cmdStudentemails As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtEmails As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtBackupdir As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents fbd1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents lblTo2 As System.Windows.Forms.Label
+    Friend WithEvents lblFrom2 As System.Windows.Forms.Label
+    Friend WithEvents lblFrom1 As System.Windows.Forms.Label
+    Friend WithEvents lblTo1 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lblBackupDate As System.Windows.Forms.Label
+    Friend WithEvents lblWarn As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lstFormats As System.Windows.Forms.ListBox
+    Friend WithEvents grdExportfields As FlexCell.Grid
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents txtFormat As System.Windows.Forms.TextBox
+    Friend WithEvents cmdStart As System.Windows.Forms.Button
+    Friend WithEvents optEmployers As System.Windows.Forms.RadioButton
+    Friend WithEvents optStudents As System.Windows.Forms.RadioButton
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents grdFields As FlexCell.Grid
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents cmdExport As System.Windows.Forms.Button
+    Friend WithEvents txtDestination As System.Windows.Forms.TextBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents chkQuotes As System.Windows.Forms.CheckBox
+    Friend WithEvents sfd1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents pgb1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents grpDone As System.Windows.Forms.GroupBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents lstStandards As System.Windows.Forms.ListBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents cmdPrintnotes As System.Windows.Forms.Button
+End Class
+End Namespace
