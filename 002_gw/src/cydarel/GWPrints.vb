@@ -1,4 +1,4 @@
-Namespace cydarel
+Namespace gw
 Partial Module GWPrints
 
     Sub calculate_literacy_and_numeracy(ByRef grdsds As FlexCell.Grid)

@@ -7,7 +7,7 @@ Imports System.Net.NetworkInformation
 Imports Microsoft.Win32
 Imports FlexCell
 
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWConfiguration
     Inherits System.Windows.Forms.Form
 

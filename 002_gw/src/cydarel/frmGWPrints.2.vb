@@ -1,69 +1,25 @@
 Imports System.Drawing.Color
 
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWPrints
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' These hold the rows where the mouse was pressed and released on grdPrintdocs.
     ''' </summary>
-    Dim iRow1 As Integer
-    Dim iRow2 As Integer
     ''' <summary>
     ''' This is the grdDocs row of the document being edited.
     ''' </summary>
-    Dim iDocrow As Integer
     ''' <summary>
     ''' This is the record ID of the current document, or -999 while it is an unsaved copy.
     ''' </summary>
-    Dim lDocrec As Integer
-    Dim iLogowidth As Integer
-    Dim iLogoLeft As Integer
-    Dim iLogoTop As Integer
     ''' <summary>
     ''' This is 0 or 1, mirrored in grid column 8 and saved as [Textstart].
     ''' </summary>
-    Dim itextstart As Integer
     ''' <summary>
     ''' The logo handlers check this and do nothing while it is set.
     ''' </summary>
-    Dim bLoading As Boolean
-    Dim sProvider As String
-    Dim sSchoolemail As String
-    Dim bPdfmade As Boolean
 
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents grdDocs As FlexCell.Grid
-    Friend WithEvents optDocPortrait As System.Windows.Forms.RadioButton
-    Friend WithEvents txtTitle As System.Windows.Forms.TextBox
-    Friend WithEvents txtLogo As System.Windows.Forms.TextBox
-    Friend WithEvents optList21 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList26 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList20 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList19 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList18 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList17 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList16 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList15 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList9 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList8 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList7 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList6 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList4 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList10 As System.Windows.Forms.RadioButton
-    Friend WithEvents optList27 As System.Windows.Forms.RadioButton
-    Friend WithEvents picSample As System.Windows.Forms.PictureBox
-    Friend WithEvents txtProvider As System.Windows.Forms.TextBox
-    Friend WithEvents txtSchoolemail As System.Windows.Forms.TextBox
-    Friend WithEvents txtSubject As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmailMessage As System.Windows.Forms.TextBox
-    Friend WithEvents lblEmailDoc As System.Windows.Forms.Label
-    Friend WithEvents cmdEmaildocs As System.Windows.Forms.Button
-    Friend WithEvents chkLogostart As System.Windows.Forms.CheckBox
-    Friend WithEvents grdPrintdocs As FlexCell.Grid
-    Friend WithEvents chkCSV As System.Windows.Forms.CheckBox
-    Friend WithEvents Panel27 As System.Windows.Forms.Panel
-    Friend WithEvents cmbSchool As System.Windows.Forms.ComboBox
 
     Private Sub cmdEmaildocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         clear_buttons()

@@ -1,4 +1,4 @@
-Namespace cydarel
+Namespace gw
 Partial Class frmGWPrints
     Inherits System.Windows.Forms.Form
 

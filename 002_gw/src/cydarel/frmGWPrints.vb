@@ -1,22 +1,12 @@
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWPrints
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents grdList As FlexCell.Grid
-    Friend WithEvents cpd2 As C1.C1PrintDocument.C1PrintDocument
 
-    Dim sUDHeadings As String
-    Dim sUDListheadings As String
-    Dim iFexport As Integer 'File id numbers
     ''' <summary>
     ''' This is indexed by grdList column number and needs an entry for every column. Values add up
     ''' across every row printed.
     ''' </summary>
-    Dim sTotals() As Integer 'Used for totals
-    Dim iRowno As Integer 'Used for UserDefined
-    Dim sUDFormat As String 'current udfformat number--2.2.7 6/3/2010
-    Dim iFlag As Integer
-    Dim bComma As Boolean
 
     ''' <summary>
     ''' This adds one grdHold row for a provider, filling each grdList column by its field code and
@@ -238,7 +228,7 @@ Partial Public Class frmGWPrints
                 sYear = Mid(sEmployername, Len(sEmployername) - 4, 4)
                 ' dbname is switched to that year's file before the connection below is opened.
                 ' The value saved on entry is put back at the end of this method.
-                dbname = sApppath & "\cydarel" & sYear & ".mdb"
+                dbname = sApppath & "\gw" & sYear & ".mdb"
             End If
         End If
 

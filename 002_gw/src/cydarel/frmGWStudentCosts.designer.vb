@@ -1,4 +1,4 @@
-Namespace cydarel
+Namespace gw
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmGWStudentCosts
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-Namespace cydarel
+Namespace gw
 ''' <summary>
 ''' Lists one student's costs per grid row for the category in iWhich, which the caller must set
 ''' before the form loads. Column 0 is hidden, and columns 1 to 5 are Student, Date, Type, Details

@@ -1,39 +1,10 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWStudents
 	Inherits System.Windows.Forms.Form
 	
-	Dim bCSetting As Boolean
-	Dim bSetting As Boolean
-	Dim lCurrid As Long
-	Dim bPsetting As Boolean
-	Dim sDatain As String
-	Dim lPlacementID As Long
-	Dim lCourseID As Long
-    Friend WithEvents txtPreferred As System.Windows.Forms.TextBox
-    Friend WithEvents grdStudentUnits As FlexCell.Grid
-    Friend WithEvents vsiPlacement As System.Windows.Forms.TabControl
-    Friend WithEvents txtPClothing As System.Windows.Forms.TextBox
-    Friend WithEvents Panel18 As System.Windows.Forms.Panel
-    Friend WithEvents Panel17 As System.Windows.Forms.Panel
-    Friend WithEvents Panel15 As System.Windows.Forms.Panel
-    Friend WithEvents txtPhn2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtCon2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmp2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtPlacementNotes As System.Windows.Forms.TextBox
-    Friend WithEvents txtPComment As System.Windows.Forms.TextBox
-    Friend WithEvents cmbEmployers As System.Windows.Forms.ComboBox
-    Friend WithEvents txtTransDetail As System.Windows.Forms.TextBox
-    Friend WithEvents Label88 As System.Windows.Forms.Label
-    Friend WithEvents grdNotes As FlexCell.Grid
-    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtMedother As System.Windows.Forms.TextBox
-    Dim iLastrow As Integer
-    Dim iLastrowO As Integer
-    Dim sEmpheld As String
-    Friend WithEvents cmbWithdrawn As System.Windows.Forms.ComboBox
     ''' <summary>
     ''' Runs once per assessor edit on the course unit grid. bCSetting stops this handler
     ''' re-entering, because it writes cells itself (rows below, and the cleared "Remove" cell), and

@@ -1,4 +1,4 @@
-Namespace cydarel
+Namespace gw
 Partial Class frmGWStudents
     Inherits System.Windows.Forms.Form
 

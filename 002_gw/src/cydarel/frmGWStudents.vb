@@ -9,14 +9,10 @@ Imports JRO
 Imports System.Data.SqlTypes
 Imports FlexCell
 
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWStudents
     Inherits System.Windows.Forms.Form
 
-    Dim bStudentsloaded As Boolean
-    Friend WithEvents grdPickkids As FlexCell.Grid
-    Friend WithEvents lbl1 As System.Windows.Forms.Label
-    Friend WithEvents pb1 As System.Windows.Forms.ProgressBar
 
     Private Sub load_possible_kids()
 

@@ -1,13 +1,7 @@
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWUtilities
 	Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtVersion As System.Windows.Forms.TextBox
-    Friend WithEvents txtLevel As System.Windows.Forms.TextBox
-    Friend WithEvents txtCredits As System.Windows.Forms.TextBox
-    Friend WithEvents txtDomain As System.Windows.Forms.TextBox
-    Friend WithEvents txtTitle As System.Windows.Forms.TextBox
-    Friend WithEvents txtCode As System.Windows.Forms.TextBox
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Dim OK As Boolean = True

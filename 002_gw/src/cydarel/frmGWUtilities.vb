@@ -1,30 +1,11 @@
 Option Strict Off
 Imports VB = Microsoft.VisualBasic
 
-Namespace cydarel
+Namespace gw
 Partial Public Class frmGWUtilities
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents cmdCopyDatabase As System.Windows.Forms.Button
-    Friend WithEvents cmdDataExport As System.Windows.Forms.Button
-    Friend WithEvents txtBackupdir As System.Windows.Forms.TextBox
-    Friend WithEvents lblTo2 As System.Windows.Forms.Label
-    Friend WithEvents lblFrom2 As System.Windows.Forms.Label
-    Friend WithEvents lblFrom1 As System.Windows.Forms.Label
-    Friend WithEvents lblTo1 As System.Windows.Forms.Label
-    Friend WithEvents lblBackupDate As System.Windows.Forms.Label
-    Friend WithEvents lblWarn As System.Windows.Forms.Label
-    Friend WithEvents lstFormats As System.Windows.Forms.ListBox
-    Friend WithEvents grdExportfields As FlexCell.Grid
-    Friend WithEvents txtFormat As System.Windows.Forms.TextBox
-    Friend WithEvents optEmployers As System.Windows.Forms.RadioButton
-    Friend WithEvents optStudents As System.Windows.Forms.RadioButton
-    Friend WithEvents grdFields As FlexCell.Grid
-    Friend WithEvents txtDestination As System.Windows.Forms.TextBox
-    Friend WithEvents sfd1 As System.Windows.Forms.SaveFileDialog
 
-    Private sBackupdir As String
 
     Private Sub cmdCopyDatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCopyDatabase.Click
         clear_buttons()
@@ -49,7 +30,7 @@ Partial Public Class frmGWUtilities
         ' missing file.
         sTemp = Dir(start_path)  ' Retrieve the first entry.
         If sTemp <> "" Then
-            lblFrom1.Text = "File : cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb"
+            lblFrom1.Text = "File : gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb"
             lblFrom2.Text = "Date / Time : " & FileDateTime(start_path)
         Else
             lblFrom1.Text = "File : "
@@ -58,10 +39,10 @@ Partial Public Class frmGWUtilities
 
         If txtBackupdir.Text <> "" And txtBackupdir.Text <> "Click here to select" Then
 
-            sTemp = Dir(txtBackupdir.Text & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")  ' Retrieve the first entry.
+            sTemp = Dir(txtBackupdir.Text & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")  ' Retrieve the first entry.
             If sTemp <> "" Then
-                lblTo1.Text = "File : cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb"
-                lblTo2.Text = "Date / Time : " & FileDateTime(txtBackupdir.Text & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
+                lblTo1.Text = "File : gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb"
+                lblTo2.Text = "Date / Time : " & FileDateTime(txtBackupdir.Text & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
             Else
                 lblTo1.Text = "File : Backup not found"
                 lblTo2.Text = "Date / Time : "
@@ -82,10 +63,10 @@ Partial Public Class frmGWUtilities
             Me.Cursor = Cursors.WaitCursor
             ' The backup file keeps the same name as the live database, so each copy replaces the
             ' previous backup for that year.
-            FileCopy(sApppath & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb", sBackupdir & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
+            FileCopy(sApppath & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb", sBackupdir & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
             lblTo1.Text = lblFrom1.Text
             lblTo2.Text = lblFrom2.Text
-            lblBackupDate.Text = FileDateTime(sBackupdir & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
+            lblBackupDate.Text = FileDateTime(sBackupdir & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
             Me.Cursor = Cursors.Arrow
             MsgBox("Copy complete")
 
@@ -109,21 +90,21 @@ Partial Public Class frmGWUtilities
             MsgBox("You have not yet specified the backup destination")
             lblWarn.Visible = True
         Else
-            sTemp = Dir(sBackupdir & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb") ' Retrieve the first entry.
+            sTemp = Dir(sBackupdir & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb") ' Retrieve the first entry.
             ' Checked before asking for confirmation so the user is not asked to overwrite with a
             ' file that is not there.
             If sTemp = "" Then
-                MsgBox("Unable to find the database (" & "cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb" & ") in the Backup directory")
+                MsgBox("Unable to find the database (" & "gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb" & ") in the Backup directory")
             Else
                 iAns = MsgBox("ARe you SURE that you wish to do this?" & Chr(13) & "This will overwrite your existing database!", MsgBoxStyle.YesNo)
                 If iAns = vbYes Then
-                    sTemp = Dir(sBackupdir & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")  ' Retrieve the first entry.
+                    sTemp = Dir(sBackupdir & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")  ' Retrieve the first entry.
                     Me.Cursor = Cursors.WaitCursor
                     ' This replaces the live database for the year shown on the main form.
-                    FileCopy(sBackupdir & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb", sApppath & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
+                    FileCopy(sBackupdir & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb", sApppath & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
                     lblFrom1.Text = lblTo1.Text
                     lblFrom2.Text = lblTo2.Text
-                    lblBackupDate.Text = FileDateTime(sApppath & "\cydarel" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
+                    lblBackupDate.Text = FileDateTime(sApppath & "\gw" & sRight(frmGWMain.lblYear.Text, 4) & ".mdb")
                     Me.Cursor = Cursors.Arrow
                     MsgBox("Copy complete")
                     ' The restore shows the time but does not update the saved backup date.
