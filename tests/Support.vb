@@ -1,0 +1,74 @@
+Imports System.Reflection
+
+''' <summary>
+''' Starts the program as a person does (frmGWMain on the program folder) and answers its
+''' message boxes, which would otherwise wait for a person.
+''' </summary>
+Public Module Support
+    ''' <summary>Texts of the message boxes shown since the last Start, in order.</summary>
+    Public Messages As New List(Of String)
+    ''' <summary>Answers for the coming message boxes; an empty queue answers OK/Yes.</summary>
+    Public Answers As New Queue(Of DialogResult)
+    Private WithEvents tmrBoxes As Timer
+
+    Public ReadOnly Property AppDir As String
+        Get
+            Return AppDomain.CurrentDomain.BaseDirectory
+        End Get
+    End Property
+
+    ''' <summary>Runs sqlite3 on the shipped schema to make a database at sPath.</summary>
+    Public Sub MakeDatabase(ByVal sPath As String)
+        If File.Exists(sPath) Then File.Delete(sPath)
+        Dim p As New Diagnostics.ProcessStartInfo("sqlite3", """" & sPath & """ "".read '" & Path.Combine(AppDir, "gw.sql") & "'""")
+        p.UseShellExecute = False
+        Diagnostics.Process.Start(p).WaitForExit()
+    End Sub
+
+    ''' <summary>
+    ''' Clears the program folder of year files, makes gwbase.mdb, writes the given year files
+    ''' (made from the schema) and {prefyear}.cfg, then opens frmGWMain.
+    ''' </summary>
+    Public Function Start(Optional ByVal sYears() As String = Nothing, Optional ByVal sPrefyear As String = "") As gw.frmGWMain
+        CloseAll()
+        For Each sFile In Directory.GetFiles(AppDir, "gw*.mdb").Concat(Directory.GetFiles(AppDir, "*.cfg"))
+            File.Delete(sFile)
+        Next
+        MakeDatabase(Path.Combine(AppDir, "gwbase.mdb"))
+        For Each y In If(sYears, New String() {})
+            File.Copy(Path.Combine(AppDir, "gwbase.mdb"), Path.Combine(AppDir, "gw" & y & ".mdb"))
+        Next
+        If sPrefyear <> "" Then File.WriteAllText(Path.Combine(AppDir, "{prefyear}.cfg"), sPrefyear)
+        Messages.Clear()
+        Dim f As gw.frmGWMain = My.MyProject.Forms.frmGWMain
+        WatchBoxes()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Public Sub WatchBoxes()
+        If tmrBoxes Is Nothing Then
+            tmrBoxes = New Timer
+            tmrBoxes.Interval = 50
+            tmrBoxes.Enabled = True
+        End If
+    End Sub
+
+    Private Sub tmrBoxes_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrBoxes.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
+            End If
+        Next
+    End Sub
+
+    Public Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Close()
+        Next
+        Application.DoEvents()
+    End Sub
+End Module
