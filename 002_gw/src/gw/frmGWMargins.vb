@@ -5,16 +5,12 @@ Public Class frmGWMargins
     Public imarginleft, imarginright, imargintop, imarginBottom As Integer
 
     ''' <summary>
-    ''' Seeds the boxes with the margins last saved for this report (a "Margins n" default without
-    ''' the "|Happy" tail), else with sdefaults ("l|r|t|b"), each time the default instance is shown.
+    ''' Seeds the boxes with sdefaults ("l|r|t|b") each time the dialog is shown.
     ''' </summary>
     Private Sub frmGWMargins_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
-        Dim s As String
         Dim sPart() As String
         If Not Me.Visible Then Exit Sub
-        s = get_default("Margins " & iWhich.ToString)
-        If InStr(s, "|") = 0 Then s = sdefaults
-        sPart = Split(s & "|||", "|")
+        sPart = Split(sdefaults & "|||", "|")
         txtLeft.Text = sPart(0)
         txtRight.Text = sPart(1)
         txtTop.Text = sPart(2)
