@@ -35,6 +35,7 @@ Public Module Support
             File.Delete(sFile)
         Next
         MakeDatabase(Path.Combine(AppDir, "gwbase.mdb"))
+        Directory.CreateDirectory(Path.Combine(AppDir, "emailed documents"))
         For Each y In If(sYears, New String() {})
             File.Copy(Path.Combine(AppDir, "gwbase.mdb"), Path.Combine(AppDir, "gw" & y & ".mdb"))
         Next
