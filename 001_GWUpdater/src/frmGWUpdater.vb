@@ -44,7 +44,7 @@ Public Class frmGWUpdater
         Dim client As New WebClient
         Dim sVersion As String
         Dim iSpace As Integer
-        sVersion = client.DownloadString("http://www.updates.example/Downloads/gwversion.txt")
+        sVersion = client.DownloadString(My.Settings.DownloadSite & "gwversion.txt")
         iSpace = InStr(sVersion, " ")
         Label1.Text = "Gateway " & sLeft(sVersion, iSpace - 1) & " is being downloaded for installation"
         Label1.Visible = True
@@ -54,7 +54,7 @@ Public Class frmGWUpdater
     Private Sub download()
         Dim uri As Uri
         Dim location As String
-        uri = New Uri("http://www.updates.example/Downloads/GWUpdate.msi")
+        uri = New Uri(My.Settings.DownloadSite & "GWUpdate.msi")
         location = sApppath & "\gwupdate.msi"
         Me.Cursor = Cursors.WaitCursor
         Timer4.Enabled = True
@@ -90,7 +90,7 @@ Public Class frmGWUpdater
         End Try
         If bOK Then
             If Dir(sApppath & "\gw.exe") = "" Then Rename(sApppath & "\gwreplaced.txt", sApppath & "\gw.exe")
-            Shell(sApppath & "\gw.exe", 2, False)
+            Shell(IO.Path.Combine(sApppath, "gw.exe"), 2, False)
             Me.Close()
         End If
     End Sub

@@ -43,6 +43,17 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ''' <summary>
+        ''' The download site, ending in "/": gwversion.txt and GWUpdate.msi are fetched from it.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.updates.example/Downloads/")> _
+        Public ReadOnly Property DownloadSite() As String
+            Get
+                Return CType(Me("DownloadSite"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 

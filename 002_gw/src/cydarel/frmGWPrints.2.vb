@@ -21,7 +21,7 @@ Partial Public Class frmGWPrints
     ''' </summary>
 
 
-    Private Sub cmdEmaildocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdEmaildocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmaildocs.Click
         clear_buttons()
         cmdEmaildocs.BackColor = Moccasin
         cmdEmaildocs.ForeColor = Black
@@ -74,13 +74,12 @@ Partial Public Class frmGWPrints
 
     Private Sub optList6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optList6.CheckedChanged
         If optList6.Checked Then
+            ' Panel27 is shown only while list 6 is selected. chkCSV is cleared on both check
+            ' and uncheck so the option never carries over to another list.
+            Panel27.Visible = True
+            chkCSV.Checked = False
             Try
                 picSample.Image = Image.FromFile(sApppath & "\Images\prelists6.jpg")
-                ' Panel27 is shown only while list 6 is selected, and only if its preview image
-                ' loaded, because these lines sit inside the Try. chkCSV is cleared on both check
-                ' and uncheck so the option never carries over to another list.
-                Panel27.Visible = True
-                chkCSV.Checked = False
             Catch
             End Try
         Else
@@ -238,7 +237,7 @@ Partial Public Class frmGWPrints
 
     End Sub
 
-    Private Sub chkLogostart_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkLogostart_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLogostart.CheckedChanged
         If Not bLoading Then
             If chkLogostart.Checked Then
                 itextstart = 1
@@ -258,7 +257,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub grdPrintdocs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub grdPrintdocs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdPrintdocs.Load
 
     End Sub
 
@@ -266,11 +265,11 @@ Partial Public Class frmGWPrints
 
     End Sub
 
-    Private Sub grdPrintdocs_MouseDown(ByVal Sender As Object, ByVal e As MouseEventArgs)
+    Private Sub grdPrintdocs_MouseDown(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles grdPrintdocs.MouseDown
         iRow1 = grdPrintdocs.MouseRow
     End Sub
 
-    Private Sub grdPrintdocs_MouseUp(ByVal Sender As Object, ByVal e As MouseEventArgs)
+    Private Sub grdPrintdocs_MouseUp(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles grdPrintdocs.MouseUp
         Dim irow As Integer
 
         iRow2 = grdPrintdocs.MouseRow
@@ -298,7 +297,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmdLogoLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLogoLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogoLeft.Click
         System.Windows.Forms.Application.DoEvents()
         ' While bLoading is set, these clicks change nothing and nothing is saved.
         If bLoading Then
@@ -319,7 +318,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmdLogoRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLogoRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogoRight.Click
         System.Windows.Forms.Application.DoEvents()
         If bLoading Then
 
@@ -347,7 +346,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmdLogoUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLogoUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogoUp.Click
         System.Windows.Forms.Application.DoEvents()
         If bLoading Then
 
@@ -368,7 +367,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmdLogoDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLogoDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogoDown.Click
         System.Windows.Forms.Application.DoEvents()
         If bLoading Then
 
@@ -403,7 +402,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmdDuplicateDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDuplicateDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDuplicateDoc.Click
         Dim irow As Integer
         Dim iFound As Integer
 
@@ -473,7 +472,7 @@ Partial Public Class frmGWPrints
         End If
     End Sub
 
-    Private Sub cmbSchool_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSchool_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSchool.SelectedIndexChanged
         sSchool = cmbSchool.Text
         ' The short name from the list is widened to the full school name before it is stored in
         ' sSchool.
@@ -483,7 +482,7 @@ Partial Public Class frmGWPrints
         TabControl1.SelectedIndex = 0
     End Sub
 
-    Private Sub cmdEmail_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdEmail_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEmail.Click
         ' save_to_pdf runs before the e-mail tab opens, and bPdfmade records that a PDF was made.
         save_to_pdf()
         bPdfmade = True
@@ -499,7 +498,7 @@ Partial Public Class frmGWPrints
         txtEmailMessage.Text = get_default("Email message")
     End Sub
 
-    Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPDF.Click
         save_to_pdf()
         bPdfmade = True
     End Sub

@@ -490,5 +490,14 @@ Public Class frmGWStudentCosts
     Private Sub grdCosts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdCosts.Load
 
     End Sub
+
+    ''' <summary>
+    ''' The total of category iCat, listed as the form lists it (frmGWConfiguration's summary).
+    ''' </summary>
+    Public Function total_costs(ByVal iCat As Integer) As Decimal
+        iWhich = iCat
+        frmGWStudentCosts_Load(Me, EventArgs.Empty)
+        Return Val(grdCosts.Cell(grdCosts.Rows - 1, 5).Text)
+    End Function
 End Class
 End Namespace

@@ -325,7 +325,7 @@ Partial Public Class frmGWStudents
         txtTransDetail.Width = Panel18.Width - txtTransDetail.Left - 10
         txtTransDetail.Height = Panel18.Height - txtTransDetail.Top - 15
     End Sub
-    Private Sub Panel17_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Panel17_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel17.Resize
         ' Stops the outcome box 18 pixels short of Label53 so it does not cover the label.
         txtOutcome.Width = (Label53.Left - 18)
         txtOutcome.Height = (Panel17.Height - txtOutcome.Top - 8)
@@ -340,7 +340,7 @@ Partial Public Class frmGWStudents
         txtPhn2.Width = cmbWithdrawn.Width
 
     End Sub
-    Private Sub Panel15_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Panel15_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel15.Resize
 
         txtPlacementNotes.Width = Panel15.Width - txtPlacementNotes.Left - 10
         txtPlacementNotes.Height = Panel15.Height - txtPlacementNotes.Top - 10

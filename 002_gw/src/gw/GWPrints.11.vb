@@ -70,13 +70,13 @@ Partial Module GWPrints
 
             ' Dir returns an empty string when the file is missing. The message is shown and the
             ' later sources below still run, so the grid can be filled from them alone.
-            If Dir(sApppath & "\Selbetor.csv", vbNormal) = "" Then
+            If Dir(sApppath & "\selbetor.csv", vbNormal) = "" Then
                 MsgBox("You have indicated that you are using KAMAR or The Edge as your Student Management System but the export file 'Selbetor.csv' cannot be found.")
             Else
                 intChar = FreeFile()
                 ' The file is opened shared and read-only, so it can stay open in other programs
                 ' while it is read.
-                FileOpen(intChar, sApppath & "\Selbetor.csv", OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
+                FileOpen(intChar, sApppath & "\selbetor.csv", OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
                 ' Setting bNeedToContinue to True ends the read once the chosen student's block
                 ' has passed.
                 While EOF(intChar) = False And bNeedToContinue = False

@@ -74,7 +74,7 @@ Partial Module GWPrints
             cpd.AdvanceBlockFlow(6)
         End If
 
-        sQ = SplitandMerge(frmGWMain.rtb2.Rtf, cid, lCourseid, lPlacementid, lemployerid)
+        sQ = SplitandMerge(rtf_fields(frmGWMain.rtb2.Rtf), cid, lCourseid, lPlacementid, lemployerid)
 
         For n = 1 To iRtfcount
             ' Markers match by prefix: 11 characters for two-digit codes, 12 for three-digit ones.
@@ -103,8 +103,10 @@ Partial Module GWPrints
                 lastbottom = cpd.LastRenderedInfo.RenderedArea.Bottom
             ElseIf sLeft(sRTFs(n) & Space(14), 15) = "Spec.Table(154)" Then
                 lastbottom = cpd.LastRenderedInfo.RenderedArea.Bottom
+                render_students(cpd, lemployerid)
             ElseIf sLeft(sRTFs(n) & Space(14), 15) = "Spec.Table(155)" Then
                 lastbottom = cpd.LastRenderedInfo.RenderedArea.Bottom
+                render_placements(cpd, lemployerid)
             ElseIf sLeft(sRTFs(n), 12) = "gw.spec(406)" Then 'syllabus 4/10
                 lastbottom = cpd.LastRenderedInfo.RenderedArea.Bottom
             ElseIf sLeft(sRTFs(n), 12) = "gw.spec(407)" Then
@@ -148,6 +150,20 @@ Partial Module GWPrints
         cpd.EndDoc()
 
     End Sub
+
+    ''' <summary>
+    ''' The RTF with each placeholder's closing brace escaped: Mono's RichTextBox can write "\{code}".
+    ''' </summary>
+    Public Function rtf_fields(ByVal sRtf As String) As String
+        Dim p As Integer = InStr(sRtf, "\{")
+        Dim q As Integer
+        Do While p > 0
+            q = InStr(p + 2, sRtf, "}")
+            If q > 0 AndAlso Mid(sRtf, q - 1, 1) <> "\" Then sRtf = sLeft(sRtf, q - 1) & "\" & Mid(sRtf, q)
+            p = InStr(p + 2, sRtf, "\{")
+        Loop
+        Return sRtf
+    End Function
 
 End Module
 End Namespace

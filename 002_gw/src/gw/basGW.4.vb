@@ -213,7 +213,7 @@ Partial Module basGW
 
         ' Shell does not wait for the updater, and the End that follows closes this application
         ' straight away.
-        Shell(sApppath & "\GWUpdater.exe")
+        Shell(IO.Path.Combine(sApppath, "GWUpdater.exe"))
 
         End
 

@@ -202,8 +202,8 @@ Public Class frmGWCMCLasses
 
 
         Next
-        ' Hidden, not closed, so the caller can still read sSelected.
-        Me.Hide()
+        ' Ends the dialog; a form shown with ShowDialog is not disposed, so the caller can still read sSelected.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub grdOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdOptions.Load

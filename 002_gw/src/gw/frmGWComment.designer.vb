@@ -40,6 +40,7 @@ Partial Class frmGWComment
         '
         Me.Button1.Location = New System.Drawing.Point(552, 158)
         Me.Button1.Name = "Button1"
+        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button1.Size = New System.Drawing.Size(103, 22)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "Proceed"
@@ -49,6 +50,7 @@ Partial Class frmGWComment
         '
         Me.Button2.Location = New System.Drawing.Point(443, 155)
         Me.Button2.Name = "Button2"
+        Me.Button2.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button2.Size = New System.Drawing.Size(103, 25)
         Me.Button2.TabIndex = 2
         Me.Button2.Text = "Cancel"

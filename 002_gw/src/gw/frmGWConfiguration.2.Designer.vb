@@ -56,7 +56,7 @@ Partial Class frmGWConfiguration
         Label6.TabIndex = 6
         Label6.Text = "Default Settings"
         GroupBox4.BackColor = System.Drawing.Color.White
-        GroupBox4.Controls.Add(Me.pnlVersion)
+        Me.Controls.Add(Me.pnlVersion)
         GroupBox4.Controls.Add(Me.cmdVersioncheck)
         GroupBox4.Controls.Add(Me.cmbAutocheck)
         GroupBox4.Controls.Add(Me.Label55)

@@ -26,7 +26,7 @@ Partial Public Class frmGWConfiguration
         Try
             Dim wclient As New Net.WebClient
 
-            sResponse = wclient.DownloadString("http://updates.example/Downloads/starversion.txt")
+            sResponse = wclient.DownloadString(My.Settings.DownloadSite & "starversion.txt")
             lCurrentVal = 10000 * Val(My.Application.Info.Version.Major) + 100 * Val(My.Application.Info.Version.Minor) + Val(My.Application.Info.Version.Build)
             sCurrentVersion = sResponse & "."
             lPos = InStr(sResponse, " ")
@@ -92,6 +92,7 @@ Partial Public Class frmGWConfiguration
     End Sub
 
     Private Sub cmdLinks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLinks.Click
+        Dim sCMPath As String = get_default("CMPath")
         clear_buttons()
         cmdLinks.BackColor = Color.Moccasin
         cmdLinks.ForeColor = Color.Black
@@ -239,6 +240,7 @@ Partial Public Class frmGWConfiguration
         bSetting = True
         ' The combo lists are rebuilt before their Text is set from the stored values.
         set_up_config_combos()
+        cmbAutocheck.Text = get_default("Autocheck")
         txtSchoolNo.Text = get_default("Schoolnumber")
         sSchoolnumber = txtSchoolNo.Text
         ' Val of a missing setting is 0, so "all versions" is the default. The same applies to the
@@ -477,7 +479,7 @@ Partial Public Class frmGWConfiguration
         Try
             Dim wclient As New Net.WebClient
 
-            sResponse = wclient.DownloadString("http://updates.example/Downloads/gwversion.txt")
+            sResponse = wclient.DownloadString(My.Settings.DownloadSite & "gwversion.txt")
             ' The running version is packed as 10000 × Major + 100 × Minor + Build, so 2.5.13
             ' becomes 20513. Comparing packed values keeps version order only while Minor and
             ' Build stay below 100.

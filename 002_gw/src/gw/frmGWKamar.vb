@@ -40,12 +40,12 @@ Public Class frmGWKamar
         For i = 0 To clbClasses.CheckedItems.Count - 1
             sClasses = sClasses & " 0" & clbClasses.CheckedItems(i).ToString & "|"
         Next
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         sClasses = ""
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class
 End Namespace

@@ -31,6 +31,7 @@ Public Class frmGWMain
         End If
         sDefault_year = sYear
         lblYear.Text = "Year : " & sYear
+        dbname = sApppath & "\gw" & sYear & ".mdb"
         load_databases()
         gwautobackup()
 
@@ -82,7 +83,7 @@ Public Class frmGWMain
     End Sub
 
     ''' <summary>
-    ''' Lists the year databases under "Change to another year" and opens the year lblYear shows.
+    ''' Lists the year databases under "Change to another year" and brings the open one (dbname) up to date.
     ''' </summary>
     Public Sub load_databases()
         Dim sTemp As String
@@ -93,7 +94,6 @@ Public Class frmGWMain
             sTemp = Dir()
         Loop
         sYear = sRight(lblYear.Text, 4)
-        dbname = sApppath & "\gw" & sYear & ".mdb"
         test_structure(dbname)
     End Sub
 
@@ -101,6 +101,7 @@ Public Class frmGWMain
         unload_others()
         clear_buttons()
         lblYear.Text = "Year : " & CType(sender, ToolStripItem).Text
+        dbname = sApppath & "\gw" & sRight(lblYear.Text, 4) & ".mdb"
         load_databases()
     End Sub
 

@@ -31,7 +31,7 @@ Public Class frmGWMargins
         s = imarginleft & "|" & imarginright & "|" & imargintop & "|" & imarginBottom
         If chkHappy.Checked Then s = s & "|Happy"
         save_default("Margins " & iWhich.ToString, s)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class
 End Namespace

@@ -30,7 +30,7 @@ Public Class frmGWSearch
       ' Enter picks only when exactly one student matched.
       If Me.grdSearch.Cell(1, 1).Text <> "" And Me.grdSearch.Cell(2, 1).Text = "" Then
         Me.lFound = Val("" & Me.grdSearch.Cell(1, 0).Text)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
       End If
       Exit Sub
     End If
@@ -39,7 +39,7 @@ Public Class frmGWSearch
       k = e.KeyCode - 48
       If Me.grdSearch.Cell(k, 1).Text <> "" Then
         Me.lFound = Val("" & Me.grdSearch.Cell(k, 0).Text)
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
       End If
       Exit Sub
     End If
@@ -129,9 +129,9 @@ Public Class frmGWSearch
   End Sub
 
   Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-    ' -999 means nothing was chosen; Hide rather than Close leaves lFound readable.
+    ' -999 means nothing was chosen; ending the dialog hides the form and leaves lFound readable.
     Me.lFound = -999
-    Me.Hide()
+    Me.DialogResult = DialogResult.Cancel
   End Sub
 
   Private Sub grdSearch_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles grdSearch.Click
@@ -140,7 +140,7 @@ Public Class frmGWSearch
     ' A click on an empty row is ignored.
     If Me.grdSearch.Cell(k, 1).Text <> "" Then
       Me.lFound = Val("" & Me.grdSearch.Cell(k, 0).Text)
-      Me.Hide()
+      Me.DialogResult = DialogResult.OK
     End If
   End Sub
 End Class

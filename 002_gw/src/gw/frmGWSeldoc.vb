@@ -7,9 +7,9 @@ Public Class frmGWSeldoc
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         sDocSelected = ""
-        ' Hide rather than Close, so the caller can still read the public fields; an empty
+        ' Ending the dialog hides it, so the caller can still read the public fields; an empty
         ' sDocSelected means cancelled, and sDoctype may keep an earlier value.
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
@@ -18,13 +18,13 @@ Public Class frmGWSeldoc
         ' once.
         sDocSelected = lstUDDocs.SelectedItem
         sDoctype = "UD"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub lstSDocs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSDocs.SelectedIndexChanged
         sDocSelected = lstSDocs.SelectedItem
         sDoctype = "ST"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub frmGWSeldoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

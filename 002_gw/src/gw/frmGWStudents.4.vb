@@ -6,7 +6,7 @@ Partial Public Class frmGWStudents
     ''' Form start-up. The flags bSetting and bCSetting are set True during loading and are only
     ''' cleared in the last two lines of this routine.
     ''' </summary>
-    Private Sub frmGWStudents_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmGWStudents_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pnlEmployers.Visible = False
         UcEmployers1.Visible = False
         Button2.Visible = False
@@ -173,8 +173,8 @@ Partial Public Class frmGWStudents
         ' is -999.
         WDAB.update("Delete * from [Student course units] where [Course Id] = -999")
         WDAB.Dispose()
-        ' Panel20 sits just to the right of PictureBox5 and takes its height.
-        Panel20.Left = PictureBox5.Width
+        ' Panel20 closes to PictureBox5's strip: its width and its height.
+        Panel20.Width = PictureBox5.Width
         Panel20.Height = PictureBox5.Height
 
         ' Clearing both flags last means they cover every step above.

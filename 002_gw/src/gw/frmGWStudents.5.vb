@@ -22,6 +22,7 @@ Partial Public Class frmGWStudents
         ' method.
         bSetting = True
         bPsetting = True
+        Me.lCurrid = lcurrid
 
         ' Clearing first ensures fields from the previously shown student never survive, including
         ' when no row matches.
@@ -405,8 +406,8 @@ Partial Public Class frmGWStudents
         Loop
 
 
-        ' Tab indexes map as follows: 5 is pathways, 9 is missing items, 3 is units and
-        ' certificates, and 4 is costs. Tabs 5 and 9 are skipped when no family name was loaded.
+        ' Tab indexes map as follows: 5 is pathways, 8 is missing standards, 3 is units and
+        ' certificates, and 4 is costs. Tabs 5 and 8 are skipped when no family name was loaded.
         If vsiStudent.SelectedIndex = 5 Then
             If Not txtFamilyname.Text = "" Then
                 Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -416,7 +417,7 @@ Partial Public Class frmGWStudents
                 GWPrints.generate_pathways(cpd2, txtFamilyname.Text, txtPreferred.Text)
                 Me.Cursor = Windows.Forms.Cursors.Arrow
             End If
-        ElseIf vsiStudent.SelectedIndex = 9 Then
+        ElseIf vsiStudent.SelectedIndex = 8 Then
             If Not txtFamilyname.Text = "" Then
                 display_missing()
             End If

@@ -405,7 +405,7 @@ Partial Public Class frmGWStudents
         UcEmployers1.clear_employer()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         MsgBox("You may maintain the list of transport options" & vbCr & "by going to Configuration / Popups", MsgBoxStyle.OkOnly)
     End Sub
 
@@ -441,6 +441,7 @@ Partial Public Class frmGWStudents
             bSetting = True
             clear_student()
             bSetting = False
+            lCurrid = -999
             txtFamilyname.Text = grdPickkids.Cell(iRow, 1).Text
             txtFirstnames.Text = grdPickkids.Cell(iRow, 2).Text
             txtPreferred.Text = grdPickkids.Cell(iRow, 6).Text

@@ -257,7 +257,7 @@ Partial Class frmGWStudents
             add_row(grdCostSummary, s)
             dTotal += Val(s(4))
         Next
-        add_row(grdCostSummary, New String() {"", "Total cost", "", "", Format(dTotal, sCash)})
+        add_row(grdCostSummary, New String() {"", "Total cost", "", "", Format(dTotal, basGW.sCash)})
     End Sub
 
     ' Notes "date|who|note~" (plain text becomes one note); loaned items "item~date~details~returned~|".
@@ -269,6 +269,7 @@ Partial Class frmGWStudents
         For i As Integer = 0 To UBound(a) - 1
             add_row(grdNotes, Split("|" & a(i), "|"))
         Next
+        grdNotes.Rows = grdNotes.Rows + 5
     End Sub
 
     Private Sub display_loaned_items(ByVal sLoaned As String)
@@ -277,6 +278,7 @@ Partial Class frmGWStudents
         For i As Integer = 0 To UBound(a) - 1
             add_row(grdLoaned, Split("~" & a(i), "~"))
         Next
+        grdLoaned.Rows = grdLoaned.Rows + 5
     End Sub
 
     ' [Missing_Standards] rows of this student's NSN, all seven columns (ID and NSN hidden).
@@ -286,6 +288,7 @@ Partial Class frmGWStudents
         For Each r As DataRow In stu_rows("Select * from [Missing_Standards] where [StudentNSN] = ? order by [Standard]", "" & Val(txtNSID.Text)).Rows
             add_row(grdMissing, Array.ConvertAll(r.ItemArray, Function(o) "" & o.ToString))
         Next
+        grdMissing.Rows = grdMissing.Rows + 5
     End Sub
 
     ' Layout read by GWPrints.display_pathways: 1 code, 2 version, 3 level, 4-9 the six pathways,
@@ -365,7 +368,7 @@ Partial Class frmGWStudents
     Private Sub Attach(ByVal sClasses As String)
         Dim sIDs As String = "|", sID As String = ""
         Dim a() As String
-        Dim i, fd, n As Integer
+        Dim i, fd As Integer
         Dim dt As DataTable
         Me.Cursor = Cursors.WaitCursor
         If bKamar Or sCMPath = "The Edge" Then
@@ -403,11 +406,10 @@ Partial Class frmGWStudents
             If InStr(sIDs, "|" & grdPickkids.Cell(i, 0).Text & "|") > 0 AndAlso _
                stu_rows("Select [ID] from [Students] where [Family name] = ? and [First names] = ?", grdPickkids.Cell(i, 1).Text, grdPickkids.Cell(i, 2).Text).Rows.Count = 0 Then
                 load_external_student(i)
-                n = n + 1
             End If
         Next
+        bWhichkids = False
         Me.Cursor = Cursors.Arrow
-        MsgBox(n & " student(s) added to Gateway", MsgBoxStyle.OkOnly)
     End Sub
 
     ''' <summary>

@@ -21,7 +21,7 @@ Partial Public Class frmGWUtilities
         bOrientation = False                ' Print in portrait mode
 
         cpd1.DefaultUnit = UnitTypeEnum.Cm       ' Set the default type to cm
-        setup_printer(cpd1, sHeadertext, bOrientation, True, 0, True)
+        setup_printer(cpd1, 0, sHeadertext, bOrientation, 0, True)
 
         ' Set again so the cm widths below hold whatever setup_printer left.
         cpd1.DefaultUnit = UnitTypeEnum.Cm

@@ -733,7 +733,7 @@ Public Class ucEmployers
     Loop
   End Sub
 
-  Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
     MsgBox("You may maintain the list of employer categories" & Chr(13) & _
         "by selecting that option from the list on the left")
   End Sub

@@ -1,0 +1,454 @@
+Imports System.Reflection
+
+''' <summary>
+''' The student form (frmGWStudents) as the main form opens it, on students, placements, courses
+''' and standards each test adds.
+''' </summary>
+Public Class StudentsTests
+
+    ''' <summary>Starts the program, makes the data of setup, then opens the student form.</summary>
+    Private Function Students(Optional ByVal setup As Action = Nothing) As gw.frmGWStudents
+        Dim m = Start()
+        If setup IsNot Nothing Then setup()
+        m.cmdStudents.PerformClick()
+        Application.DoEvents()
+        Return My.MyProject.Forms.frmGWStudents
+    End Function
+
+    Private Function Table(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
+        Return gw.stu_rows(sSQL, oVals)
+    End Function
+
+    Private Function Value(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As String
+        Dim dt = Table(sSQL, oVals)
+        Return If(dt.Rows.Count = 0, Nothing, "" & dt.Rows(0)(0).ToString)
+    End Function
+
+    ''' <summary>Runs sSQL with its ? values in order; returns the newest ID of its table.</summary>
+    Private Function Run(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As Long
+        With New gw.WDABase
+            .SQL = sSQL
+            .InitialiseCommand()
+            For i = 0 To oVals.Length - 1
+                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
+            Next
+            .Command.ExecuteNonQuery()
+            .Dispose()
+        End With
+        Return Val(Value("Select Max([ID]) from [" & Split(Split(sSQL, "[")(1), "]")(0) & "]"))
+    End Function
+
+    Private Function Student(ByVal sFamily As String, ByVal sFirst As String, ByVal sYear As String) As Long
+        Return Run("Insert into [Students] ([Family name], [First names], [Preferred name], [Year], [NSN]) values (?, ?, ?, ?, '123456789')", sFamily, sFirst, sFirst, sYear)
+    End Function
+
+    Private Function Standard(ByVal sCode As String, ByVal sTitle As String) As Long
+        Return Run("Insert into [Units] ([Code], [Version], [Level], [Credits], [Title], [Domain]) values (?, 2, 2, 4, ?, 'Building')", sCode, sTitle)
+    End Function
+
+    ''' <summary>Saved margins, so setup_printer asks nothing for these reports.</summary>
+    Private Sub Happy(ByVal ParamArray iWhich() As Integer)
+        For Each i In iWhich
+            gw.save_default("Margins " & i, "20|20|20|20|Happy")
+        Next
+    End Sub
+
+    ''' <summary>Presses and releases the mouse on a grid cell, as a person clicks it.</summary>
+    Private Sub ClickCell(ByVal grd As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer)
+        Dim v = CType(grd.Controls(0), DataGridView)
+        Application.DoEvents()
+        Dim r = v.GetCellDisplayRectangle(iCol, iRow - 1, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)
+        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
+            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
+        Next
+    End Sub
+
+    ''' <summary>Types sText into a field as a person does: into it, then on to the next field.</summary>
+    Private Sub Type(ByVal c As Control, ByVal sText As String, ByVal cNext As Control)
+        c.Focus()
+        Application.DoEvents()
+        c.Text = sText
+        cNext.Focus()
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Pick(ByVal f As gw.frmGWStudents, ByVal sFamily As String)
+        Dim g = f.grdPickkids
+        ClickCell(g, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = sFamily), 1)
+    End Sub
+
+    ''' <summary>Shows the student's first placement on the Placements tab.</summary>
+    Private Sub Placement(ByVal f As gw.frmGWStudents, ByVal sFamily As String)
+        Pick(f, sFamily)
+        f.vsiStudent.SelectedIndex = 1
+        ClickCell(f.grdPlacements, 1, 1)
+    End Sub
+
+    ''' <summary>Runs act while a timer does what a person does in the dialog of type T.</summary>
+    Private Sub WithDialog(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each d In Application.OpenForms.OfType(Of T)().Where(Function(x) x.Visible).ToArray()
+                                     tmr.Stop()
+                                     answer(d)
+                                 Next
+                             End Sub
+        tmr.Start()
+        act()
+        tmr.Dispose()
+    End Sub
+
+    ' ---------------------------------------------------------------- the student
+
+    <Fact>
+    Public Sub A_student_added_through_the_fields_is_saved_and_comes_back()
+        Dim f = Students()
+        f.cmdAddnewstudent.PerformClick()
+        Type(f.txtFamilyname, "Walker", f.txtFirstnames)
+        Type(f.txtFirstnames, "Aroha", f.txtYear)
+        Type(f.txtYear, "12", f.txtNSID)
+        Type(f.txtNSID, "123456789", f.txtEmail)
+        Type(f.txtEmail, "aroha@home.example", f.txtDateofbirth)
+        f.optFemale.Checked = True
+        f.cmbIwi.SelectedIndex = 3
+        f.chkPass.Checked = True
+        Dim dt = Table("Select * from [Students]")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal({"Walker", "Aroha", "12", "123456789", "aroha@home.example", "F", f.cmbIwi.Items(3)}, _
+                     {"Family name", "First names", "Year", "NSN", "Email", "Gender", "Iwi"}.Select(Function(s) "" & dt.Rows(0)(s)).ToArray())
+        Assert.True(CBool(dt.Rows(0)("Vehicle pass")))
+        Assert.Equal("Walker", f.grdPickkids.Cell(1, 1).Text)
+        f.cmdAddnewstudent.PerformClick()
+        Assert.Equal("", f.txtFamilyname.Text)
+        Pick(f, "Walker")
+        Assert.Equal({"Walker", "Aroha", "12", "aroha@home.example"}, {f.txtFamilyname.Text, f.txtFirstnames.Text, f.txtYear.Text, f.txtEmail.Text})
+        Assert.True(f.optFemale.Checked And f.chkPass.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub A_field_of_a_new_student_waits_for_the_family_name()
+        Dim f = Students()
+        f.cmdAddnewstudent.PerformClick()
+        Type(f.txtFirstnames, "Aroha", f.txtYear)
+        Assert.Contains("Please give the student a family name first!", Messages)
+        Assert.Equal("", f.txtFirstnames.Text)
+        Assert.Equal(0, Table("Select * from [Students]").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Showing_a_student_writes_nothing_to_the_one_shown_before()
+        Dim f = Students()
+        Dim l1 = Run("Insert into [Students] ([Family name], [Gender], [Iwi], [Vehicle pass], [VPathway]) values ('Brown', 'M', 'Ngāti Awa', -1, 'Y')")
+        Run("Insert into [Students] ([Family name], [Gender], [Iwi], [Vehicle pass], [VPathway]) values ('Ngata', 'F', 'Tūhoe', 0, 'N')")
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        Pick(f, "Ngata")
+        Pick(f, "Brown")
+        Assert.Equal({"M", "Ngāti Awa", "Y"}, {Value("Select [Gender] from [Students] where [ID] = ?", l1), _
+                     Value("Select [Iwi] from [Students] where [ID] = ?", l1), Value("Select [VPathway] from [Students] where [ID] = ?", l1)})
+        Assert.True(f.chkPass.Checked And f.chkVPS.Checked And f.optMale.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub Next_and_back_walk_the_list_and_a_deleted_student_takes_his_records()
+        Dim f = Students()
+        Dim lBrown = Student("Brown", "Liam", "13")
+        Student("Ngata", "Mere", "11")
+        Dim lPlace = Run("Insert into [Placements] ([Student ID], [Title]) values (?, 'Builder')", lBrown)
+        Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit]) values (?, ?, '497')", lBrown, lPlace)
+        f.cmdGateway.PerformClick()
+        f.cmdNext.PerformClick()
+        Assert.Equal("Brown", f.txtFamilyname.Text)
+        f.cmdNext.PerformClick()
+        Assert.Equal("Ngata", f.txtFamilyname.Text)
+        f.cmdBack.PerformClick()
+        Assert.Equal("Brown", f.txtFamilyname.Text)
+        Answers.Enqueue(DialogResult.No)
+        f.cmdDeletestudent.PerformClick()
+        Assert.Equal(2, Table("Select * from [Students]").Rows.Count)
+        f.cmdDeletestudent.PerformClick()
+        Assert.Equal({"Ngata"}, Table("Select [Family name] from [Students]").Rows.Cast(Of DataRow).Select(Function(r) "" & r(0)).ToArray())
+        Assert.Equal(0, Table("Select * from [Placements]").Rows.Count + Table("Select * from [Placement units]").Rows.Count)
+        Assert.Equal("Ngata", f.grdPickkids.Cell(1, 1).Text)
+        Assert.Equal("", f.txtFamilyname.Text)
+    End Sub
+
+    <Fact>
+    Public Sub The_list_shows_the_years_ticked_and_the_names_typed()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        Student("Ngata", "Mere", "11")
+        Student("Nash", "Tom", "13")
+        f.cmdGateway.PerformClick()
+        f.chk13.Checked = True
+        Assert.Equal("Students : 2", f.lbl1.Text)
+        f.txtSearch.Text = "n"
+        f.chk11.Checked = True
+        Assert.Equal("Students : 2", f.lbl1.Text)
+        Assert.Equal({"Nash", "Ngata"}, Enumerable.Range(1, 3).Where(Function(i) f.grdPickkids.Row(i).Height > 0).Select(Function(i) f.grdPickkids.Cell(i, 1).Text).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Search_by_TEC_number_shows_the_student_found()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        Run("Update [Students] set [TEC number] = 'T777' where [Family name] = 'Brown'")
+        Student("Ngata", "Mere", "11")
+        f.cmdGateway.PerformClick()
+        WithDialog(Of gw.frmGWSearch)(Sub(d)
+                                         d.txtTEC.Text = "T7"
+                                         ClickCell(d.grdSearch, 1, 1)
+                                     End Sub, Sub() f.cmdSearchforstudent.PerformClick())
+        Assert.Equal("Brown", f.txtFamilyname.Text)
+        f.cmdNext.PerformClick()
+        Assert.Equal("Ngata", f.txtFamilyname.Text)
+    End Sub
+
+    <Fact>
+    Public Sub View_only_rights_lock_the_fields_and_buttons()
+        Start()
+        gw.sRights = "010000"
+        Dim m = My.MyProject.Forms.frmGWMain
+        m.cmdStudents.PerformClick()
+        Dim f = My.MyProject.Forms.frmGWStudents
+        Assert.False(f.txtFamilyname.Enabled Or f.cmdAddnewstudent.Enabled Or f.cmdDeletestudent.Enabled Or f.Panel3.Enabled Or f.Panel4.Enabled)
+        Assert.True(f.cmdNext.Enabled And f.cmdSearchforstudent.Enabled)
+    End Sub
+
+    ' ---------------------------------------------------------------- placements
+
+    <Fact>
+    Public Sub A_placement_added_with_its_employer_and_standards_is_saved()
+        Dim f = Students(Sub()
+                             Student("Brown", "Liam", "13")
+                             Run("Insert into [Employers] ([Employer], [Contact]) values ('Hill Builders', 'Jo Hill')")
+                             Standard("497", "Carpentry basics")
+                             Standard("29404", "Site safety")
+                         End Sub)
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 1
+        f.cmdAddplacement.PerformClick()
+        Type(f.txtPlacement, "Builder", f.txtPStart)
+        Type(f.txtPStart, "01/03/2025", f.txtPEnd)
+        f.cmbEmployers.SelectedItem = "Hill Builders"
+        f.cmbPDay.SelectedItem = "Friday"
+        f.cmdSelplacementunits.PerformClick()
+        Assert.Equal(3, f.grdStudentUnits.Rows)
+        ClickCell(f.grdStudentUnits, If(f.grdStudentUnits.Cell(1, 1).Text = "29404", 1, 2), 1)
+        f.cmdSelplacementunits.PerformClick()
+        Dim dt = Table("Select p.[Title], p.[Start date], p.[Day], e.[Employer] from [Placements] p join [Employers] e on p.[Employer ID] = e.[ID]")
+        Assert.Equal({"Builder", "01/03/2025", "Friday", "Hill Builders"}, dt.Rows(0).ItemArray.Select(Function(o) "" & o.ToString).ToArray())
+        Assert.Equal({"29404|Site safety|4"}, Table("Select [Unit], [Title], [Credits] from [Placement units]").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Assert.Equal("Builder", f.grdPlacements.Cell(1, 1).Text)
+        Assert.Equal("Jo Hill", f.lblContact.Text)
+        Assert.Equal({"29404", "Site safety"}, {f.grdStudentUnits.Cell(1, 1).Text, f.grdStudentUnits.Cell(1, 3).Text})
+    End Sub
+
+    <Fact>
+    Public Sub A_placement_field_waits_for_a_placement()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 1
+        Type(f.txtPStart, "01/03/2025", f.txtPEnd)
+        Assert.Contains("Please give the placement a title first!", Messages)
+        Assert.Equal(0, Table("Select * from [Placements]").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub A_copied_placement_takes_its_standards_and_a_deleted_one_clears_them()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Dim p = Run("Insert into [Placements] ([Student ID], [Title], [Area of Study]) values (?, 'Builder', 'Construction')", l)
+        Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Result]) values (?, ?, '497', 2, 'A')", l, p)
+        f.cmdGateway.PerformClick()
+        Placement(f, "Brown")
+        f.cmdCopyplacement.PerformClick()
+        Assert.Equal(2, f.grdPlacements.Rows - 1)
+        Assert.Equal({"Builder|Construction", "Builder|Construction"}, Table("Select [Title], [Area of Study] from [Placements]").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Dim pNew = Val(Value("Select Max([ID]) from [Placements]"))
+        Assert.Equal("497|A", String.Join("|", Table("Select [Unit], [Result] from [Placement units] where [Placement ID] = ?", pNew).Rows(0).ItemArray))
+        f.cmdDeleteplacement.PerformClick()
+        Assert.Equal(0, Table("Select * from [Placements] where [ID] = ?", pNew).Rows.Count)
+        Assert.Equal(0, Table("Select * from [Placement units] where [Placement ID] = ?", pNew).Rows.Count)
+        Assert.Equal(1, Table("Select * from [Placement units] where [Placement ID] = ?", p).Rows.Count)
+        Assert.Equal(1, f.grdPlacements.Rows - 1)
+    End Sub
+
+    <Fact>
+    Public Sub Plan_visits_arrangements_withdrawal_and_signed_forms_are_kept_with_the_placement()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Dim p = Run("Insert into [Placements] ([Student ID], [Title]) values (?, 'Builder')", l)
+        f.cmdGateway.PerformClick()
+        Placement(f, "Brown")
+        f.vsiPlacement.SelectedIndex = 2
+        f.grdPlan.Cell(1, 1).Text = "Use a nail gun safely"
+        f.grdPlan.Cell(1, 2).Text = "05/03/2025"
+        Type(f.txtDatewithdrawn, "10/04/2025", f.txtDateReported)
+        f.cmbWithdrawn.SelectedIndex = 2
+        f.chkForms4.Checked = True
+        f.chkTPF.Checked = True
+        Assert.Equal({"Use a nail gun safely|05/03/2025~", "10/04/2025", "2", "Y"}, _
+                     Table("Select [Tasks], [Withdrawn date], [Withdrawn], [TPF] from [Placements] where [ID] = ?", p).Rows(0).ItemArray.Select(Function(o) "" & o.ToString).ToArray())
+        Assert.True(CBool(Value("Select [Student Contract] from [Placements] where [ID] = ?", p)))
+        Pick(f, "Brown")
+        ClickCell(f.grdPlacements, 1, 1)
+        Assert.Equal({"Use a nail gun safely", "10/04/2025"}, {f.grdPlan.Cell(1, 1).Text, f.txtDatewithdrawn.Text})
+        Assert.True(f.chkForms4.Checked And f.chkTPF.Checked And Not f.chkForms5.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub A_TEC_form_of_the_checklist_prints_to_the_preview()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Run("Insert into [Placements] ([Student ID], [Title]) values (?, 'Builder')", l)
+        f.cmdGateway.PerformClick()
+        Placement(f, "Brown")
+        f.PictureBox5.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PictureBox5, {EventArgs.Empty})
+        Assert.True(f.Panel20.Width > 400)
+        f.cmdForms0.PerformClick()
+        Assert.Equal(9, f.vsiStudent.SelectedIndex)
+        Assert.Contains("Brown", f.cpd1.Text)
+        f.vsiStudent.SelectedIndex = 1
+        f.Button19.PerformClick()
+        Assert.Equal(f.PictureBox5.Right, f.Panel20.Width)
+    End Sub
+
+    ' ---------------------------------------------------------------- courses and results
+
+    <Fact>
+    Public Sub A_course_chosen_brings_its_standards_and_its_details_are_saved()
+        Dim f = Students(Sub()
+                             Student("Brown", "Liam", "13")
+                             Standard("497", "Carpentry basics")
+                             Dim c = Run("Insert into [Courses] ([Course], [Start date], [Cost], [Provider]) values ('Carpentry', '01/02/2025', '150', 'Polytech')")
+                             Run("Insert into [Course units] ([Course ID], [Unit], [Version], [Credits]) values (?, '497', 2, '4')", c)
+                             Run("Insert into [Course others] ([Course ID], [Certificate], [Abbreviation]) values (?, 'First Aid', 'FA')", c)
+                         End Sub)
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 2
+        f.cmbCourses.SelectedItem = "Carpentry"
+        Assert.Equal({"01/02/2025", "150"}, Table("Select [Start date], [Course cost] from [Student courses]").Rows(0).ItemArray.Select(Function(o) "" & o.ToString).ToArray())
+        Assert.Equal("497|Carpentry basics|4", String.Join("|", Table("Select [Unit], [Title], [Credits] from [Student course units]").Rows(0).ItemArray))
+        Assert.Equal("First Aid", Value("Select [Certificate] from [Student course others]"))
+        Assert.Equal({"Carpentry", "01/02/2025", "Polytech"}, {f.lblCoursetitle.Text, f.txtCStartdate.Text, f.lblProvider1.Text})
+        Type(f.txtCEnddate, "30/06/2025", f.txtCDuration)
+        f.grdStudentCourseUnits.Cell(1, 5).Text = "m"
+        Assert.Equal({"30/06/2025", "M"}, {Value("Select [End date] from [Student courses]"), Value("Select [Result] from [Student course units]")})
+        f.Button5.PerformClick()
+        Assert.Equal(0, Table("Select * from [Student courses]").Rows.Count + Table("Select * from [Student course units]").Rows.Count + Table("Select * from [Student course others]").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub A_result_typed_on_the_Achievements_tab_is_saved()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Dim p = Run("Insert into [Placements] ([Student ID], [Title]) values (?, 'Builder')", l)
+        Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Title], [Level], [Credits], [Result]) values (?, ?, '497', 2, 'Carpentry basics', '2', '4', '')", l, p)
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 3
+        Assert.Equal("497", f.grdSummary.Cell(1, 0).Text)
+        f.grdSummary.Cell(1, 6).Text = "a"
+        Assert.Equal("A", Value("Select [Result] from [Placement units]"))
+        Assert.Equal("4", f.grdSummary.Cell(1, 7).Text)
+        f.grdSummary.Cell(1, 6).Text = "Q"
+        Assert.Contains(Messages, Function(s) s.StartsWith("Invalid result"))
+        Assert.Equal("", Value("Select [Result] from [Placement units]"))
+    End Sub
+
+    ' ---------------------------------------------------------------- costs, notes, documents
+
+    <Fact>
+    Public Sub The_costs_screen_prints_each_placement_and_course_cost()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Run("Insert into [Placements] ([Student ID], [Title], [Costs]) values (?, 'Builder', '01/03/2025|Boots|85|||||~')", l)
+        Dim c = Run("Insert into [Courses] ([Course]) values ('Carpentry')")
+        Run("Insert into [Student courses] ([Student ID], [Course ID], [Course cost], [Costs]) values (?, ?, '150', '')", l, c)
+        Happy(125)
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 4
+        Assert.Equal("Boots", f.grdCostSummary.Cell(1, 2).Text)
+        f.Button12.PerformClick()
+        Assert.Equal(9, f.vsiStudent.SelectedIndex)
+        Dim s = f.cpd1.Text
+        Assert.Contains("Boots", s)
+        Assert.Contains("Basic course cost", s)
+        Assert.Contains("Course : Carpentry", s)
+    End Sub
+
+    <Fact>
+    Public Sub Notes_and_loaned_items_are_kept_and_loaned_items_print()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        Happy(126)
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 6
+        f.grdNotes.Focus()
+        f.grdNotes.Cell(1, 1).Text = "03/03/2025"
+        f.grdNotes.Cell(1, 3).Text = "Met the employer"
+        f.grdLoaned.Focus()
+        f.grdLoaned.Cell(1, 1).Text = "Hard hat"
+        f.grdNotes.Focus()
+        Application.DoEvents()
+        Assert.Equal({"03/03/2025||Met the employer~", "Hard hat~~~~|"}, {Value("Select [Notes] from [Students]"), Value("Select [Loaned] from [Students]")})
+        f.Button14.PerformClick()
+        Assert.Contains("Hard hat", f.cpd1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub A_document_chosen_prints_to_the_preview_with_the_students_name()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        Happy(101)
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        WithDialog(Of gw.frmGWSeldoc)(Sub(d) d.lstSDocs.SelectedItem = "Personal summary", Sub() f.cmdPrintadocument.PerformClick())
+        Assert.Equal(9, f.vsiStudent.SelectedIndex)
+        Assert.Contains("Personal Summary for Liam Brown", f.cpd1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Pathways_show_the_summary_and_the_explanation_of_each_standard()
+        ' The name the pathways routine reads.
+        File.WriteAllLines(Path.Combine(AppDir, "selbetor.csv"), {"H,1,x", "S,1001,123456789,,Brown,Liam,,Liam,Liam,,,,13,M", "R,1001,91015,2,A", "F,1"})
+        Try
+            Dim f = Students(Sub()
+                                 Student("Brown", "Liam", "13")
+                                 Happy(116, 127)
+                                 gw.bKamar = True
+                             End Sub)
+            Pick(f, "Brown")
+            f.vsiStudent.SelectedIndex = 5
+            Assert.Contains("Summary of Vocational Pathways Progress", f.cpd2.Text)
+            f.Button16.PerformClick()
+            Assert.Contains("91015", f.cpd2.Text)
+            Assert.Equal("Switch to Summary View", f.Button16.Text)
+        Finally
+            File.Delete(Path.Combine(AppDir, "selbetor.csv"))
+            gw.bKamar = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Missing_standards_typed_are_saved_under_the_NSN()
+        Dim f = Students()
+        Student("Brown", "Liam", "13")
+        f.cmdGateway.PerformClick()
+        Pick(f, "Brown")
+        f.vsiStudent.SelectedIndex = 8
+        f.grdMissing.Cell(1, 2).Text = "91015"
+        f.grdMissing.Cell(1, 3).Text = "2"
+        f.grdMissing.Cell(1, 6).Text = "e"
+        f.cmdKeep.PerformClick()
+        Assert.Equal("123456789|91015|2|E", String.Join("|", Table("Select [StudentNSN], [Standard], [Version], [Result] from [Missing_Standards]").Rows(0).ItemArray))
+        Assert.Equal("91015", f.grdMissing.Cell(1, 2).Text)
+    End Sub
+
+End Class
