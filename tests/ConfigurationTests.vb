@@ -13,21 +13,6 @@ Public Class ConfigurationTests
         Return My.MyProject.Forms.frmGWConfiguration
     End Function
 
-    Private Function Table(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
-        Dim dt As New DataTable
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
-        Return dt
-    End Function
-
     ''' <summary>Raises a control's event through its own On... method, as Windows does.</summary>
     Private Sub Raise(ByVal c As Control, ByVal sEvent As String, Optional ByVal e As EventArgs = Nothing)
         c.GetType().GetMethod("On" & sEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
@@ -38,17 +23,6 @@ Public Class ConfigurationTests
         Raise(c, "GotFocus")
         c.Text = s
         Raise(c, "LostFocus")
-    End Sub
-
-    ''' <summary>Presses and releases the mouse on a grid cell, as a person clicks it.</summary>
-    Private Sub ClickCell(ByVal grd As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer)
-        Dim v = CType(grd.Controls(0), DataGridView)
-        Application.DoEvents()
-        Dim r = v.GetCellDisplayRectangle(iCol, iRow - 1, False)
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)
-        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
-            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
-        Next
     End Sub
 
     Private Sub Enter_key(ByVal c As Control)

@@ -3,24 +3,6 @@
 ''' WDABase, gwspec).
 ''' </summary>
 Public Class DataTests
-    Private Function Table(ByVal sSQL As String) As DataTable
-        Dim dt As New DataTable
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
-        Return dt
-    End Function
-
-    Private Sub Run(ByVal sSQL As String)
-        With New gw.WDABase
-            .update(sSQL)
-        End With
-    End Sub
-
     <Fact>
     Public Sub Upgrade_adds_each_column_in_place_and_runs_once()
         Start()

@@ -15,33 +15,9 @@ Public Class OutsideTests
         Return Path.Combine(d.FullName, "stubs", sName)
     End Function
 
-    Private Function TempDir() As String
-        Dim s As String = Path.Combine(Path.GetTempPath(), "gwoutside" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(s)
-        Return s
-    End Function
-
-    Private Function Table(ByVal sSQL As String) As DataTable
-        Dim dt As New DataTable
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
-        Return dt
-    End Function
-
     ''' <summary>Presses and releases the mouse on the row of the list that holds sFamily.</summary>
     Private Sub Pick(ByVal g As FlexCell.Grid, ByVal sFamily As String)
-        Dim v = CType(g.Controls(0), DataGridView)
-        Application.DoEvents()
-        Dim r = v.GetCellDisplayRectangle(1, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = sFamily) - 1, False)
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)
-        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
-            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
-        Next
+        ClickCell(g, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = sFamily), 1)
     End Sub
 
     <Fact>

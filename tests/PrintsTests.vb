@@ -17,36 +17,6 @@ Public Class PrintsTests
         Return My.MyProject.Forms.frmGWPrints
     End Function
 
-    Private Function Table(ByVal sSQL As String) As DataTable
-        Dim dt As New DataTable
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
-        Return dt
-    End Function
-
-    Private Function Value(ByVal sSQL As String) As String
-        Return "" & Table(sSQL).Rows(0)(0)
-    End Function
-
-    ''' <summary>Runs sSQL with its ? values in order; returns the newest ID of the table it names.</summary>
-    Private Function Run(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As Long
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
-        Return Val(Value("Select Max([ID]) from [" & Split(Split(sSQL, "[")(1), "]")(0) & "]"))
-    End Function
-
     Private Function Student(ByVal sFamily As String, ByVal sFirst As String, ByVal sYear As String) As Long
         Return Run("Insert into [Students] ([Family name], [First names], [Year], [Gender], [Ethnicity], [NSN], [Email]) values (?, ?, ?, 'F', 'Maori', '123456789', ?)", sFamily, sFirst, sYear, LCase(sFirst) & "@school.example")
     End Function
@@ -67,17 +37,6 @@ Public Class PrintsTests
     Private Function Dmy(ByVal dDate As Date) As String
         Return Format(dDate, "dd/MM/yyyy")
     End Function
-
-    ''' <summary>Presses and releases the mouse on a grid cell, as a person clicks it.</summary>
-    Private Sub ClickCell(ByVal grd As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer, Optional ByVal eButton As MouseButtons = MouseButtons.Left)
-        Dim v = CType(grd.Controls(0), DataGridView)
-        Application.DoEvents()
-        Dim r = v.GetCellDisplayRectangle(iCol, iRow - 1, False)
-        Dim e As New MouseEventArgs(eButton, 1, r.X + 2, r.Y + 2, 0)
-        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
-            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
-        Next
-    End Sub
 
     Private Function Column(ByVal grd As FlexCell.Grid, ByVal iCol As Integer) As String()
         Return Enumerable.Range(1, grd.Rows - 1).Select(Function(i) grd.Cell(i, iCol).Text).ToArray()

@@ -15,29 +15,6 @@ Public Class StudentsTests
         Return My.MyProject.Forms.frmGWStudents
     End Function
 
-    Private Function Table(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
-        Return gw.stu_rows(sSQL, oVals)
-    End Function
-
-    Private Function Value(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As String
-        Dim dt = Table(sSQL, oVals)
-        Return If(dt.Rows.Count = 0, Nothing, "" & dt.Rows(0)(0).ToString)
-    End Function
-
-    ''' <summary>Runs sSQL with its ? values in order; returns the newest ID of its table.</summary>
-    Private Function Run(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As Long
-        With New gw.WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
-        Return Val(Value("Select Max([ID]) from [" & Split(Split(sSQL, "[")(1), "]")(0) & "]"))
-    End Function
-
     Private Function Student(ByVal sFamily As String, ByVal sFirst As String, ByVal sYear As String) As Long
         Return Run("Insert into [Students] ([Family name], [First names], [Preferred name], [Year], [NSN]) values (?, ?, ?, ?, '123456789')", sFamily, sFirst, sFirst, sYear)
     End Function
@@ -50,17 +27,6 @@ Public Class StudentsTests
     Private Sub Happy(ByVal ParamArray iWhich() As Integer)
         For Each i In iWhich
             gw.save_default("Margins " & i, "20|20|20|20|Happy")
-        Next
-    End Sub
-
-    ''' <summary>Presses and releases the mouse on a grid cell, as a person clicks it.</summary>
-    Private Sub ClickCell(ByVal grd As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer)
-        Dim v = CType(grd.Controls(0), DataGridView)
-        Application.DoEvents()
-        Dim r = v.GetCellDisplayRectangle(iCol, iRow - 1, False)
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)
-        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
-            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
         Next
     End Sub
 

@@ -66,6 +66,38 @@ Public Module Support
         Next
     End Sub
 
+    Public Function Table(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
+        Return gw.get_rows(sSQL, oVals)
+    End Function
+
+    Public Function Value(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As String
+        Dim dt = Table(sSQL, oVals)
+        Return If(dt.Rows.Count = 0, Nothing, "" & dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>Runs sSQL with its ? values in order; returns the newest ID of the table it names.</summary>
+    Public Function Run(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As Long
+        gw.run_sql(sSQL, oVals)
+        Return Val(Value("Select Max([ID]) from [" & Split(Split(sSQL, "[")(1), "]")(0) & "]"))
+    End Function
+
+    ''' <summary>Presses and releases the mouse on a grid cell, as a person clicks it.</summary>
+    Public Sub ClickCell(ByVal grd As FlexCell.Grid, ByVal iRow As Integer, ByVal iCol As Integer, Optional ByVal eButton As MouseButtons = MouseButtons.Left)
+        Dim v = CType(grd.Controls(0), DataGridView)
+        Application.DoEvents()
+        Dim r = v.GetCellDisplayRectangle(iCol, iRow - 1, False)
+        Dim e As New MouseEventArgs(eButton, 1, r.X + 2, r.Y + 2, 0)
+        For Each sName In {"OnMouseDown", "OnMouseUp", "OnClick"}
+            v.GetType().GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, New Object() {If(sName = "OnClick", EventArgs.Empty, e)})
+        Next
+    End Sub
+
+    Public Function TempDir() As String
+        Dim s = Path.Combine(Path.GetTempPath(), "gwtest" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(s)
+        Return s
+    End Function
+
     Public Sub CloseAll()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             f.Close()

@@ -79,12 +79,6 @@ Public Class UtilitiesTests
         pr.WaitForExit()
     End Sub
 
-    Private Function TempDir() As String
-        Dim s = Path.Combine(Path.GetTempPath(), "gwutil" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(s)
-        Return s
-    End Function
-
     ' ---- end of year ----
 
     <Fact>

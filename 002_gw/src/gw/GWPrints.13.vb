@@ -4,21 +4,34 @@ Partial Module GWPrints
     ''' <summary>
     ''' Runs a query on the year database with its values bound to the ? marks in order.
     ''' </summary>
-    Public Function stu_rows(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
-        Dim i As Integer
-        stu_rows = New DataTable
+    Public Function get_rows(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
+        get_rows = New DataTable
         With New WDABase
-            .OpenConnection("")
             .SQL = sSQL
             .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
+            For i As Integer = 0 To oVals.Length - 1
                 .Command.Parameters.AddWithValue("@p" & i, oVals(i))
             Next
             .InitialiseDataAdapter()
-            .FillDataTable(stu_rows)
+            .FillDataTable(get_rows)
             .Dispose()
         End With
     End Function
+
+    ''' <summary>
+    ''' Runs a statement on the year database with its values bound to the ? marks in order.
+    ''' </summary>
+    Public Sub run_sql(ByVal sSQL As String, ByVal ParamArray oVals() As Object)
+        With New WDABase
+            .SQL = sSQL
+            .InitialiseCommand()
+            For i As Integer = 0 To oVals.Length - 1
+                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
+            Next
+            .Command.ExecuteNonQuery()
+            .Dispose()
+        End With
+    End Sub
 
     ''' <summary>
     ''' The student's standards as the Achievements grid shows them: standard, version, title,
@@ -28,14 +41,14 @@ Partial Module GWPrints
     Public Function summary_rows(ByVal lrec As Long) As List(Of String())
         Dim l As New List(Of String())
         Dim dt As DataTable
-        For Each r As DataRow In stu_rows("Select [ID], [Title] from [Placements] where [Student ID] = ? order by [ID]", lrec).Rows
-            For Each u As DataRow In stu_rows("Select * from [Placement units] where [Student ID] = ? and [Placement ID] = ? order by [Unit]", lrec, r(0)).Rows
+        For Each r As DataRow In get_rows("Select [ID], [Title] from [Placements] where [Student ID] = ? order by [ID]", lrec).Rows
+            For Each u As DataRow In get_rows("Select * from [Placement units] where [Student ID] = ? and [Placement ID] = ? order by [Unit]", lrec, r(0)).Rows
                 l.Add(unit_row(u, 11, "" & r(1), "PU"))
             Next
         Next
-        dt = stu_rows("Select s.[Course ID], c.[Course] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lrec)
+        dt = get_rows("Select s.[Course ID], c.[Course] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lrec)
         For Each r As DataRow In dt.Rows
-            For Each u As DataRow In stu_rows("Select * from [Student course units] where [Student ID] = ? and [Course ID] = ? order by [Unit]", lrec, r(0)).Rows
+            For Each u As DataRow In get_rows("Select * from [Student course units] where [Student ID] = ? and [Course ID] = ? order by [Unit]", lrec, r(0)).Rows
                 l.Add(unit_row(u, 8, "" & r(1), "CU"))
             Next
         Next
@@ -53,7 +66,7 @@ Partial Module GWPrints
     ''' </summary>
     Public Function others_rows(ByVal lrec As Long) As List(Of String())
         Dim l As New List(Of String())
-        For Each r As DataRow In stu_rows("Select o.*, c.[Course] from [Student course others] o left join [Courses] c on o.[Course ID] = c.[ID] where o.[Student ID] = ? order by o.[ID]", lrec).Rows
+        For Each r As DataRow In get_rows("Select o.*, c.[Course] from [Student course others] o left join [Courses] c on o.[Course ID] = c.[ID] where o.[Student ID] = ? order by o.[ID]", lrec).Rows
             l.Add(New String() {"" & r(3), "" & r(4), "" & r("Course"), "" & r(5)})
         Next
         Return l
@@ -90,21 +103,21 @@ Partial Module GWPrints
     Public Function cost_rows(ByVal lrec As Long) As List(Of String())
         Dim l As New List(Of String())
         Dim sFrom As String
-        For Each r As DataRow In stu_rows("Select [ID], [Title], [Costs] from [Placements] where [Student ID] = ? order by [ID]", lrec).Rows
+        For Each r As DataRow In get_rows("Select [ID], [Title], [Costs] from [Placements] where [Student ID] = ? order by [ID]", lrec).Rows
             sFrom = "Placement : " & r(1)
             add_costs(l, "" & r(2), sFrom)
-            For Each u As DataRow In stu_rows("Select [Unit], [Version], [Cost] from [Placement units] where [Student ID] = ? and [Placement ID] = ?", lrec, r(0)).Rows
+            For Each u As DataRow In get_rows("Select [Unit], [Version], [Cost] from [Placement units] where [Student ID] = ? and [Placement ID] = ?", lrec, r(0)).Rows
                 If Val("" & u(2)) > 0 Then l.Add(New String() {"", sFrom, "Standard : " & u(0) & " Ver " & u(1), "Assessment", Format(Val("" & u(2)), sCash)})
             Next
         Next
-        For Each r As DataRow In stu_rows("Select s.[Course ID], c.[Course], s.[Course cost], s.[Costs] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lrec).Rows
+        For Each r As DataRow In get_rows("Select s.[Course ID], c.[Course], s.[Course cost], s.[Costs] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lrec).Rows
             sFrom = "Course : " & r(1)
             If Val("" & r(2)) > 0 Then l.Add(New String() {"", sFrom, "Basic cost", "Assessment", Format(Val("" & r(2)), sCash)})
             add_costs(l, "" & r(3), sFrom)
-            For Each u As DataRow In stu_rows("Select [Unit], [Version], [Cost] from [Student course units] where [Student ID] = ? and [Course ID] = ?", lrec, r(0)).Rows
+            For Each u As DataRow In get_rows("Select [Unit], [Version], [Cost] from [Student course units] where [Student ID] = ? and [Course ID] = ?", lrec, r(0)).Rows
                 If Val("" & u(2)) > 0 Then l.Add(New String() {"", sFrom, "Standard : " & u(0) & " Ver " & u(1), "Assessment", Format(Val("" & u(2)), sCash)})
             Next
-            For Each u As DataRow In stu_rows("Select [Certificate], [Cost] from [Student course others] where [Student ID] = ? and [Course ID] = ?", lrec, r(0)).Rows
+            For Each u As DataRow In get_rows("Select [Certificate], [Cost] from [Student course others] where [Student ID] = ? and [Course ID] = ?", lrec, r(0)).Rows
                 If Val("" & u(1)) > 0 Then l.Add(New String() {"", sFrom, "Assessment : " & u(0), "Assessment", Format(Val("" & u(1)), sCash)})
             Next
         Next
@@ -121,7 +134,7 @@ Partial Module GWPrints
     End Sub
 
     Private Sub print_iHeading(ByVal lrec As Long, ByVal cpd As C1.C1PrintDocument.C1PrintDocument, ByVal sTitle As String)
-        Dim dt As DataTable = stu_rows("Select * from [Students] where [ID] = ?", lrec)
+        Dim dt As DataTable = get_rows("Select * from [Students] where [ID] = ?", lrec)
         If dt.Rows.Count > 0 Then
             cpd.RenderBlockText(sTitle & dt.Rows(0).Item(2) & " " & dt.Rows(0).Item(1) & vbCr, lDocstyleA26B)
             cpd.RenderBlockText("Year : " & dt.Rows(0).Item(4) & "     NSID : " & dt.Rows(0).Item(5) & "     TEC Training No : " & dt.Rows(0).Item(35) & "       Programme Number : " & get_default("Programme Number") & vbCr & vbCr, lDocstyleA14R)

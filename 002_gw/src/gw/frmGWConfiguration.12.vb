@@ -6,36 +6,6 @@ Partial Class frmGWConfiguration
     Private lRecID() As Long = {-1, -1, -1}
     Private ReadOnly sLists() As String = {"Categories", "Relationships", "Transport"}
 
-    Private Function get_rows(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
-        Dim i As Integer
-        get_rows = New DataTable
-        With New WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .InitialiseDataAdapter()
-            .FillDataTable(get_rows)
-            .CloseConnection()
-            .Dispose()
-        End With
-    End Function
-
-    Private Sub run_sql(ByVal sSQL As String, ByVal ParamArray oVals() As Object)
-        Dim i As Integer
-        With New WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .Command.ExecuteNonQuery()
-            .CloseConnection()
-            .Dispose()
-        End With
-    End Sub
-
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click
         MsgBox("Export the students' details and results from " & If(sender Is Button1, "Kamar", "The Edge") & " as the file selbetor.csv" & vbCr & "and place it in the program's folder : " & sApppath)
     End Sub

@@ -89,7 +89,7 @@ Partial Public Class frmGWPrints
     ''' </summary>
     Private Sub add_picks(ByVal grd As FlexCell.Grid, ByVal sSQL As String, Optional ByVal sTag As String = "")
         Dim n As Integer
-        For Each oRow As DataRow In stu_rows(sSQL).Rows
+        For Each oRow As DataRow In get_rows(sSQL).Rows
             n = oRow.ItemArray.Length
             grd.Rows = grd.Rows + 1
             grd.Cell(grd.Rows - 1, 0).Text = "" & oRow(0)
@@ -174,7 +174,7 @@ Partial Public Class frmGWPrints
     ''' design.
     ''' </summary>
     Private Sub list_udlists()
-        Dim dt As DataTable = stu_rows("Select [ID], [Title], [Details] from [User lists] order by [Title]")
+        Dim dt As DataTable = get_rows("Select [ID], [Title], [Details] from [User lists] order by [Title]")
         Dim i As Integer
         With grdUDLists
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
@@ -254,15 +254,7 @@ Partial Public Class frmGWPrints
         For i = 1 To grdList.Cols - 1
             sDetails = sDetails & grdList.Cell(1, i).Text & "~" & grdList.Cell(2, i).Text & "~" & grdList.Cell(3, i).Text & "~" & grdList.Cell(4, i).Text & "~" & grdList.Column(i).Width & "|"
         Next
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Update [User lists] set [Title] = ?, [Details] = ? where [ID] = " & lUDListrec
-            .InitialiseCommand()
-            .Command.Parameters.AddWithValue("@p0", txtListtitle.Text)
-            .Command.Parameters.AddWithValue("@p1", sDetails)
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
+        run_sql("Update [User lists] set [Title] = ?, [Details] = ? where [ID] = ?", txtListtitle.Text, sDetails, lUDListrec)
         For i = 1 To grdUDLists.Rows - 1
             If Val(grdUDLists.Cell(i, 0).Text) = lUDListrec Then
                 grdUDLists.Cell(i, 1).Text = txtListtitle.Text
@@ -500,7 +492,7 @@ Partial Public Class frmGWPrints
     Private Sub print_udgroup(ByVal sTitle As String, ByVal sWhere As String)
         If bMulti And sSchool <> "All students" Then sWhere = sWhere & " and [School] = '" & twinapostrophes(sSchool) & "'"
         start_udgroup()
-        For Each oRow As DataRow In stu_rows("Select [ID] from [Students] where " & sWhere & " order by [Family name], [First names]").Rows
+        For Each oRow As DataRow In get_rows("Select [ID] from [Students] where " & sWhere & " order by [Family name], [First names]").Rows
             print_kid(oRow(0), optSelcourse.Checked)
         Next
         end_udgroup(sTitle)
@@ -708,7 +700,7 @@ Partial Public Class frmGWPrints
                 new_form(bStarted)
                 cpd2.RenderBlockText("Placements and Courses Summary for " & grdKids0.Cell(iRow, 1).Text & vbCr & vbCr, lDocstyleA26B)
                 render_all_placements(cpd2, lID, If(optTitles0.Checked, 1, 0))
-                dt = stu_rows("Select [ID], [Title] from [Placements] where [Student ID] = ?", lID)
+                dt = get_rows("Select [ID], [Title] from [Placements] where [Student ID] = ?", lID)
                 For Each oRow As DataRow In dt.Rows
                     cpd2.RenderBlockText(vbCr & "Placement : " & oRow(1) & vbCr, lDocstyleA14B)
                     render_goals(cpd2, lID, 2, oRow(0))
@@ -718,12 +710,12 @@ Partial Public Class frmGWPrints
             If chkIndividuals1.Checked Then
                 new_form(bStarted)
                 cpd2.RenderBlockText("Costs Summary for " & grdKids0.Cell(iRow, 1).Text & vbCr & vbCr, lDocstyleA26B)
-                dt = stu_rows("Select [ID], [Title] from [Placements] where [Student ID] = ?", lID)
+                dt = get_rows("Select [ID], [Title] from [Placements] where [Student ID] = ?", lID)
                 For Each oRow As DataRow In dt.Rows
                     cpd2.RenderBlockText(vbCr & "Placement : " & oRow(1) & vbCr, lDocstyleA14B)
                     render_costs(cpd2, lID, oRow(0))
                 Next
-                dt = stu_rows("Select [Courses].[ID], [Course] from [Student courses] inner join [Courses] on [Student courses].[Course ID] = [Courses].[ID] where [Student ID] = ?", lID)
+                dt = get_rows("Select [Courses].[ID], [Course] from [Student courses] inner join [Courses] on [Student courses].[Course ID] = [Courses].[ID] where [Student ID] = ?", lID)
                 For Each oRow As DataRow In dt.Rows
                     cpd2.RenderBlockText(vbCr & "Course : " & oRow(1) & vbCr, lDocstyleA14B)
                     render_course_costs(cpd2, lID, oRow(0))
@@ -756,7 +748,7 @@ Partial Public Class frmGWPrints
     ''' The old TEC return: a form for each placement not yet sent to TEC (no [TEC date]).
     ''' </summary>
     Private Sub cmdTECGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTECGenerate.Click
-        Dim dt As DataTable = stu_rows("Select [Students].*, [Placements].[ID], [Placements].[Title], [Placements].[Start date], [Placements].[End date], [Placements].[Employer ID] from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] where [Placements].[TEC date] is null or [Placements].[TEC date] = '' order by [Family name], [First names]")
+        Dim dt As DataTable = get_rows("Select [Students].*, [Placements].[ID], [Placements].[Title], [Placements].[Start date], [Placements].[End date], [Placements].[Employer ID] from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] where [Placements].[TEC date] is null or [Placements].[TEC date] = '' order by [Family name], [First names]")
         Dim sFmt As String = "<1.3|<2.4|"
         Dim sEmp As String
         Dim iP As Integer
@@ -783,7 +775,7 @@ Partial Public Class frmGWPrints
             print_nsid_array(oRow(0), cpd2, tec_gap(40))
             print_Placement_Heading(cpd2, tec_gap(50) - 30)
             sEmp = ""
-            For Each r As DataRow In stu_rows("Select [Employer], [Contact], [Phone] from [Employers] where [ID] = ?", Val("" & oRow(iP + 4))).Rows
+            For Each r As DataRow In get_rows("Select [Employer], [Contact], [Phone] from [Employers] where [ID] = ?", Val("" & oRow(iP + 4))).Rows
                 sEmp = r(0) & vbCr & "Contact : " & r(1) & "   Phone : " & r(2)
             Next
             rendertable(cpd2, "<1.3|<5.2|", "Placement|" & oRow(iP + 1) & "|", 9, False, Color.White, 0)
@@ -1047,12 +1039,12 @@ Partial Public Class frmGWPrints
             .Cols = 10
             .Rows = 1
         End With
-        For Each oRow As DataRow In stu_rows("Select [Costs], [Title], [Family name], [First names], '' from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID]").Rows
+        For Each oRow As DataRow In get_rows("Select [Costs], [Title], [Family name], [First names], '' from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID]").Rows
             For Each sOne As String In Split("" & oRow(0), "~")
                 If sOne <> "" Then add_cost(oRow, Split(sOne & "||||||", "|"))
             Next
         Next
-        For Each oRow As DataRow In stu_rows("Select [Costs], [Course], [Family name], [First names], [Course cost] from ([Student courses] inner join [Students] on [Student courses].[Student ID] = [Students].[ID]) inner join [Courses] on [Student courses].[Course ID] = [Courses].[ID]").Rows
+        For Each oRow As DataRow In get_rows("Select [Costs], [Course], [Family name], [First names], [Course cost] from ([Student courses] inner join [Students] on [Student courses].[Student ID] = [Students].[ID]) inner join [Courses] on [Student courses].[Course ID] = [Courses].[ID]").Rows
             If Val("" & oRow(4)) <> 0 Then add_cost(oRow, New String() {"", "Course cost", "" & oRow(4), "Course", "", "", ""})
             For Each sOne As String In Split("" & oRow(0), "~")
                 If sOne <> "" Then add_cost(oRow, Split(sOne & "||||||", "|"))
@@ -1143,7 +1135,7 @@ Partial Public Class frmGWPrints
             For i As Integer = 1 To 6
                 .Cell(0, i).Text = Choose(i, "Student", "Placement", "End date", "Outcome - employment", "Outcome - education", "Printed")
             Next
-            For Each oRow As DataRow In stu_rows("Select [Placements].[ID], [Family name], [First names], [Title], [End date], [Outcome-Employment], [Outcome-Education], [Print 13] from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] order by [Family name], [First names]").Rows
+            For Each oRow As DataRow In get_rows("Select [Placements].[ID], [Family name], [First names], [Title], [End date], [Outcome-Employment], [Outcome-Education], [Print 13] from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] order by [Family name], [First names]").Rows
                 If Date.TryParseExact("" & oRow(4), "d/M/yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dDate) AndAlso dDate <= Today.AddMonths(-3) Then
                     .Rows = .Rows + 1
                     .Cell(.Rows - 1, 0).Text = "" & oRow(0)
@@ -1161,14 +1153,7 @@ Partial Public Class frmGWPrints
 
     Private Sub grdOutcomes_CellChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.CellChangeEventArgs) Handles grdOutcomes.CellChange
         If bSetting Or e.Row < 1 Or (e.Col <> 4 And e.Col <> 5) Then Exit Sub
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Update [Placements] set [" & If(e.Col = 4, "Outcome-Employment", "Outcome-Education") & "] = ? where [ID] = " & Val(grdOutcomes.Cell(e.Row, 0).Text)
-            .InitialiseCommand()
-            .Command.Parameters.AddWithValue("@p0", grdOutcomes.Cell(e.Row, e.Col).Text)
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
+        run_sql("Update [Placements] set [" & If(e.Col = 4, "Outcome-Employment", "Outcome-Education") & "] = ? where [ID] = ?", grdOutcomes.Cell(e.Row, e.Col).Text, Val(grdOutcomes.Cell(e.Row, 0).Text))
     End Sub
 
     ' Moving onto a student's name chooses the row for printing, or unchooses it.
@@ -1198,7 +1183,7 @@ Partial Public Class frmGWPrints
         cpd2.StartDoc()
         For Each iRow As Integer In lRows
             If iRow <> lRows(0) Then cpd2.NewPage()
-            dt = stu_rows("Select [Students].*, [Employers].[Employer], [Placements].[Start date], [Placements].[Outcome details] from ([Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID]) left join [Employers] on [Placements].[Employer ID] = [Employers].[ID] where [Placements].[ID] = ?", Val(grdOutcomes.Cell(iRow, 0).Text))
+            dt = get_rows("Select [Students].*, [Employers].[Employer], [Placements].[Start date], [Placements].[Outcome details] from ([Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID]) left join [Employers] on [Placements].[Employer ID] = [Employers].[ID] where [Placements].[ID] = ?", Val(grdOutcomes.Cell(iRow, 0).Text))
             If dt.Rows.Count > 0 Then
                 cpd2.RenderBlockText("Three-month Student Outcome" & vbCr & vbCr, lDocstyleA26B)
                 rendertable(cpd2, sFmt, "School|" & sSitename & "|", 10, False, Color.White, 0)
@@ -1250,7 +1235,7 @@ Partial Public Class frmGWPrints
             Exit Sub
         End If
         For Each iRow As Integer In lKids
-            dt = stu_rows("Select [ID], [Family name], [First names], [NSN] from [Students] where [ID] = ?", Val(grdKids1.Cell(iRow, 0).Text))
+            dt = get_rows("Select [ID], [Family name], [First names], [NSN] from [Students] where [ID] = ?", Val(grdKids1.Cell(iRow, 0).Text))
             lblPrinting.Text = "Preparing " & grdKids1.Cell(iRow, 1).Text
             lblPrinting.Refresh()
             display_pathways(grdSDS, "" & dt.Rows(0)(1), "" & dt.Rows(0)(2), "" & dt.Rows(0)(3), dt.Rows(0)(0), -1)

@@ -126,8 +126,8 @@ Partial Class frmGWStudents
         Dim s() As String
         setup_grdPlacements()
         cmbAttachment.Items.Clear()
-        For Each r As DataRow In stu_rows("Select * from [Placements] where [Student ID] = ? order by [ID]", lCurrid).Rows
-            dt = stu_rows("Select [Employer] from [Employers] where [ID] = ?", Val("" & r(2)))
+        For Each r As DataRow In get_rows("Select * from [Placements] where [Student ID] = ? order by [ID]", lCurrid).Rows
+            dt = get_rows("Select [Employer] from [Employers] where [ID] = ?", Val("" & r(2)))
             s = New String() {"" & r(0), "" & r(3), "", "" & r(4), "" & r(5), "" & r(6), "" & r(2)}
             If dt.Rows.Count > 0 Then s(2) = "" & dt.Rows(0)(0)
             add_row(grdPlacements, s)
@@ -163,8 +163,8 @@ Partial Class frmGWStudents
         Dim dt As DataTable
         Dim s() As String
         setup_grdCourses()
-        For Each r As DataRow In stu_rows("Select * from [Student courses] where [Student ID] = ? order by [ID]", lCurrid).Rows
-            dt = stu_rows("Select * from [Courses] where [ID] = ?", Val("" & r(2)))
+        For Each r As DataRow In get_rows("Select * from [Student courses] where [Student ID] = ? order by [ID]", lCurrid).Rows
+            dt = get_rows("Select * from [Courses] where [ID] = ?", Val("" & r(2)))
             s = New String() {"" & r(0), "", "" & r(4), "" & r(5), "", "" & r(2)}
             If dt.Rows.Count > 0 Then
                 s(1) = "" & dt.Rows(0)(1)
@@ -188,7 +188,7 @@ Partial Class frmGWStudents
         Dim b As Boolean = bCSetting
         bCSetting = True
         grdStudentCourseUnits.Rows = 1
-        For Each r As DataRow In stu_rows("Select * from [Student course units] where [Student ID] = ? and [Course ID] = ? order by [Unit]", lCurrid, lCourseID).Rows
+        For Each r As DataRow In get_rows("Select * from [Student course units] where [Student ID] = ? and [Course ID] = ? order by [Unit]", lCurrid, lCourseID).Rows
             add_row(grdStudentCourseUnits, New String() {"" & r(3), "" & r(4), "" & r(5), "" & r(6), "" & r(7), "" & r(8), _
                     "" & r("Assessor"), "" & r(9), "" & r(10), "" & r(11), "" & r(12), "" & r(13), "" & r(14), "" & r(15), "" & r(0)})
         Next
@@ -206,15 +206,7 @@ Partial Class frmGWStudents
                 End If
             Next
         End With
-        With New WDABase
-            .SQL = "Update [Student courses] set [Costs] = ? where [Student ID] = ? and [Course ID] = ?"
-            .InitialiseCommand()
-            .Command.Parameters.AddWithValue("@p0", s)
-            .Command.Parameters.AddWithValue("@p1", lCurrid)
-            .Command.Parameters.AddWithValue("@p2", lCourseID)
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
+        run_sql("Update [Student courses] set [Costs] = ? where [Student ID] = ? and [Course ID] = ?", s, lCurrid, lCourseID)
     End Sub
 
     ' Achievements tab: grdSummary columns 0-7 as printed by Button11, 8 the hidden unit key;
@@ -285,7 +277,7 @@ Partial Class frmGWStudents
     Private Sub display_missing()
         set_grid(grdMissing, "||Standard|Ver|Level|Credits|Result", "0|0|60|35|40|50|50")
         lstRetrieved.Items.Clear()
-        For Each r As DataRow In stu_rows("Select * from [Missing_Standards] where [StudentNSN] = ? order by [Standard]", "" & Val(txtNSID.Text)).Rows
+        For Each r As DataRow In get_rows("Select * from [Missing_Standards] where [StudentNSN] = ? order by [Standard]", "" & Val(txtNSID.Text)).Rows
             add_row(grdMissing, Array.ConvertAll(r.ItemArray, Function(o) "" & o.ToString))
         Next
         grdMissing.Rows = grdMissing.Rows + 5
@@ -299,9 +291,9 @@ Partial Class frmGWStudents
 
     Private Sub load_employers(ByVal sCategory As String)
         If sCategory = "" Then
-            fill_combo(cmbEmployers, stu_rows("Select [Employer] from [Employers] order by [Employer]").Rows)
+            fill_combo(cmbEmployers, get_rows("Select [Employer] from [Employers] order by [Employer]").Rows)
         Else
-            fill_combo(cmbEmployers, stu_rows("Select [Employer] from [Employers] where [Category] = ? order by [Employer]", sCategory).Rows)
+            fill_combo(cmbEmployers, get_rows("Select [Employer] from [Employers] where [Category] = ? order by [Employer]", sCategory).Rows)
         End If
     End Sub
 
@@ -333,11 +325,11 @@ Partial Class frmGWStudents
     End Sub
 
     Private Sub load_current_courses()
-        fill_combo(cmbCourses, stu_rows("Select [Course] from [Courses] order by [Course]").Rows)
+        fill_combo(cmbCourses, get_rows("Select [Course] from [Courses] order by [Course]").Rows)
     End Sub
 
     Private Sub load_Doctors()
-        fill_combo(cmbDoctors, stu_rows("Select * from [Doctors] order by [ID]").Rows, 1)
+        fill_combo(cmbDoctors, get_rows("Select * from [Doctors] order by [ID]").Rows, 1)
     End Sub
 
     ''' <summary>
@@ -404,7 +396,7 @@ Partial Class frmGWStudents
         load_possible_kids()
         For i = 1 To grdPickkids.Rows - 1
             If InStr(sIDs, "|" & grdPickkids.Cell(i, 0).Text & "|") > 0 AndAlso _
-               stu_rows("Select [ID] from [Students] where [Family name] = ? and [First names] = ?", grdPickkids.Cell(i, 1).Text, grdPickkids.Cell(i, 2).Text).Rows.Count = 0 Then
+               get_rows("Select [ID] from [Students] where [Family name] = ? and [First names] = ?", grdPickkids.Cell(i, 1).Text, grdPickkids.Cell(i, 2).Text).Rows.Count = 0 Then
                 load_external_student(i)
             End If
         Next
@@ -417,7 +409,7 @@ Partial Class frmGWStudents
     ''' employer, into cpd1.
     ''' </summary>
     Private Sub print_form(ByVal sTitle As String)
-        Dim dt As DataTable = stu_rows("Select * from [Documents] where [Title] = ?", sTitle)
+        Dim dt As DataTable = get_rows("Select * from [Documents] where [Title] = ?", sTitle)
         If dt.Rows.Count = 0 Then Exit Sub
         If sLeft("" & dt.Rows(0)(2) & "     ", 5) = "{\rtf" Then
             frmGWMain.rtb2.Rtf = "" & dt.Rows(0)(2)
@@ -452,8 +444,8 @@ Partial Class frmGWStudents
             Case "Gateway Unit Results"
                 print_Unit_Results(lCurrid, cpd1, lPlacementID, txtPlacement.Text, iResults <> 0)
             Case "Gateway Withdrawal"
-                dS = stu_rows("Select * from [Students] where [ID] = ?", lCurrid)
-                dP = stu_rows("Select * from [Placements] where [ID] = ?", lPlacementID)
+                dS = get_rows("Select * from [Students] where [ID] = ?", lCurrid)
+                dP = get_rows("Select * from [Placements] where [ID] = ?", lPlacementID)
                 cpd1.RenderBlockText("Gateway Student Withdrawal" & vbCr & vbCr, lDocstyleA26B)
                 rendertable(cpd1, sFmt, "School|" & sSitename & "|Programme Number|" & get_default("Programme Number") & "|", 10, False, Color.White, 0)
                 If dS.Rows.Count > 0 Then
@@ -464,7 +456,7 @@ Partial Class frmGWStudents
                 End If
                 If dP.Rows.Count > 0 Then
                     With dP.Rows(0)
-                        For Each r As DataRow In stu_rows("Select [Employer] from [Employers] where [ID] = ?", Val("" & .Item(2))).Rows
+                        For Each r As DataRow In get_rows("Select [Employer] from [Employers] where [ID] = ?", Val("" & .Item(2))).Rows
                             s = "" & r(0)
                         Next
                         rendertable(cpd1, sFmt, "Placement|" & .Item(3) & "|Employer|" & s & "|", 10, False, Color.White, 0)

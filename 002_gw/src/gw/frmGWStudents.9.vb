@@ -45,21 +45,8 @@ Partial Class frmGWStudents
         Return New Control() {txtCStartdate, txtCEnddate, txtCDuration, txtCTimesnote, txtCCoursecost}
     End Function
 
-    ' Runs a statement on the year database with its values bound to the ? marks in order.
-    Private Sub stu_sql(ByVal sSQL As String, ByVal ParamArray oVals() As Object)
-        With New WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i As Integer = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .Command.ExecuteNonQuery()
-            .Dispose()
-        End With
-    End Sub
-
     Private Function last_id(ByVal sTable As String) As Long
-        Return Val("" & stu_rows("Select Max([ID]) from [" & sTable & "]").Rows(0)(0))
+        Return Val("" & get_rows("Select Max([ID]) from [" & sTable & "]").Rows(0)(0))
     End Function
 
     ' Yes/no columns hold -1/0 (True/False) or Y/N.
@@ -174,9 +161,9 @@ Partial Class frmGWStudents
         If lCurrid <= 0 Then Exit Sub
         If MsgBox("Are you SURE that you wish to delete " & txtFirstnames.Text & " " & txtFamilyname.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         For Each sTable As String In New String() {"Placement units", "Placements", "Student course units", "Student course others", "Student courses"}
-            stu_sql("Delete from [" & sTable & "] where [Student ID] = ?", lCurrid)
+            run_sql("Delete from [" & sTable & "] where [Student ID] = ?", lCurrid)
         Next
-        stu_sql("Delete from [Students] where [ID] = ?", lCurrid)
+        run_sql("Delete from [Students] where [ID] = ?", lCurrid)
         clear_all()
         lCurrid = 0
         iCurrow = 0
@@ -251,7 +238,7 @@ Partial Class frmGWStudents
                 If Trim("" & oValue) <> "" Then MsgBox("Please give the student a family name first!")
                 Return False
             End If
-            stu_sql("Insert into [Students] ([Family name]) values (?)", oValue)
+            run_sql("Insert into [Students] ([Family name]) values (?)", oValue)
             lCurrid = last_id("Students")
             If Not bWhichkids Then
                 load_existing_students()
@@ -259,7 +246,7 @@ Partial Class frmGWStudents
             End If
             Return True
         End If
-        stu_sql("Update [Students] set [" & sCol & "] = ? where [ID] = ?", oValue, lCurrid)
+        run_sql("Update [Students] set [" & sCol & "] = ? where [ID] = ?", oValue, lCurrid)
         iCol = Array.IndexOf(New String() {"", "Family name", "First names", "Year"}, sCol)
         If iCol > 0 And iCurrow > 0 And Not bWhichkids Then grdPickkids.Cell(iCurrow, iCol).Text = "" & oValue
         Return True
@@ -281,7 +268,7 @@ Partial Class frmGWStudents
 
     Private Sub cmbDoctors_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDoctors.SelectedIndexChanged
         If bSetting Or lCurrid <= 0 Then Exit Sub
-        For Each r As DataRow In stu_rows("Select * from [Doctors] where [Doctor] = ?", cmbDoctors.Text).Rows
+        For Each r As DataRow In get_rows("Select * from [Doctors] where [Doctor] = ?", cmbDoctors.Text).Rows
             save_student("Doctor ID", r(0))
             Label106.Text = "Address :          " & r(2)
             Label107.Text = "Phone : " & r(3)
@@ -378,7 +365,7 @@ Partial Class frmGWStudents
         iPlacementrow = iRow
         lPlacementID = Val(grdPlacements.Cell(iRow, 0).Text)
         grdPlacements.Range(iRow, 0, iRow, grdPlacements.Cols - 1).SelectCells()
-        dt = stu_rows("Select * from [Placements] where [ID] = ?", lPlacementID)
+        dt = get_rows("Select * from [Placements] where [ID] = ?", lPlacementID)
         If dt.Rows.Count > 0 Then
             With dt.Rows(0)
                 For i = 0 To a.Length - 1
@@ -424,7 +411,7 @@ Partial Class frmGWStudents
     Private Sub display_placement_units()
         Dim s(15) As String
         setup_grdStudentunits()
-        For Each r As DataRow In stu_rows("Select * from [Placement units] where [Placement ID] = ? order by [Unit]", lPlacementID).Rows
+        For Each r As DataRow In get_rows("Select * from [Placement units] where [Placement ID] = ? order by [Unit]", lPlacementID).Rows
             For i As Integer = 0 To 15
                 s(i) = "" & r(sUnitcols(i))
             Next
@@ -449,7 +436,7 @@ Partial Class frmGWStudents
     End Sub
 
     Private Sub show_employer()
-        Dim dt As DataTable = stu_rows("Select * from [Employers] where [ID] = ?", lEmployerID)
+        Dim dt As DataTable = get_rows("Select * from [Employers] where [ID] = ?", lEmployerID)
         If dt.Rows.Count = 0 Then Exit Sub
         With dt.Rows(0)
             cmbEmployers.Text = "" & .Item(1)
@@ -475,7 +462,7 @@ Partial Class frmGWStudents
         If bSetting Or bPsetting Or TypeOf sender Is TextBox AndAlso sender.Text = sDatain Then Exit Sub
         If lPlacementID < 0 Then
             If sender Is txtPlacement And Trim(sender.Text) <> "" And lCurrid > 0 Then
-                stu_sql("Insert into [Placements] ([Student ID], [Title]) values (?, ?)", lCurrid, txtPlacement.Text)
+                run_sql("Insert into [Placements] ([Student ID], [Title]) values (?, ?)", lCurrid, txtPlacement.Text)
                 display_placements()
                 display_placement(grdPlacements.Rows - 1)
             ElseIf TypeOf sender Is TextBox And sender.Text <> "" Then
@@ -491,7 +478,7 @@ Partial Class frmGWStudents
             sender.Text = sDatain
             Exit Sub
         End If
-        stu_sql("Update [Placements] set [" & sCol & "] = ? where [ID] = ?", sender.Text, lPlacementID)
+        run_sql("Update [Placements] set [" & sCol & "] = ? where [ID] = ?", sender.Text, lPlacementID)
         sDatain = sender.Text
         iCol = Array.IndexOf(New String() {"", "Title", "", "Area of Study", "Start date", "End date"}, sCol)
         If iCol > 0 Then
@@ -506,17 +493,17 @@ Partial Class frmGWStudents
             chkForms10.CheckedChanged, chkForms11.CheckedChanged, chkForms12.CheckedChanged
         If bSetting Or bPsetting Or lPlacementID < 0 Then Exit Sub
         If sender Is chkTPF Then
-            stu_sql("Update [Placements] set [TPF] = ? where [ID] = ?", If(chkTPF.Checked, "Y", "N"), lPlacementID)
+            run_sql("Update [Placements] set [TPF] = ? where [ID] = ?", If(chkTPF.Checked, "Y", "N"), lPlacementID)
         Else
-            stu_sql("Update [Placements] set [" & sFormcols(Val(Mid(sender.Name, 9))) & "] = ? where [ID] = ?", If(sender.Checked, -1, 0), lPlacementID)
+            run_sql("Update [Placements] set [" & sFormcols(Val(Mid(sender.Name, 9))) & "] = ? where [ID] = ?", If(sender.Checked, -1, 0), lPlacementID)
         End If
     End Sub
 
     Private Sub cmbEmployers_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEmployers.SelectedIndexChanged
         If bSetting Or bPsetting Or lPlacementID < 0 Then Exit Sub
-        For Each r As DataRow In stu_rows("Select [ID] from [Employers] where [Employer] = ?", cmbEmployers.Text).Rows
+        For Each r As DataRow In get_rows("Select [ID] from [Employers] where [Employer] = ?", cmbEmployers.Text).Rows
             lEmployerID = r(0)
-            stu_sql("Update [Placements] set [Employer ID] = ? where [ID] = ?", lEmployerID, lPlacementID)
+            run_sql("Update [Placements] set [Employer ID] = ? where [ID] = ?", lEmployerID, lPlacementID)
             grdPlacements.Cell(iPlacementrow, 2).Text = cmbEmployers.Text
             grdPlacements1.Cell(iPlacementrow, 2).Text = cmbEmployers.Text
             bPsetting = True
@@ -551,17 +538,17 @@ Partial Class frmGWStudents
             MsgBox("Please select a placement first")
             Exit Sub
         End If
-        For Each c As DataColumn In stu_rows("Select * from [Placements] where [ID] = -1").Columns
+        For Each c As DataColumn In get_rows("Select * from [Placements] where [ID] = -1").Columns
             If c.Ordinal > 0 Then sCols = sCols & ", [" & c.ColumnName & "]"
         Next
         sCols = Mid(sCols, 3)
-        stu_sql("Insert into [Placements] (" & sCols & ") Select " & sCols & " from [Placements] where [ID] = ?", lPlacementID)
+        run_sql("Insert into [Placements] (" & sCols & ") Select " & sCols & " from [Placements] where [ID] = ?", lPlacementID)
         lNew = last_id("Placements")
         sCols = ""
-        For Each c As DataColumn In stu_rows("Select * from [Placement units] where [ID] = -1").Columns
+        For Each c As DataColumn In get_rows("Select * from [Placement units] where [ID] = -1").Columns
             If c.Ordinal > 2 Then sCols = sCols & ", [" & c.ColumnName & "]"
         Next
-        stu_sql("Insert into [Placement units] ([Student ID], [Placement ID]" & sCols & ") Select [Student ID], ?" & sCols & _
+        run_sql("Insert into [Placement units] ([Student ID], [Placement ID]" & sCols & ") Select [Student ID], ?" & sCols & _
                 " from [Placement units] where [Placement ID] = ?", lNew, lPlacementID)
         display_placements()
         display_placement(grdPlacements.Rows - 1)
@@ -570,8 +557,8 @@ Partial Class frmGWStudents
     Private Sub cmdDeleteplacement_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDeleteplacement.Click
         If lPlacementID < 0 Then Exit Sub
         If MsgBox("Are you SURE that you wish to delete the placement " & txtPlacement.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        stu_sql("Delete from [Placement units] where [Placement ID] = ?", lPlacementID)
-        stu_sql("Delete from [Placements] where [ID] = ?", lPlacementID)
+        run_sql("Delete from [Placement units] where [Placement ID] = ?", lPlacementID)
+        run_sql("Delete from [Placements] where [ID] = ?", lPlacementID)
         bPsetting = True
         clear_placement()
         display_placements()
@@ -589,7 +576,7 @@ Partial Class frmGWStudents
             MsgBox("Please select a placement first")
             Exit Sub
         End If
-        For Each r As DataRow In stu_rows("Select [Unit], [Version] from [Placement units] where [Placement ID] = ?", lPlacementID).Rows
+        For Each r As DataRow In get_rows("Select [Unit], [Version] from [Placement units] where [Placement ID] = ?", lPlacementID).Rows
             sHave = sHave & r(0) & "~" & r(1) & "|"
         Next
         bPsetting = True
@@ -597,7 +584,7 @@ Partial Class frmGWStudents
             bSelstandardsloaded = True
             cmdSelplacementunits.Text = "Keep these Standards"
             set_grid(grdStudentUnits, "Pick|Standard|Ver|Title|Level|Credits|Domain", "35|55|30|300|40|45|150")
-            For Each r As DataRow In stu_rows("Select [Code], [Version], [Title], [Level], [Credits], [Domain] from [Units] order by [Code], [Version]").Rows
+            For Each r As DataRow In get_rows("Select [Code], [Version], [Title], [Level], [Credits], [Domain] from [Units] order by [Code], [Version]").Rows
                 add_row(grdStudentUnits, New String() {If(InStr(sHave, "|" & r(0) & "~" & r(1) & "|") > 0, "Y", ""), "" & r(0), "" & r(1), _
                         "" & r(2), "" & r(3), "" & r(4), "" & r(5)})
             Next
@@ -605,11 +592,11 @@ Partial Class frmGWStudents
             With grdStudentUnits
                 For i = 1 To .Rows - 1
                     If .Cell(i, 0).Text = "Y" And InStr(sHave, "|" & .Cell(i, 1).Text & "~" & .Cell(i, 2).Text & "|") = 0 Then
-                        stu_sql("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Title], [Level], [Credits], [Result], [Cost]) " & _
+                        run_sql("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Title], [Level], [Credits], [Result], [Cost]) " & _
                                 "values (?, ?, ?, ?, ?, ?, ?, '', '')", lCurrid, lPlacementID, .Cell(i, 1).Text, Val(.Cell(i, 2).Text), _
                                 .Cell(i, 3).Text, .Cell(i, 4).Text, .Cell(i, 5).Text)
                     ElseIf .Cell(i, 0).Text = "" And InStr(sHave, "|" & .Cell(i, 1).Text & "~" & .Cell(i, 2).Text & "|") > 0 Then
-                        stu_sql("Delete from [Placement units] where [Placement ID] = ? and [Unit] = ? and [Version] = ?", lPlacementID, _
+                        run_sql("Delete from [Placement units] where [Placement ID] = ? and [Unit] = ? and [Version] = ?", lPlacementID, _
                                 .Cell(i, 1).Text, Val(.Cell(i, 2).Text))
                     End If
                 Next
@@ -655,14 +642,14 @@ Partial Class frmGWStudents
         If bSetting Or bPsetting Or bSelstandardsloaded Or e.Row < 1 Or e.Col < 1 Then Exit Sub
         If grdStudentUnits.Cell(e.Row, 0).Text = "" Then Exit Sub
         s = grdStudentUnits.Cell(e.Row, e.Col).Text
-        stu_sql("Update [Placement units] set [" & sUnitcols(e.Col) & "] = ? where [ID] = ?", If(e.Col = 13, If(s = "Y", -1, 0), s), _
+        run_sql("Update [Placement units] set [" & sUnitcols(e.Col) & "] = ? where [ID] = ?", If(e.Col = 13, If(s = "Y", -1, 0), s), _
                 Val(grdStudentUnits.Cell(e.Row, 0).Text))
         If e.Col = 9 Then show_placement_cost()
     End Sub
 
     Private Sub grdPCosts_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdPCosts.Leave
         If lPlacementID < 0 Then Exit Sub
-        stu_sql("Update [Placements] set [Costs] = ? where [ID] = ?", grid_memo(grdPCosts, 1, 7, "|", "~"), lPlacementID)
+        run_sql("Update [Placements] set [Costs] = ? where [ID] = ?", grid_memo(grdPCosts, 1, 7, "|", "~"), lPlacementID)
         show_placement_cost()
     End Sub
 
@@ -688,7 +675,7 @@ Partial Class frmGWStudents
     ' Goals "goal|date~".
     Private Sub grdPlan_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdPlan.Leave, grdPlan.CellChange
         If bSetting Or bPsetting Or lPlacementID < 0 Then Exit Sub
-        stu_sql("Update [Placements] set [Tasks] = ? where [ID] = ?", grid_memo(grdPlan, 1, 2, "|", "~"), lPlacementID)
+        run_sql("Update [Placements] set [Tasks] = ? where [ID] = ?", grid_memo(grdPlan, 1, 2, "|", "~"), lPlacementID)
     End Sub
 
     ''' <summary>
@@ -777,7 +764,7 @@ Partial Class frmGWStudents
                 cpd1.EndDoc()
             Case Else
                 sTitle = Trim(Replace(Replace(Replace(CType(Panel20.Controls("chkForms" & i), CheckBox).Text, vbCrLf, ""), " signed", ""), "(*TEC)", ""))
-                dt = stu_rows("Select [Title] from [Documents] where lcase([Title]) = ?", LCase(sTitle))
+                dt = get_rows("Select [Title] from [Documents] where lcase([Title]) = ?", LCase(sTitle))
                 If dt.Rows.Count = 0 Then
                     MsgBox("There is no document called '" & sTitle & "'." & vbCr & "Documents are designed via Printing / Documents")
                     Exit Sub
@@ -812,7 +799,7 @@ Partial Class frmGWStudents
         iCourserow = iRow
         lCourseID = Val(grdCourses.Cell(iRow, 5).Text)
         grdCourses.Range(iRow, 0, iRow, grdCourses.Cols - 1).SelectCells()
-        dt = stu_rows("Select * from [Student courses] where [ID] = ?", Val(grdCourses.Cell(iRow, 0).Text))
+        dt = get_rows("Select * from [Student courses] where [ID] = ?", Val(grdCourses.Cell(iRow, 0).Text))
         If dt.Rows.Count > 0 Then
             With dt.Rows(0)
                 For i = 0 To a.Length - 1
@@ -827,13 +814,13 @@ Partial Class frmGWStudents
                 Next
             End With
         End If
-        For Each r As DataRow In stu_rows("Select * from [Courses] where [ID] = ?", lCourseID).Rows
+        For Each r As DataRow In get_rows("Select * from [Courses] where [ID] = ?", lCourseID).Rows
             lblCoursetitle.Text = "" & r(1)
             lblProvider1.Text = "" & r(7)
             lblProvider2.Text = "" & r(8)
         Next
         display_course_units()
-        For Each r As DataRow In stu_rows("Select * from [Student course others] where [Student ID] = ? and [Course ID] = ? order by [ID]", lCurrid, lCourseID).Rows
+        For Each r As DataRow In get_rows("Select * from [Student course others] where [Student ID] = ? and [Course ID] = ? order by [ID]", lCurrid, lCourseID).Rows
             add_row(grdStudentCourseOthers, New String() {"" & r(0), "" & r(3), "" & r(4), "" & r(5), "" & r(6)})
         Next
         show_course_cost()
@@ -867,14 +854,14 @@ Partial Class frmGWStudents
             MsgBox("Please select a student first")
             Exit Sub
         End If
-        dt = stu_rows("Select * from [Courses] where [Course] = ?", cmbCourses.Text)
+        dt = get_rows("Select * from [Courses] where [Course] = ?", cmbCourses.Text)
         If dt.Rows.Count = 0 Then Exit Sub
         With dt.Rows(0)
-            If stu_rows("Select [ID] from [Student courses] where [Student ID] = ? and [Course ID] = ?", lCurrid, .Item(0)).Rows.Count > 0 Then
+            If get_rows("Select [ID] from [Student courses] where [Student ID] = ? and [Course ID] = ?", lCurrid, .Item(0)).Rows.Count > 0 Then
                 MsgBox("The student already has this course")
                 Exit Sub
             End If
-            stu_sql("Insert into [Student courses] ([Student ID], [Course ID], [Costs], [Start date], [End date], [Duration], [Times], [Course cost], [Placement ID]) " & _
+            run_sql("Insert into [Student courses] ([Student ID], [Course ID], [Costs], [Start date], [End date], [Duration], [Times], [Course cost], [Placement ID]) " & _
                     "values (?, ?, '', ?, ?, ?, ?, ?, '')", lCurrid, .Item(0), "" & .Item(2), "" & .Item(3), "" & .Item(4), "" & .Item(5), "" & .Item(6))
             attach_course_standards(.Item(0))
         End With
@@ -885,19 +872,19 @@ Partial Class frmGWStudents
     ' Adds the standards and other assessments of the course that the student does not have yet.
     Private Sub attach_course_standards(ByVal lCourse As Long)
         Dim dt As DataTable
-        For Each r As DataRow In stu_rows("Select [Unit], [Version], [Credits] from [Course units] where [Course ID] = ?", lCourse).Rows
-            If stu_rows("Select [ID] from [Student course units] where [Student ID] = ? and [Course ID] = ? and [Unit] = ? and [Version] = ?", _
+        For Each r As DataRow In get_rows("Select [Unit], [Version], [Credits] from [Course units] where [Course ID] = ?", lCourse).Rows
+            If get_rows("Select [ID] from [Student course units] where [Student ID] = ? and [Course ID] = ? and [Unit] = ? and [Version] = ?", _
                         lCurrid, lCourse, r(0), r(1)).Rows.Count = 0 Then
-                dt = stu_rows("Select [Title], [Level], [Credits] from [Units] where [Code] = ? and [Version] = ?", "" & r(0), Val("" & r(1)))
-                stu_sql("Insert into [Student course units] ([Student ID], [Course ID], [Unit], [Version], [Title], [Level], [Credits], [Result], [Cost], [Assessor]) " & _
+                dt = get_rows("Select [Title], [Level], [Credits] from [Units] where [Code] = ? and [Version] = ?", "" & r(0), Val("" & r(1)))
+                run_sql("Insert into [Student course units] ([Student ID], [Course ID], [Unit], [Version], [Title], [Level], [Credits], [Result], [Cost], [Assessor]) " & _
                         "values (?, ?, ?, ?, ?, ?, ?, '', '', '')", lCurrid, lCourse, "" & r(0), r(1), If(dt.Rows.Count > 0, "" & dt.Rows(0)(0), ""), _
                         If(dt.Rows.Count > 0, "" & dt.Rows(0)(1), ""), If("" & r(2) <> "", "" & r(2), If(dt.Rows.Count > 0, "" & dt.Rows(0)(2), "")))
             End If
         Next
-        For Each r As DataRow In stu_rows("Select [Certificate], [Abbreviation] from [Course others] where [Course ID] = ?", lCourse).Rows
-            If stu_rows("Select [ID] from [Student course others] where [Student ID] = ? and [Course ID] = ? and [Certificate] = ?", _
+        For Each r As DataRow In get_rows("Select [Certificate], [Abbreviation] from [Course others] where [Course ID] = ?", lCourse).Rows
+            If get_rows("Select [ID] from [Student course others] where [Student ID] = ? and [Course ID] = ? and [Certificate] = ?", _
                         lCurrid, lCourse, r(0)).Rows.Count = 0 Then
-                stu_sql("Insert into [Student course others] ([Student ID], [Course ID], [Certificate], [Abbreviation], [Result], [Cost]) values (?, ?, ?, ?, '', '')", _
+                run_sql("Insert into [Student course others] ([Student ID], [Course ID], [Certificate], [Abbreviation], [Result], [Cost]) values (?, ?, ?, ?, '', '')", _
                         lCurrid, lCourse, r(0), r(1))
             End If
         Next
@@ -914,9 +901,9 @@ Partial Class frmGWStudents
             Exit Sub
         End If
         If sender Is chkPaid Then
-            stu_sql("Update [Student courses] set [Paid] = ? where [ID] = ?", If(chkPaid.Checked, -1, 0), Val(grdCourses.Cell(iCourserow, 0).Text))
+            run_sql("Update [Student courses] set [Paid] = ? where [ID] = ?", If(chkPaid.Checked, -1, 0), Val(grdCourses.Cell(iCourserow, 0).Text))
         Else
-            stu_sql("Update [Student courses] set [" & sCoursecols(Array.IndexOf(course_fields(), sender)) & "] = ? where [ID] = ?", sender.Text, _
+            run_sql("Update [Student courses] set [" & sCoursecols(Array.IndexOf(course_fields(), sender)) & "] = ? where [ID] = ?", sender.Text, _
                     Val(grdCourses.Cell(iCourserow, 0).Text))
             sDatain = sender.Text
             show_course_cost()
@@ -927,9 +914,9 @@ Partial Class frmGWStudents
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
         If iCourserow < 1 Or lCourseID <= 0 Then Exit Sub
         If MsgBox("Are you SURE that you wish to remove " & lblCoursetitle.Text & " from this student?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        stu_sql("Delete from [Student course units] where [Student ID] = ? and [Course ID] = ?", lCurrid, lCourseID)
-        stu_sql("Delete from [Student course others] where [Student ID] = ? and [Course ID] = ?", lCurrid, lCourseID)
-        stu_sql("Delete from [Student courses] where [ID] = ?", Val(grdCourses.Cell(iCourserow, 0).Text))
+        run_sql("Delete from [Student course units] where [Student ID] = ? and [Course ID] = ?", lCurrid, lCourseID)
+        run_sql("Delete from [Student course others] where [Student ID] = ? and [Course ID] = ?", lCurrid, lCourseID)
+        run_sql("Delete from [Student courses] where [ID] = ?", Val(grdCourses.Cell(iCourserow, 0).Text))
         bCSetting = True
         clear_course()
         display_courses()
@@ -947,9 +934,9 @@ Partial Class frmGWStudents
     Private Sub Button7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim s As String = ""
         If lCourseID <= 0 Then Exit Sub
-        For Each r As DataRow In stu_rows("Select * from [Courses] where [ID] = ?", lCourseID).Rows
+        For Each r As DataRow In get_rows("Select * from [Courses] where [ID] = ?", lCourseID).Rows
             s = r(7) & "  (" & r(8) & ")" & vbCr & r(9) & vbCr & "Contact : " & r(10) & vbCr & "Phone : " & r(11) & vbCr & "Cell : " & r(12)
-            For Each p As DataRow In stu_rows("Select * from [Providers] where [Provider code] = ? and [Provider code] <> ''", "" & r(8)).Rows
+            For Each p As DataRow In get_rows("Select * from [Providers] where [Provider code] = ? and [Provider code] <> ''", "" & r(8)).Rows
                 s = s & vbCr & "Email : " & p(7) & vbCr & p(8) & " " & p(9) & " " & p(10) & " " & p(11)
             Next
         Next
@@ -977,7 +964,7 @@ Partial Class frmGWStudents
             grdStudentCourseUnits.Cell(e.Row, 5).Text = UCase(s)
             Exit Sub
         End If
-        stu_sql("Update [Student course units] set [" & sCUnitcols(e.Col) & "] = ? where [ID] = ?", If(e.Col = 11, If(s = "Y", -1, 0), s), _
+        run_sql("Update [Student course units] set [" & sCUnitcols(e.Col) & "] = ? where [ID] = ?", If(e.Col = 11, If(s = "Y", -1, 0), s), _
                 Val(grdStudentCourseUnits.Cell(e.Row, 14).Text))
         If e.Col = 7 Then show_course_cost()
     End Sub
@@ -992,7 +979,7 @@ Partial Class frmGWStudents
     Private Sub grdStudentCourseOthers_CellChange(ByVal Sender As Object, ByVal e As FlexCell.Grid.CellChangeEventArgs) Handles grdStudentCourseOthers.CellChange
         If bSetting Or bCSetting Or e.Row < 1 Or e.Col < 3 Then Exit Sub
         If grdStudentCourseOthers.Cell(e.Row, 0).Text = "" Then Exit Sub
-        stu_sql("Update [Student course others] set [" & If(e.Col = 3, "Result", "Cost") & "] = ? where [ID] = ?", _
+        run_sql("Update [Student course others] set [" & If(e.Col = 3, "Result", "Cost") & "] = ? where [ID] = ?", _
                 grdStudentCourseOthers.Cell(e.Row, e.Col).Text, Val(grdStudentCourseOthers.Cell(e.Row, 0).Text))
         show_course_cost()
     End Sub
@@ -1011,11 +998,11 @@ Partial Class frmGWStudents
         setup_printer(cpd1, 40, "   Date : " & Format(Today, "dd/MM/yyyy"), False, 125, False)
         cpd1.StartDoc()
         cpd1.RenderBlockText(txtPreferred.Text & " " & txtFamilyname.Text & " : Costs" & vbCr, lDocstyleA16B)
-        For Each r As DataRow In stu_rows("Select [ID], [Title] from [Placements] where [Student ID] = ? order by [ID]", lCurrid).Rows
+        For Each r As DataRow In get_rows("Select [ID], [Title] from [Placements] where [Student ID] = ? order by [ID]", lCurrid).Rows
             cpd1.RenderBlockText(vbCr & "Placement : " & r(1) & vbCr, lDocstyleA14B)
             render_costs(cpd1, lCurrid, r(0))
         Next
-        For Each r As DataRow In stu_rows("Select s.[Course ID], c.[Course] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lCurrid).Rows
+        For Each r As DataRow In get_rows("Select s.[Course ID], c.[Course] from [Student courses] s left join [Courses] c on s.[Course ID] = c.[ID] where s.[Student ID] = ? order by s.[ID]", lCurrid).Rows
             cpd1.RenderBlockText(vbCr & "Course : " & r(1) & vbCr, lDocstyleA14B)
             render_course_costs(cpd1, lCurrid, r(0))
         Next
@@ -1130,11 +1117,11 @@ Partial Class frmGWStudents
             MsgBox("The student needs an NSN before standards can be kept")
             Exit Sub
         End If
-        stu_sql("Delete from [Missing_Standards] where [StudentNSN] = ?", sNSN)
+        run_sql("Delete from [Missing_Standards] where [StudentNSN] = ?", sNSN)
         With grdMissing
             For i As Integer = 1 To .Rows - 1
                 If Trim(.Cell(i, 2).Text) <> "" Then
-                    stu_sql("Insert into [Missing_Standards] ([StudentNSN], [Standard], [Version], [Level], [Credits], [Result]) values (?, ?, ?, ?, ?, ?)", _
+                    run_sql("Insert into [Missing_Standards] ([StudentNSN], [Standard], [Version], [Level], [Credits], [Result]) values (?, ?, ?, ?, ?, ?)", _
                             sNSN, Trim(.Cell(i, 2).Text), .Cell(i, 3).Text, .Cell(i, 4).Text, .Cell(i, 5).Text, UCase(.Cell(i, 6).Text))
                 End If
             Next
@@ -1168,7 +1155,7 @@ Partial Class frmGWStudents
                 If a(0) = "S" Then bMine = Val(a(2)) = Val(txtNSID.Text)
                 If a(0) = "R" And bMine And Trim(a(2)) <> "" And InStr(sHave, "|" & Trim(a(2)) & "|") = 0 Then
                     sHave = sHave & Trim(a(2)) & "|"
-                    dt = stu_rows("Select [Level], [Credits] from [Units] where [Code] = ? and [Version] = ?", Trim(a(2)), Val(a(3)))
+                    dt = get_rows("Select [Level], [Credits] from [Units] where [Code] = ? and [Version] = ?", Trim(a(2)), Val(a(3)))
                     add_row(grdMissing, New String() {"", "", Trim(a(2)), "" & Val(a(3)), If(dt.Rows.Count > 0, "" & dt.Rows(0)(0), ""), _
                             If(dt.Rows.Count > 0, "" & dt.Rows(0)(1), ""), a(4)})
                     lstRetrieved.Items.Add(Trim(a(2)) & " v" & Val(a(3)) & "  " & a(4))

@@ -108,7 +108,7 @@ Partial Public Class frmGWUtilities
             sLine = sLine & "," & csv_field(grdFields.Cell(iRow, 2).Text)
         Next
         PrintLine(iFile, Mid(sLine, 2))
-        For Each r As DataRow In get_table(IIf(optStudents.Checked, "Select [ID] from [Students] order by [Family name], [First names]", "Select [ID] from [Employers] order by [Employer]")).Rows
+        For Each r As DataRow In get_rows(IIf(optStudents.Checked, "Select [ID] from [Students] order by [Family name], [First names]", "Select [ID] from [Employers] order by [Employer]")).Rows
             If optStudents.Checked Then gwsp.setID(r(0)) Else gwsp.setEmployerID(r(0))
             sLine = ""
             For iRow = 1 To grdFields.Rows - 1
@@ -144,7 +144,7 @@ Partial Public Class frmGWUtilities
             MsgBox("Unable to find the MUSAC database " & sCMPath & "\cm.mdb")
             Exit Sub
         End If
-        For Each r As DataRow In get_table("Select [ID], [Family name], [First names], [Year], [NSN] from [Students] order by [Family name], [First names]").Rows
+        For Each r As DataRow In get_rows("Select [ID], [Family name], [First names], [Year], [NSN] from [Students] order by [Family name], [First names]").Rows
             lblWho.Text = r(1) & ", " & r(2)
             lblWho.Refresh()
             lRow = 0
@@ -198,7 +198,7 @@ Partial Public Class frmGWUtilities
         For Each sLine As String In IO.File.ReadAllLines(sFile)
             sField = Split(sTidy(sLine) & ",,,,,", ",")
             If sField(0) = "S" Then
-                dt = get_table("Select [ID], [Family name], [First names] from [Students] where [NSN] = ?", sField(2))
+                dt = get_rows("Select [ID], [Family name], [First names] from [Students] where [NSN] = ?", sField(2))
                 lID = 0
                 If dt.Rows.Count > 0 And sField(2) <> "" Then
                     lID = dt.Rows(0)(0)
@@ -210,7 +210,7 @@ Partial Public Class frmGWUtilities
             ElseIf sField(0) = "R" And lID > 0 And sField(4) <> "" Then
                 bFound = False
                 For Each sTable As String In New String() {"Placement units", "Student course units"}
-                    For Each r As DataRow In get_table("Select [ID], [Result] from [" & sTable & "] where [Student ID] = ? and [Unit] = ? and [Version] = ?", lID, sField(2), Val(sField(3))).Rows
+                    For Each r As DataRow In get_rows("Select [ID], [Result] from [" & sTable & "] where [Student ID] = ? and [Unit] = ? and [Version] = ?", lID, sField(2), Val(sField(3))).Rows
                         bFound = True
                         If "" & r(1) <> "X" And ("" & r(1) = "" Or InStr("NAME", sField(4)) > InStr("NAME", "" & r(1))) Then
                             run_sql("Update [" & sTable & "] set [Result] = ? where [ID] = ?", sField(4), r(0))
@@ -220,7 +220,7 @@ Partial Public Class frmGWUtilities
                 Next
                 If Not bFound Then
                     lstKamar.Items.Add("Unmatched : " & sField(2) & " ver " & Val(sField(3)))
-                    dt = get_table("Select [Result] from [Missing_Standards] where [StudentNSN] = ? and [Standard] = ? and [Version] = ?", sNSN, sField(2), "" & Val(sField(3)))
+                    dt = get_rows("Select [Result] from [Missing_Standards] where [StudentNSN] = ? and [Standard] = ? and [Version] = ?", sNSN, sField(2), "" & Val(sField(3)))
                     If dt.Rows.Count = 0 Then
                         run_sql("Insert into [Missing_Standards] ([StudentNSN],[Standard],[Version],[Result]) Values (?,?,?,?)", sNSN, sField(2), "" & Val(sField(3)), sField(4))
                     ElseIf "" & dt.Rows(0)(0) <> "X" Then
@@ -249,7 +249,7 @@ Partial Public Class frmGWUtilities
         For Each sLine As String In IO.File.ReadAllLines(sApppath & "\selbetor.csv")
             s = Split(sTidy(sLine) & Replace(Space(30), " ", ","), ",")
             If s(0) = "S" And s(2) <> "" Then
-                dt = get_table("Select [ID] from [Students] where [NSN] = ?", s(2))
+                dt = get_rows("Select [ID] from [Students] where [NSN] = ?", s(2))
                 If dt.Rows.Count > 0 Then
                     If s(8) = "" Then s(8) = s(7)
                     If s(6) = "" Then s(6) = s(5)
@@ -291,7 +291,7 @@ Partial Public Class frmGWUtilities
     ''' year, placement, area of study, employer, start, end, TLA) copied for pasting into the sheet.
     ''' </summary>
     Private Sub cmdGatherem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGatherem.Click
-        txtSpreadsheet.Text = tec_rows(get_table("Select s.[NSN], s.[Family name], s.[First names], s.[Date of birth], s.[Gender], s.[Ethnicity], s.[Year], p.[Title], p.[Area of Study], m.[Employer], p.[Start date], p.[End date], ? from ([Placements] p inner join [Students] s on p.[Student ID] = s.[ID]) left join [Employers] m on p.[Employer ID] = m.[ID] order by s.[Family name], s.[First names], p.[ID]", cmbTLA.Text), lstTEC1, 7)
+        txtSpreadsheet.Text = tec_rows(get_rows("Select s.[NSN], s.[Family name], s.[First names], s.[Date of birth], s.[Gender], s.[Ethnicity], s.[Year], p.[Title], p.[Area of Study], m.[Employer], p.[Start date], p.[End date], ? from ([Placements] p inner join [Students] s on p.[Student ID] = s.[ID]) left join [Employers] m on p.[Employer ID] = m.[ID] order by s.[Family name], s.[First names], p.[ID]", cmbTLA.Text), lstTEC1, 7)
     End Sub
 
     ''' <summary>
@@ -303,7 +303,7 @@ Partial Public Class frmGWUtilities
         For Each sTable As String In New String() {"Placement units", "Student course units"}
             sSQL = sSQL & " union all Select s.[NSN], s.[Family name], s.[First names], u.[Unit], u.[Version], u.[Credits], u.[Result] from [" & sTable & "] u inner join [Students] s on u.[Student ID] = s.[ID] where ifnull(u.[Result], '') <> 'X' and (? = 0 or Val(u.[Unit]) < 90000)"
         Next
-        tec_rows(get_table(Mid(sSQL, 12) & " order by 2, 3, 4", IIf(chkAchievements.Checked, 1, 0), IIf(chkAchievements.Checked, 1, 0)), lstTEC2, 3)
+        tec_rows(get_rows(Mid(sSQL, 12) & " order by 2, 3, 4", IIf(chkAchievements.Checked, 1, 0), IIf(chkAchievements.Checked, 1, 0)), lstTEC2, 3)
     End Sub
 
     ''' <summary>
@@ -331,7 +331,7 @@ Partial Public Class frmGWUtilities
     ''' Fills grd with the rows of sSQL: column 0 (the ID) hidden, the others headed by sHeads ("|" between).
     ''' </summary>
     Private Sub fill_grid(ByVal grd As FlexCell.Grid, ByVal sSQL As String, ByVal sHeads As String)
-        Dim dt As DataTable = get_table(sSQL)
+        Dim dt As DataTable = get_rows(sSQL)
         Dim iRec, iCol As Integer
         With grd
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
@@ -345,35 +345,6 @@ Partial Public Class frmGWUtilities
                     .Cell(iRec + 1, iCol).Text = "" & dt.Rows(iRec)(iCol)
                 Next
             Next
-        End With
-    End Sub
-
-    ''' <summary>
-    ''' The rows of sSQL on the year database, its ? placeholders taken from oValues in order.
-    ''' </summary>
-    Private Function get_table(ByVal sSQL As String, ByVal ParamArray oValues() As Object) As DataTable
-        get_table = New DataTable
-        With New WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For Each oValue As Object In oValues
-                .Command.Parameters.AddWithValue("@Data", oValue)
-            Next
-            .InitialiseDataAdapter()
-            .FillDataTable(get_table)
-            .Dispose()
-        End With
-    End Function
-
-    Private Sub run_sql(ByVal sSQL As String, ByVal ParamArray oValues() As Object)
-        With New WDABase
-            .SQL = sSQL
-            .InitialiseCommand()
-            For Each oValue As Object In oValues
-                .Command.Parameters.AddWithValue("@Data", oValue)
-            Next
-            .Command.ExecuteNonQuery()
-            .Dispose()
         End With
     End Sub
 

@@ -21,38 +21,6 @@ Public Class ucCourses
     Dim iOtherIDs As New List(Of Integer)
     Dim oProvcodes As New List(Of Object)
 
-    Private Function get_rows(ByVal sSQL As String, ByVal ParamArray oVals() As Object) As DataTable
-        Dim i As Integer
-        get_rows = New DataTable
-        With New WDABase
-            .OpenConnection("")
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .InitialiseDataAdapter()
-            .FillDataTable(get_rows)
-            .CloseConnection()
-            .Dispose()
-        End With
-    End Function
-
-    Private Sub run_sql(ByVal sSQL As String, ByVal ParamArray oVals() As Object)
-        Dim i As Integer
-        With New WDABase
-            .OpenConnection("")
-            .SQL = sSQL
-            .InitialiseCommand()
-            For i = 0 To oVals.Length - 1
-                .Command.Parameters.AddWithValue("@p" & i, oVals(i))
-            Next
-            .Command.ExecuteNonQuery()
-            .CloseConnection()
-            .Dispose()
-        End With
-    End Sub
-
     ''' <summary>
     ''' The text boxes that save one [Courses] column each; the column's position is in the Tag.
     ''' </summary>
