@@ -28,6 +28,19 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub A_new_standards_file_opens_the_utilities_to_import_it()
+        Dim sFile = Path.Combine(AppDir, "standards.txt")
+        File.WriteAllLines(sFile, {"12345|2|3|4|New title|Work"})
+        Try
+            Start()
+            Assert.True(gw.bLoadnewstandards)
+            Assert.Contains("frmGWUtilities", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name))
+        Finally
+            File.Delete(sFile)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Each_area_button_opens_its_form()
         Dim f = Start()
         For Each b In {f.cmdStudents, f.cmdPrints, f.cmdConfiguration, f.cmdUtilities, f.cmdProgress}

@@ -77,6 +77,9 @@ Public Class frmGWMain
         bKamar = (sCMPath = "KAMAR" Or sCMPath = "The Edge")
         If sCMPath = "KAMAR" Or sCMPath = "Neither" Or sCMPath = "Not using MUSAC" Then sCMPath = ""
 
+        ' A standards file newer than the list last imported is brought in by frmGWUtilities as it opens
+        sTemp = sApppath & "\standards.txt"
+        bLoadnewstandards = Dir(sTemp) <> "" AndAlso Format(FileDateTime(sTemp), "yyyyMMdd") > get_default("Units date")
         sTemp = get_default("Backup")
         If Not IsDate(sTemp) OrElse DateDiff(DateInterval.Day, CDate(sTemp), Today) > 6 Then frmBackup.Show()
         If bLoadnewstandards Then frmGWUtilities.Show()
