@@ -13,18 +13,6 @@ Public Class ConfigurationTests
         Return My.MyProject.Forms.frmGWConfiguration
     End Function
 
-    ''' <summary>Raises a control's event through its own On... method, as Windows does.</summary>
-    Private Sub Raise(ByVal c As Control, ByVal sEvent As String, Optional ByVal e As EventArgs = Nothing)
-        c.GetType().GetMethod("On" & sEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
-    End Sub
-
-    ''' <summary>Enters a field, types s and leaves it.</summary>
-    Private Sub Fill(ByVal c As Control, ByVal s As String)
-        Raise(c, "GotFocus")
-        c.Text = s
-        Raise(c, "LostFocus")
-    End Sub
-
     Private Sub Enter_key(ByVal c As Control)
         Raise(c, "KeyDown", New KeyEventArgs(Keys.Enter))
     End Sub

@@ -263,9 +263,7 @@ Public Class PrintsTests
         Application.DoEvents()
         f.cmdNewdoc.PerformClick()
         Dim lDoc = Val(Value("Select [ID] from [Documents] where [Title] = 'New document'"))
-        f.txtTitle.Focus()
-        f.txtTitle.Text = "Welcome"
-        f.rtbDoc.Focus()
+        Fill(f.txtTitle, "Welcome")
         f.rtbDoc.Text = "Dear "
         f.rtbDoc.SelectionStart = 5
         f.cmdSelfield.PerformClick()
@@ -273,8 +271,7 @@ Public Class PrintsTests
         f.rtbDoc.SelectAll()
         f.cmdBold.PerformClick()
         Assert.True(f.rtbDoc.SelectionFont.Bold)
-        f.txtTitle.Focus()
-        Application.DoEvents()
+        Raise(f.rtbDoc, "Leave")
         Assert.Equal("Welcome", Value("Select [Title] from [Documents] where [ID] = " & lDoc))
         Assert.Contains("Dear {gw.spec(2)}", New RichTextBox With {.Rtf = Value("Select [Contents] from [Documents] where [ID] = " & lDoc)}.Text)
         f.cmdPreview.PerformClick()
@@ -359,10 +356,7 @@ Public Class PrintsTests
         Messages.Clear()
         f.cmdSendEmail.PerformClick()
         Assert.Equal({"Before sending an email you must specify both your school email address and your school email provider code"}, Messages)
-        f.txtProvider.Focus()
-        f.txtProvider.Text = "mail.school.example"
-        f.txtSchoolemail.Focus()
-        Application.DoEvents()
+        Fill(f.txtProvider, "mail.school.example")
         Assert.Equal("mail.school.example", gw.get_default("Provider"))
     End Sub
 
@@ -419,9 +413,7 @@ Public Class PrintsTests
         Run("Update [Placements] set [TEC date] = '01/03/2024' where [ID] = ?", lSent)
         f.cmdTEC.PerformClick()
         Application.DoEvents()
-        f.txtEdumis.Focus()
-        f.txtEdumis.Text = "512"
-        f.txtSubmitter.Focus()
+        Fill(f.txtEdumis, "512")
         f.cmdTECGenerate.PerformClick()
         Dim s = f.cpd2.Text
         Assert.Contains("School number (Edumis)" & vbCrLf & "512", s)

@@ -30,15 +30,6 @@ Public Class StudentsTests
         Next
     End Sub
 
-    ''' <summary>Types sText into a field as a person does: into it, then on to the next field.</summary>
-    Private Sub Type(ByVal c As Control, ByVal sText As String, ByVal cNext As Control)
-        c.Focus()
-        Application.DoEvents()
-        c.Text = sText
-        cNext.Focus()
-        Application.DoEvents()
-    End Sub
-
     Private Sub Pick(ByVal f As gw.frmGWStudents, ByVal sFamily As String)
         Dim g = f.grdPickkids
         ClickCell(g, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = sFamily), 1)
@@ -71,11 +62,11 @@ Public Class StudentsTests
     Public Sub A_student_added_through_the_fields_is_saved_and_comes_back()
         Dim f = Students()
         f.cmdAddnewstudent.PerformClick()
-        Type(f.txtFamilyname, "Walker", f.txtFirstnames)
-        Type(f.txtFirstnames, "Aroha", f.txtYear)
-        Type(f.txtYear, "12", f.txtNSID)
-        Type(f.txtNSID, "123456789", f.txtEmail)
-        Type(f.txtEmail, "aroha@home.example", f.txtDateofbirth)
+        Fill(f.txtFamilyname, "Walker")
+        Fill(f.txtFirstnames, "Aroha")
+        Fill(f.txtYear, "12")
+        Fill(f.txtNSID, "123456789")
+        Fill(f.txtEmail, "aroha@home.example")
         f.optFemale.Checked = True
         f.cmbIwi.SelectedIndex = 3
         f.chkPass.Checked = True
@@ -96,7 +87,7 @@ Public Class StudentsTests
     Public Sub A_field_of_a_new_student_waits_for_the_family_name()
         Dim f = Students()
         f.cmdAddnewstudent.PerformClick()
-        Type(f.txtFirstnames, "Aroha", f.txtYear)
+        Fill(f.txtFirstnames, "Aroha")
         Assert.Contains("Please give the student a family name first!", Messages)
         Assert.Equal("", f.txtFirstnames.Text)
         Assert.Equal(0, Table("Select * from [Students]").Rows.Count)
@@ -195,8 +186,8 @@ Public Class StudentsTests
         Pick(f, "Brown")
         f.vsiStudent.SelectedIndex = 1
         f.cmdAddplacement.PerformClick()
-        Type(f.txtPlacement, "Builder", f.txtPStart)
-        Type(f.txtPStart, "01/03/2025", f.txtPEnd)
+        Fill(f.txtPlacement, "Builder")
+        Fill(f.txtPStart, "01/03/2025")
         f.cmbEmployers.SelectedItem = "Hill Builders"
         f.cmbPDay.SelectedItem = "Friday"
         f.cmdSelplacementunits.PerformClick()
@@ -218,7 +209,7 @@ Public Class StudentsTests
         f.cmdGateway.PerformClick()
         Pick(f, "Brown")
         f.vsiStudent.SelectedIndex = 1
-        Type(f.txtPStart, "01/03/2025", f.txtPEnd)
+        Fill(f.txtPStart, "01/03/2025")
         Assert.Contains("Please give the placement a title first!", Messages)
         Assert.Equal(0, Table("Select * from [Placements]").Rows.Count)
     End Sub
@@ -253,7 +244,7 @@ Public Class StudentsTests
         f.vsiPlacement.SelectedIndex = 2
         f.grdPlan.Cell(1, 1).Text = "Use a nail gun safely"
         f.grdPlan.Cell(1, 2).Text = "05/03/2025"
-        Type(f.txtDatewithdrawn, "10/04/2025", f.txtDateReported)
+        Fill(f.txtDatewithdrawn, "10/04/2025")
         f.cmbWithdrawn.SelectedIndex = 2
         f.chkForms4.Checked = True
         f.chkTPF.Checked = True
@@ -301,7 +292,7 @@ Public Class StudentsTests
         Assert.Equal("497|Carpentry basics|4", String.Join("|", Table("Select [Unit], [Title], [Credits] from [Student course units]").Rows(0).ItemArray))
         Assert.Equal("First Aid", Value("Select [Certificate] from [Student course others]"))
         Assert.Equal({"Carpentry", "01/02/2025", "Polytech"}, {f.lblCoursetitle.Text, f.txtCStartdate.Text, f.lblProvider1.Text})
-        Type(f.txtCEnddate, "30/06/2025", f.txtCDuration)
+        Fill(f.txtCEnddate, "30/06/2025")
         f.grdStudentCourseUnits.Cell(1, 5).Text = "m"
         Assert.Equal({"30/06/2025", "M"}, {Value("Select [End date] from [Student courses]"), Value("Select [Result] from [Student course units]")})
         f.Button5.PerformClick()
@@ -356,13 +347,11 @@ Public Class StudentsTests
         f.cmdGateway.PerformClick()
         Pick(f, "Brown")
         f.vsiStudent.SelectedIndex = 6
-        f.grdNotes.Focus()
         f.grdNotes.Cell(1, 1).Text = "03/03/2025"
         f.grdNotes.Cell(1, 3).Text = "Met the employer"
-        f.grdLoaned.Focus()
+        Raise(f.grdNotes, "Leave")
         f.grdLoaned.Cell(1, 1).Text = "Hard hat"
-        f.grdNotes.Focus()
-        Application.DoEvents()
+        Raise(f.grdLoaned, "Leave")
         Assert.Equal({"03/03/2025||Met the employer~", "Hard hat~~~~|"}, {Value("Select [Notes] from [Students]"), Value("Select [Loaned] from [Students]")})
         f.Button14.PerformClick()
         Assert.Contains("Hard hat", f.cpd1.Text)

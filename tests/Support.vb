@@ -92,6 +92,18 @@ Public Module Support
         Next
     End Sub
 
+    ''' <summary>Raises a control's event through its own On... method, as Windows does.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal sEvent As String, Optional ByVal e As EventArgs = Nothing)
+        c.GetType().GetMethod("On" & sEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Enters a field, types s and leaves it.</summary>
+    Public Sub Fill(ByVal c As Control, ByVal s As String)
+        Raise(c, "GotFocus")
+        c.Text = s
+        Raise(c, "LostFocus")
+    End Sub
+
     Public Function TempDir() As String
         Dim s = Path.Combine(Path.GetTempPath(), "gwtest" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(s)
