@@ -51,16 +51,9 @@ Partial Public Class frmGWPrints
     Private Sub list_documents(ByVal iWhich As Integer)
         Dim grd As FlexCell.Grid = If(iWhich = 0, grdDocs, grdPrintdocs)
         Dim sCols() As String = {"ID", "Contents", "Logo1", "Align1", "Width", "Height", "Format", "Type", "Textstart", "Title", "Align2"}
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim i, j As Integer
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select * from [Documents]" & If(iWhich = 0, "", If(optEmpdocs.Checked, " where [Type] = 1", " where [Type] <> 1 or [Type] is null")) & " order by [Title]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = get_rows("Select * from [Documents]" & If(iWhich = 0, "", If(optEmpdocs.Checked, " where [Type] = 1", " where [Type] <> 1 or [Type] is null")) & " order by [Title]")
         With grd
             .Range(0, 0, .Rows - 1, .Cols - 1).ClearAll()
             .Cols = 11
@@ -126,16 +119,9 @@ Partial Public Class frmGWPrints
     ''' Lists every email address held for employers and students.
     ''' </summary>
     Private Sub show_emails()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         lstEmails.Items.Clear()
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select [Email] from [Employers] union Select [Email] from [Students]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = get_rows("Select [Email] from [Employers] union Select [Email] from [Students]")
         For Each oRow As DataRow In dt.Rows
             If Trim("" & oRow(0)) <> "" Then lstEmails.Items.Add(Trim("" & oRow(0)))
         Next
@@ -194,14 +180,7 @@ Partial Public Class frmGWPrints
         For Each sYear As String In Split(sYears, "|")
             dbname = sApppath & "\gw" & sYear & ".mdb"
             dt = New DataTable
-            With New WDABase
-                .OpenConnection("")
-                .SQL = "Select * from [Employers]" & If(bAll, "", " where [Current] = True")
-                .InitialiseCommand()
-                .InitialiseDataAdapter()
-                .FillDataTable(dt)
-                .Dispose()
-            End With
+            dt = get_rows("Select * from [Employers]" & If(bAll, "", " where [Current] = True"))
             For i = 0 To dt.Rows.Count - 1
                 With grdHold
                     .Rows = .Rows + 1
@@ -217,14 +196,7 @@ Partial Public Class frmGWPrints
                 End With
                 If optList23.Checked Then
                     dtP = New DataTable
-                    With New WDABase
-                        .OpenConnection("")
-                        .SQL = "Select [Students].[Family name], [Students].[First names], [Placements].* from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] where [Placements].[Employer ID] = " & dt.Rows(i)(0)
-                        .InitialiseCommand()
-                        .InitialiseDataAdapter()
-                        .FillDataTable(dtP)
-                        .Dispose()
-                    End With
+                    dtP = get_rows("Select [Students].[Family name], [Students].[First names], [Placements].* from [Placements] inner join [Students] on [Placements].[Student ID] = [Students].[ID] where [Placements].[Employer ID] = " & dt.Rows(i)(0))
                     ' The placement columns follow the two names: title 5, start 7, end 8.
                     For k = 0 To dtP.Rows.Count - 1
                         grdHold.Cell(j, 6).Text = grdHold.Cell(j, 6).Text & "Student : " & dtP.Rows(k)(0) & ", " & dtP.Rows(k)(1) & "|Placement : " & dtP.Rows(k)(5) & "|Start : " & dtP.Rows(k)(7) & vbCr & "End : " & dtP.Rows(k)(8) & "|~"
@@ -289,14 +261,7 @@ Partial Public Class frmGWPrints
             For k = -1 To dtC.Rows.Count - 1
                 If k = -1 OrElse "" & dtC.Rows(k)(8) = sCode Then
                     dtU = New DataTable
-                    With New WDABase
-                        .OpenConnection("")
-                        .SQL = If(k = -1, "Select * from [Placement units] where [Code] = '" & twinapostrophes(sCode) & "'", "Select * from [Student course units] where [Course ID] = " & dtC.Rows(k)(0))
-                        .InitialiseCommand()
-                        .InitialiseDataAdapter()
-                        .FillDataTable(dtU)
-                        .Dispose()
-                    End With
+                    dtU = get_rows(If(k = -1, "Select * from [Placement units] where [Code] = '" & twinapostrophes(sCode) & "'", "Select * from [Student course units] where [Course ID] = " & dtC.Rows(k)(0)))
                     For Each oRow As DataRow In dtU.Rows
                         sKey = sRight("00000" & oRow(3), 5) & sRight("000" & oRow(4), 3)
                         iRow = 0
@@ -329,23 +294,24 @@ Partial Public Class frmGWPrints
     End Sub
 
     ''' <summary>
+    ''' The students of the lists, by name; with several schools, those of the school chosen.
+    ''' </summary>
+    Private Function list_students() As DataTable
+        If bMulti And sSchool <> "All students" Then Return get_rows("Select * from [Students] where [School] = ? order by [Family name], [First names]", sSchool)
+        Return get_rows("Select * from [Students] order by [Family name], [First names]")
+    End Function
+
+    ''' <summary>
     ''' List 14: each student's loaned items not yet returned. [Loaned] holds records ending in "|",
     ''' fields "item~loaned~details~returned"; an empty fourth field means not returned. iCount counts items.
     ''' </summary>
     Private Sub loaned_items(ByRef iCount As Integer)
         Dim sFmt As String = "<2.8|<1.4|<3.2|"
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim sRecords(), sItem() As String
         Dim bNamed As Boolean
         Dim i As Integer
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select * from [Students]" & If(bMulti And sSchool <> "All students", " where [School] = '" & Replace(sSchool, "'", "''") & "'", "") & " order by [Family name], [First names]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = list_students()
         bPrintstarted = True
         rendertable(cpd2, sFmt, "Item|Loaned|Details|", 9, True, Color.PaleGoldenrod, 0, "", False)
         For Each oRow As DataRow In dt.Rows
@@ -369,32 +335,18 @@ Partial Public Class frmGWPrints
     ''' </summary>
     Private Sub placement_visits(ByRef iCount As Integer)
         Dim sFmt As String = "<2.4|<1.8|<1.1|<1.3|<4.2|"
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtP As DataTable
         Dim sVisits(), sVisit() As String
         Dim bNamed, bCanprint As Boolean
         Dim i As Integer
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select * from [Students]" & If(bMulti And sSchool <> "All students", " where [School] = '" & Replace(sSchool, "'", "''") & "'", "") & " order by [Family name], [First names]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = list_students()
         bPrintstarted = True
         rendertable(cpd2, sFmt, "Placement|Who|Date|Visited|Comment|", 9, True, Color.PaleGoldenrod, 0, "", False)
         For Each oRow As DataRow In dt.Rows
             bNamed = False
             dtP = New DataTable
-            With New WDABase
-                .OpenConnection("")
-                .SQL = "Select [Title], [Visits] from [Placements] where [Student ID] = " & oRow(0)
-                .InitialiseCommand()
-                .InitialiseDataAdapter()
-                .FillDataTable(dtP)
-                .Dispose()
-            End With
+            dtP = get_rows("Select [Title], [Visits] from [Placements] where [Student ID] = " & oRow(0))
             For Each oPlace As DataRow In dtP.Rows
                 sVisits = Split("" & oPlace(1), "~")
                 For i = 0 To UBound(sVisits) - 1
@@ -419,28 +371,14 @@ Partial Public Class frmGWPrints
     ''' </summary>
     Private Sub placement_details(ByRef iCount As Integer)
         Dim sFmt As String = "<2.4|<2.6|<2.4|<3.4|"
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtP As DataTable
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select * from [Students]" & If(bMulti And sSchool <> "All students", " where [School] = '" & Replace(sSchool, "'", "''") & "'", "") & " order by [Family name], [First names]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = list_students()
         bPrintstarted = True
         rendertable(cpd2, sFmt, "Placement|Employer|Dates|Transport|", 9, True, Color.PaleGoldenrod, 0, "", False)
         For Each oRow As DataRow In dt.Rows
             dtP = New DataTable
-            With New WDABase
-                .OpenConnection("")
-                .SQL = "Select [Employers].[Employer], [Employers].[Contact], [Employers].[Phone], [Placements].* from [Placements] left join [Employers] on [Placements].[Employer ID] = [Employers].[ID] where [Placements].[Student ID] = " & oRow(0)
-                .InitialiseCommand()
-                .InitialiseDataAdapter()
-                .FillDataTable(dtP)
-                .Dispose()
-            End With
+            dtP = get_rows("Select [Employers].[Employer], [Employers].[Contact], [Employers].[Phone], [Placements].* from [Placements] left join [Employers] on [Placements].[Employer ID] = [Employers].[ID] where [Placements].[Student ID] = " & oRow(0))
             If dtP.Rows.Count > 0 Then cpd2.RenderBlockText(vbCr & oRow(1) & ", " & oRow(2) & "      NSID : " & oRow(5) & vbCr & vbCr, lDocstyleA14B)
             ' Placement column n is at n + 3 here: title 6, area of study 7, start 8, end 9, times 11,
             ' transport to 28, back 29, details 30.
@@ -458,16 +396,9 @@ Partial Public Class frmGWPrints
     ''' </summary>
     Private Sub print_course_lists()
         Dim sFmt As String = "<3.0|<0.8|<1.8|<1.8|"
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtS As DataTable
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select * from [Courses] order by [Course]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = get_rows("Select * from [Courses] order by [Course]")
         bPrintstarted = True
         For Each oCourse As DataRow In dt.Rows
             dtS = New DataTable
@@ -504,7 +435,7 @@ Partial Public Class frmGWPrints
         Dim sFmtGender As String = "<2.4|" & Replace(Space(6), " ", "^0.42|^0.43|^0.42|")
         Dim sFmtRow As String = "<2.4|" & Replace(Space(6), " ", ">0.42|>0.43|>0.42|")
         Dim sRow As String
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dtP As DataTable
         Dim i, k, iItem As Integer
         ' Rows per block (Year 11 from row 2, then every 27 rows): students, placements, the six
@@ -522,14 +453,7 @@ Partial Public Class frmGWPrints
                 .Cell(27 * i + 10, 0).Text = "No pathway given"
             Next
         End With
-        With New WDABase
-            .OpenConnection("")
-            .SQL = "Select [ID],[Year],[Gender],[Ethnicity] from [Students]"
-            .InitialiseCommand()
-            .InitialiseDataAdapter()
-            .FillDataTable(dt)
-            .Dispose()
-        End With
+        dt = get_rows("Select [ID],[Year],[Gender],[Ethnicity] from [Students]")
         For Each oRow As DataRow In dt.Rows
             iYear = Array.IndexOf(New String() {"11", "12", "13"}, "" & oRow(1))
             If iYear > -1 Then
@@ -538,14 +462,7 @@ Partial Public Class frmGWPrints
                 If iEth = -1 Then iEth = 4
                 addin(1, 1)
                 dtP = New DataTable
-                With New WDABase
-                    .OpenConnection("")
-                    .SQL = "Select [Pathway] from [Placements] where [Student ID] = " & oRow(0)
-                    .InitialiseCommand()
-                    .InitialiseDataAdapter()
-                    .FillDataTable(dtP)
-                    .Dispose()
-                End With
+                dtP = get_rows("Select [Pathway] from [Placements] where [Student ID] = " & oRow(0))
                 For Each oPlace As DataRow In dtP.Rows
                     addin(2, 1)
                     iItem = 9
