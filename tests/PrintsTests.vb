@@ -492,4 +492,30 @@ Public Class PrintsTests
         Assert.Contains("Anna Smith  :  Summary of Vocational Pathways Progress", f.cpd2.Text)
     End Sub
 
+    <Fact>
+    Public Sub Pathways_summary_counts_the_students_standards_with_and_without_KAMAR()
+        Dim sVps = Path.Combine(AppDir, "vps.txt"), sLinks = File.ReadAllText(sVps)
+        File.WriteAllLines(sVps, {"497*2     "})
+        File.WriteAllLines(Path.Combine(AppDir, "selbetor.csv"), {"H,1,x", "S,1001,123456789,,Smith,Anna"})
+        Try
+            Dim f = Prints()
+            Dim lKid = Student("Smith", "Anna", "12")
+            Dim lPlace = Placement(lKid, Employer("Acme"), "Shop work", "01/02/2024", "")
+            Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Level], [Credits], [Result]) values (?, ?, '497', 5, '2', '4', 'A'), (?, ?, '498', 1, '2', '3', 'A')", lKid, lPlace, lKid, lPlace)
+            f.cmdVocpaths.PerformClick()
+            Application.DoEvents()
+            ClickCell(f.grdKids1, 1, 1)
+            For Each bKamar In {False, True}
+                gw.bKamar = bKamar
+                f.cmfGenerateSummaries.PerformClick()
+                Assert.Contains("7/7", f.cpd2.Text)
+                Assert.Contains("4/4", f.cpd2.Text)
+            Next
+        Finally
+            File.WriteAllText(sVps, sLinks)
+            File.Delete(Path.Combine(AppDir, "selbetor.csv"))
+            gw.bKamar = False
+        End Try
+    End Sub
+
 End Class

@@ -57,8 +57,8 @@ Partial Module GWPrints
         ReDim iPaths(6, 1)
         ReDim iAchieved(6, 1)
 
-        ' The export file takes priority over the CM database. When neither is set up, the sub
-        ' exits after resetting the totals and leaves the grid untouched.
+        ' The export file takes priority over the CM database. When neither is set up, only the
+        ' sources after them are read.
         If bKamar Then
             'read in Kamar file, find unit code rows
             iCount = 0
@@ -479,9 +479,6 @@ Partial Module GWPrints
                 MUSACConnection2.Dispose()
 
             End If
-        Else
-            ' Nothing else runs on this path, including calculate_literacy_and_numeracy.
-            Exit Sub
         End If
         'go into 'Missing Standards' table and get all records - put on record of kamar units
         'get nsn from access for student and specify it in search
@@ -840,8 +837,8 @@ Partial Module GWPrints
         ' One empty row is added after the last unit before the grid is passed on.
         grdsds.Rows = grdsds.Rows + 1
 
-        ' iPaths and iAchieved are complete at this point. This step is reached only when the
-        ' export file or the CM database branch ran and the file format check passed.
+        ' iPaths and iAchieved are complete at this point. This step is skipped only when the
+        ' export file is in the old format.
         calculate_literacy_and_numeracy(grdsds)
 
     End Sub

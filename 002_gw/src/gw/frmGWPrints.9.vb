@@ -1234,11 +1234,13 @@ Partial Public Class frmGWPrints
             MsgBox("Select the students first")
             Exit Sub
         End If
+        load_vps()
         For Each iRow As Integer In lKids
             dt = get_rows("Select [ID], [Family name], [First names], [NSN] from [Students] where [ID] = ?", Val(grdKids1.Cell(iRow, 0).Text))
             lblPrinting.Text = "Preparing " & grdKids1.Cell(iRow, 1).Text
             lblPrinting.Refresh()
-            display_pathways(grdSDS, "" & dt.Rows(0)(1), "" & dt.Rows(0)(2), "" & dt.Rows(0)(3), dt.Rows(0)(0), -1)
+            frmGWStudents.setup_grdSds(grdSDS)
+            display_pathways(grdSDS, "" & dt.Rows(0)(1), "" & dt.Rows(0)(2), "" & dt.Rows(0)(3), dt.Rows(0)(0), Val("" & get_rows("Select Max([ID]) from [Placements] where [Student ID] = ?", dt.Rows(0)(0)).Rows(0)(0)))
             calculate_literacy_and_numeracy(grdSDS)
             generate_pathways(cpd2, "" & dt.Rows(0)(1), "" & dt.Rows(0)(2))
             If lKids.Count > 1 Then cpd2.Print(False)

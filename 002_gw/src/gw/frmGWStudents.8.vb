@@ -7,7 +7,7 @@ Partial Class frmGWStudents
     ''' Empties the grid and lays it out: one column per "|"-separated heading, widths the same way
     ''' (0 hides an ID column), then iRows rows counting the heading row.
     ''' </summary>
-    Private Sub set_grid(ByVal g As FlexCell.Grid, ByVal sHeads As String, ByVal sWidths As String, Optional ByVal iRows As Integer = 1)
+    Private Shared Sub set_grid(ByVal g As FlexCell.Grid, ByVal sHeads As String, ByVal sWidths As String, Optional ByVal iRows As Integer = 1)
         Dim sH() As String = Split(sHeads, "|"), sW() As String = Split(sWidths, "|")
         Dim i As Integer
         With g
@@ -284,9 +284,13 @@ Partial Class frmGWStudents
     End Sub
 
     ' Layout read by GWPrints.display_pathways: 1 code, 2 version, 3 level, 4-9 the six pathways,
-    ' 10 result, 11 credits.
-    Private Sub setup_grdSds()
+    ' 10 result, 11 credits. The Prints form lays out its own grdSDS with it too.
+    Friend Shared Sub setup_grdSds(ByVal grdSds As FlexCell.Grid)
         set_grid(grdSds, "|Standard|Ver|Level|CI|CR|MT|PI|SI|SC|Res|Cr", "0|45|0|0|15|15|15|15|15|15|20|20")
+    End Sub
+
+    Private Sub setup_grdSds()
+        setup_grdSds(grdSds)
     End Sub
 
     Private Sub load_employers(ByVal sCategory As String)
