@@ -502,6 +502,9 @@ Public Class PrintsTests
             Dim lKid = Student("Smith", "Anna", "12")
             Dim lPlace = Placement(lKid, Employer("Acme"), "Shop work", "01/02/2024", "")
             Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Level], [Credits], [Result]) values (?, ?, '497', 5, '2', '4', 'A'), (?, ?, '498', 1, '2', '3', 'A')", lKid, lPlace, lKid, lPlace)
+            ' A course standard marked X is not counted.
+            Run("Insert into [Student courses] ([Student ID], [Course ID], [Placement ID]) values (?, 1, 'Shop work')", lKid)
+            Run("Insert into [Student course units] ([Student ID], [Course ID], [Unit], [Version], [Level], [Credits], [Result]) values (?, 1, '499', 1, '2', '5', 'X')", lKid)
             f.cmdVocpaths.PerformClick()
             Application.DoEvents()
             ClickCell(f.grdKids1, 1, 1)

@@ -738,9 +738,7 @@ Partial Module GWPrints
                     For iCount2 = 0 To tblCourseunit.Rows.Count - 1
                         sUnitcode = "" & tblCourseunit.Rows(iCount2).Item(3)
                         sUnitversion = "" & tblCourseunit.Rows(iCount2).Item(4)
-                        ' The X filter reads column 11 of the course unit row. The result shown
-                        ' and tested for achievement is read from column 8, below.
-                        sResults = "" & tblCourseunit.Rows(iCount2).Item(11)
+                        sResults = "" & tblCourseunit.Rows(iCount2).Item(8)
                         If sResults <> "X" Then
                             'knock out any that are not achieved i.e. Xs
 
