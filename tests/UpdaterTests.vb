@@ -6,7 +6,7 @@ Public Class UpdaterTests
     <Fact>
     Public Sub Load_without_update_line_starts_no_download()
         Dim sDir As String = My.Application.Info.DirectoryPath
-        File.WriteAllLines(Path.Combine(sDir, "usertemp.txt"), {"user", "01", "logon", "site", "Update standards.txt"})
+        File.WriteAllLines(Path.Combine(sDir, "usertemp.txt"), {"user", "01", "logon", "site"})
         Using f As New GWUpdater.frmGWUpdater
             f.Show()
             Application.DoEvents()

@@ -86,15 +86,17 @@ Public Class UpdatesTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Updater_downloads_installs_and_starts_gw_again()
+    ''' <summary>
+    ''' Runs GWUpdater.exe in a new program folder against the site, usertemp.txt asking for sUpdate;
+    ''' gw.exe there stands for the program: started again, it leaves "started" beside it.
+    ''' </summary>
+    Private Function Run_updater(ByVal sUpdate As String) As String
         Dim sDir As String = Path.Combine(Path.GetTempPath(), "gwupdate" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(sDir)
         Using s As New Site
             File.Copy(Path.Combine(AppDir, "GWUpdater.exe"), Path.Combine(sDir, "GWUpdater.exe"))
             File.WriteAllText(Path.Combine(sDir, "GWUpdater.exe.config"), File.ReadAllText(Path.Combine(AppDir, "GWUpdater.exe.config")).Replace("http://www.updates.example/Downloads/", s.Url))
-            File.WriteAllLines(Path.Combine(sDir, "usertemp.txt"), {"user", "101111", "logon", "site", "Update gw.exe"})
-            ' gw.exe stands for the program: started again, it leaves "started" beside it
+            File.WriteAllLines(Path.Combine(sDir, "usertemp.txt"), {"user", "101111", "logon", "site", sUpdate})
             File.WriteAllText(Path.Combine(sDir, "gw.exe"), "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/started""" & vbLf)
             Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(sDir, "gw.exe") & """").WaitForExit()
             Dim p As New Diagnostics.ProcessStartInfo("mono", "GWUpdater.exe") With {.WorkingDirectory = sDir, .UseShellExecute = False}
@@ -103,13 +105,27 @@ Public Class UpdatesTests
                 If Not oUpdater.WaitForExit(60000) Then oUpdater.Kill()
             End Using
         End Using
-        Assert.Equal(File.ReadAllBytes(Path.Combine(Site.Folder, "GWUpdate.msi")), File.ReadAllBytes(Path.Combine(sDir, "gwupdate.msi")))
-        Assert.True(File.Exists(Path.Combine(sDir, "gwreplaced.txt")))
-        Assert.True(File.Exists(Path.Combine(sDir, "gw.exe")))
         For i = 1 To 50
             If File.Exists(Path.Combine(sDir, "started")) Then Exit For
             Threading.Thread.Sleep(100)
         Next
+        Return sDir
+    End Function
+
+    <Fact>
+    Public Sub Updater_downloads_installs_and_starts_gw_again()
+        Dim sDir As String = Run_updater("Update gw.exe")
+        Assert.Equal(File.ReadAllBytes(Path.Combine(Site.Folder, "GWUpdate.msi")), File.ReadAllBytes(Path.Combine(sDir, "gwupdate.msi")))
+        Assert.True(File.Exists(Path.Combine(sDir, "gwreplaced.txt")))
+        Assert.True(File.Exists(Path.Combine(sDir, "gw.exe")))
+        Assert.True(File.Exists(Path.Combine(sDir, "started")))
+        Directory.Delete(sDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub Updater_asked_only_for_the_standards_downloads_them_and_starts_gw_again()
+        Dim sDir As String = Run_updater("Update standards.txt")
+        Assert.Equal(File.ReadAllBytes(Path.Combine(Site.Folder, "standards.txt")), File.ReadAllBytes(Path.Combine(sDir, "standards.txt")))
         Assert.True(File.Exists(Path.Combine(sDir, "started")))
         Directory.Delete(sDir, True)
     End Sub

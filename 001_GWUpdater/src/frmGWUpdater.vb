@@ -5,6 +5,7 @@ Public Class frmGWUpdater
     Dim bOK As Boolean
     Dim sApppath As String
     Dim bGetGWexe As Boolean
+    Dim bGetStandards As Boolean
     Dim sFaults As String
     WithEvents client1 As New WebClient
     Dim style4 As String = "####0.00"
@@ -29,14 +30,18 @@ Public Class frmGWUpdater
         If sTest <> "" Then
             iFile = FreeFile()
             FileOpen(iFile, sApppath & "\usertemp.txt", OpenMode.Input, OpenAccess.Read, OpenShare.Shared)
-            For iCtr = 1 To 5
+            For iCtr = 1 To 4
                 sLine = LineInput(iFile)
             Next
             bGetGWexe = False
-            If InStr(sLine, "Update gw.exe") > 0 Then bGetGWexe = True
+            Do Until EOF(iFile)
+                sLine = LineInput(iFile)
+                If InStr(sLine, "Update gw.exe") > 0 Then bGetGWexe = True
+                If InStr(sLine, "Update standards.txt") > 0 Then bGetStandards = True
+            Loop
             FileClose(iFile)
         End If
-        If bGetGWexe Then
+        If bGetGWexe Or bGetStandards Then
             Timer1.Enabled = True
         End If
     End Sub
@@ -49,6 +54,11 @@ Public Class frmGWUpdater
         Label1.Text = "Gateway " & sLeft(sVersion, iSpace - 1) & " is being downloaded for installation"
         Label1.Visible = True
         Label1.Refresh()
+        client.Dispose()
+    End Sub
+    Private Sub get_standards()
+        Dim client As New WebClient
+        client.DownloadFile(My.Settings.DownloadSite & "standards.txt", sApppath & "\standards.txt")
         client.Dispose()
     End Sub
     Private Sub download()
@@ -97,6 +107,12 @@ Public Class frmGWUpdater
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
+        If bGetStandards Then get_standards()
+        If bGetGWexe = False Then
+            Shell(IO.Path.Combine(sApppath, "gw.exe"), 2, False)
+            Me.Close()
+            Exit Sub
+        End If
         get_version()
         Timer2.Enabled = True
     End Sub
