@@ -103,6 +103,8 @@ Public Class ConfigurationTests
         f.optSelector1.Checked = True
         f.cmbAutocheck.SelectedIndex = 2
         f.chkHide0.Checked = True
+        f.optPostal.Checked = True
+        Assert.Equal("1", gw.get_default("Employer address"))
         Assert.Equal("123", gw.get_default("Schoolnumber"))
         Assert.Equal("1", gw.get_default("Mouse over or click"))
         Assert.Equal("Check at the start of each month", gw.get_default("Autocheck"))
@@ -119,6 +121,7 @@ Public Class ConfigurationTests
         Assert.True(f.optSelector1.Checked)
         Assert.Equal("Check at the start of each month", f.cmbAutocheck.Text)
         Assert.True(f.chkHide0.Checked)
+        Assert.True(f.optPostal.Checked)
     End Sub
 
     <Fact>
@@ -227,6 +230,23 @@ Public Class ConfigurationTests
 
         f.lstPopups.SelectedIndex = 0
         Assert.Equal({"Apex Training", "Tech Institute"}, f.UcCourses1.cmbProvider.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub A_course_takes_every_version_of_a_standard_or_the_newest_only()
+        Dim f = Config()
+        For Each s In {"497|1", "497|2", "498|1", "498|3"}
+            Run("Insert into [Units] ([Code], [Version], [Credits]) values (?, ?, '4')", Split(s, "|")(0), Val(Split(s, "|")(1)))
+        Next
+        f.cmdPopups.PerformClick()
+        f.lstPopups.SelectedIndex = 0
+        Fill(f.UcCourses1.txtCourse, "Carpentry")
+        f.UcCourses1.txtUnit.Text = "497"
+        f.UcCourses1.cmdAddunit.PerformClick()
+        gw.save_default("Load versions", "1")
+        f.UcCourses1.txtUnit.Text = "498"
+        f.UcCourses1.cmdAddunit.PerformClick()
+        Assert.Equal({"497 1", "497 2", "498 3"}, Table("Select [Unit], [Version] from [Course units] order by [Unit], [Version]").Rows.Cast(Of Data.DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray())
     End Sub
 
     <Fact>

@@ -320,6 +320,19 @@ Public Class StudentsTests
     ' ---------------------------------------------------------------- costs, notes, documents
 
     <Fact>
+    Public Sub Date_and_cost_columns_are_hidden_while_Default_Settings_say_so()
+        Dim f = Students(Sub()
+                             Student("Brown", "Liam", "13")
+                             gw.save_default("Hide date columns", "1")
+                             gw.save_default("Hide cost columns", "1")
+                         End Sub)
+        Pick(f, "Brown")
+        Assert.Equal({80, 0, 0, 0}, Enumerable.Range(4, 4).Select(Function(c) f.grdPCosts.Column(c).Width))
+        Assert.Equal({45, 0, 0, 0, 0, 0, 0}, Enumerable.Range(9, 7).Select(Function(c) f.grdStudentUnits.Column(c).Width))
+        Assert.Equal({45, 0, 0, 0, 0, 0, 0}, Enumerable.Range(7, 7).Select(Function(c) f.grdStudentCourseUnits.Column(c).Width))
+    End Sub
+
+    <Fact>
     Public Sub The_costs_screen_prints_each_placement_and_course_cost()
         Dim f = Students()
         Dim l = Student("Brown", "Liam", "13")

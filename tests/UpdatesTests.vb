@@ -62,6 +62,25 @@ Public Class UpdatesTests
     End Class
 
     <Fact>
+    Public Sub A_weekly_or_monthly_check_runs_at_the_first_start_of_the_week_or_month()
+        Start()
+        Using s As New Site
+            My.MySettings.Default("DownloadSite") = s.Url
+            For Each sEach In {"week", "month"}
+                gw.save_default("Autocheck", "Check at the start of each " & sEach)
+                gw.save_default("Last update check", Format(DateAdd(If(sEach = "week", DateInterval.WeekOfYear, DateInterval.Month), -1, Today), "yyyyMMdd"))
+                For Each bDue In {True, False}
+                    CloseAll()
+                    My.MyProject.Forms.frmGWMain.Show()
+                    Application.DoEvents()
+                    Assert.Equal(bDue, Application.OpenForms.OfType(Of gw.frmGWConfiguration).Any(Function(f) f.pnlVersion.Visible And f.lblNewStar.Visible))
+                Next
+            Next
+            My.MySettings.Default.Reload()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Version_check_offers_only_what_is_newer()
         Dim m = Start()
         Using s As New Site

@@ -263,7 +263,7 @@ Partial Public Class frmGWConfiguration
             chkHide1.Checked = True
         End If
 
-        If Val(get_default("Employer address")) = 1 Then
+        If Val(get_default("Employer address")) = 0 Then
             optPhysical.Checked = True
         Else
             optPostal.Checked = True

@@ -83,6 +83,23 @@ Public Class frmGWMain
         sTemp = get_default("Backup")
         If Not IsDate(sTemp) OrElse DateDiff(DateInterval.Day, CDate(sTemp), Today) > 6 Then frmBackup.Show()
         If bLoadnewstandards Then frmGWUtilities.Show()
+
+        ' "Check for updates" (Default Settings): due when the last check (yyyyMMdd) is before this
+        ' start, this week (from Monday) or this month. Configuration's own check shows what is
+        ' new with Download / Not now; with nothing new the form closes again.
+        Select Case get_default("Autocheck")
+            Case "Check every time the program starts" : sTemp = Format(DateAdd(DateInterval.Day, 1, Today), "yyyyMMdd")
+            Case "Check at the start of each week" : sTemp = Format(DateAdd(DateInterval.Day, 1 - Weekday(Today, FirstDayOfWeek.Monday), Today), "yyyyMMdd")
+            Case "Check at the start of each month" : sTemp = Format(Today, "yyyyMM") & "01"
+            Case Else : sTemp = ""
+        End Select
+        If cmdConfiguration.Enabled And get_default("Last update check") < sTemp Then
+            save_default("Last update check", Format(Today, "yyyyMMdd"))
+            frmGWConfiguration.Show()
+            frmGWConfiguration.CmdDefaults.PerformClick()
+            frmGWConfiguration.cmdVersioncheck.PerformClick()
+            If Not frmGWConfiguration.pnlVersion.Visible Then frmGWConfiguration.Close()
+        End If
     End Sub
 
     ''' <summary>

@@ -93,7 +93,8 @@ Partial Class frmGWStudents
             c.Visible = False
         Next
         ' Placement costs: "date|item|cost|centre|order no|paid|invoice~".
-        set_grid(grdPCosts, "|Date|Item|Cost|Centre|Order No|Paid?|Invoice", "0|70|150|60|80|70|45|70", 11)
+        ' Order No, Paid? and Invoice are hidden (width 0) while "Hide cost columns" is 1.
+        set_grid(grdPCosts, "|Date|Item|Cost|Centre|Order No|Paid?|Invoice", "0|70|150|60|80|" & If(Val([default]("Hide cost columns")) = 1, "0|0|0", "70|45|70"), 11)
         setup_grdStudentunits()
         setup_learning_plan()
     End Sub
@@ -136,10 +137,11 @@ Partial Class frmGWStudents
         Next
     End Sub
 
-    ' Placement units: hidden ID, then the [Placement units] columns from Unit on.
+    ' Placement units: hidden ID, then the [Placement units] columns from Unit on; Date given to
+    ' Resent are hidden (width 0) while "Hide date columns" is 1.
     Private Sub setup_grdStudentunits()
         set_grid(grdStudentUnits, "|Standard|Ver|Title|Level|Credits|Provider|Code|Result|Cost|Date given|Due date|Sent for marking|Completed|Resubmitted|Resent", _
-                 "0|55|30|200|40|45|90|50|45|45|70|70|70|60|70|60")
+                 "0|55|30|200|40|45|90|50|45|45|" & If(Val([default]("Hide date columns")) = 1, "0|0|0|0|0|0", "70|70|70|60|70|60"))
     End Sub
 
     ' Goals "goal|date~" in columns 1-2 of rows 1-19 (column 0 numbers them); visits
@@ -175,12 +177,13 @@ Partial Class frmGWStudents
         Next
     End Sub
 
-    ' Column 0 the unit, 1 a filled cell on every unit row, 6 the assessor, 14 the hidden ID.
+    ' Column 0 the unit, 1 a filled cell on every unit row, 6 the assessor, 14 the hidden ID;
+    ' Date given to Resent are hidden (width 0) while "Hide date columns" is 1.
     Private Sub setup_grdStudentCourseUnits()
         Dim b As Boolean = bCSetting
         bCSetting = True
         set_grid(grdStudentCourseUnits, "Standard|Ver|Title|Level|Credits|Result|Assessor|Cost|Date given|Due date|Sent for marking|Completed|Resubmitted|Resent|", _
-                 "55|30|220|40|45|45|110|45|70|70|70|60|70|60|0")
+                 "55|30|220|40|45|45|110|45|" & If(Val([default]("Hide date columns")) = 1, "0|0|0|0|0|0", "70|70|70|60|70|60") & "|0")
         bCSetting = b
     End Sub
 

@@ -203,10 +203,12 @@ Public Class ucCourses
     End Sub
 
     ''' <summary>
-    ''' Adds a standard by its code, taking the newest version and its credits from [Units].
+    ''' Adds a standard by its code with its credits from [Units]: every version held, or only the
+    ''' newest when Default Settings say "Load versions" 1 (the latest only).
     ''' </summary>
     Private Sub cmdAddunit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddunit.Click
         Dim dt As DataTable
+        Dim i As Integer
         If Trim(txtUnit.Text) = "" OrElse Not bNamed() Then Exit Sub
         dt = get_rows("Select [Code], [Version], [Credits] from [Units] where [Code] = ? order by [Version] desc", Trim(txtUnit.Text))
         If dt.Rows.Count = 0 Then
@@ -214,7 +216,9 @@ Public Class ucCourses
         ElseIf get_rows("Select [ID] from [Course units] where [Course ID] = ? and [Unit] = ?", iCourseID, dt.Rows(0).Item(0)).Rows.Count > 0 Then
             MsgBox("This standard is already part of the course.")
         Else
-            run_sql("Insert into [Course units] ([Course ID], [Unit], [Version], [Credits]) values (?, ?, ?, ?)", iCourseID, dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2))
+            For i = 0 To If(Val(get_default("Load versions")) = 1, 0, dt.Rows.Count - 1)
+                run_sql("Insert into [Course units] ([Course ID], [Unit], [Version], [Credits]) values (?, ?, ?, ?)", iCourseID, dt.Rows(i).Item(0), dt.Rows(i).Item(1), dt.Rows(i).Item(2))
+            Next
             txtUnit.Text = ""
             display_units()
         End If
