@@ -119,6 +119,17 @@ Public Class PrintsTests
         Assert.DoesNotContain("Recent", f.cpd2.Text)
     End Sub
 
+    <Fact>
+    Public Sub Employer_list_counts_its_employers()
+        Dim f = Prints()
+        Employer("Acme")
+        Employer("Hill Builders")
+        f.cmdPredesigned.PerformClick()
+        f.optList22.Checked = True
+        f.cmdGeneratelist.PerformClick()
+        Assert.Contains("Number of entries : 2", f.cpd2.Text)
+    End Sub
+
     ' ---- user-defined lists
 
     ''' <summary>Makes a new list "Names" of family name and year, sorted by year.</summary>
@@ -304,6 +315,36 @@ Public Class PrintsTests
     End Sub
 
     <Fact>
+    Public Sub Logo_chosen_is_saved_shown_on_the_page_and_drawn_on_the_document()
+        Dim f = Prints()
+        Dim sPng = Path.Combine(TempDir(), "crest.png")
+        Call New Drawing.Bitmap(40, 20).Save(sPng, Drawing.Imaging.ImageFormat.Png)
+        Run("Insert into [Documents] ([Title], [Contents], [Type]) values ('Letter', '', 0)")
+        f.cmdDocuments.PerformClick()
+        Application.DoEvents()
+        ClickCell(f.grdDocs, Array.IndexOf(Column(f.grdDocs, 9), "Letter") + 1, 9)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToArray()
+                                     tmr.Stop()
+                                     d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = sPng
+                                     d.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Try
+            Raise(f.txtLogo, "Click")
+            Assert.Equal("crest.png", Value("Select [Logo1] from [Documents] where [Title] = 'Letter'"))
+            Assert.NotNull(f.picLogoFrame.Image)
+            f.cmdPreview.PerformClick()
+            Assert.Contains(f.cpd3.Pages(0), Function(it) it.Kind = "I"c AndAlso it.Image.Width = 40)
+        Finally
+            tmr.Dispose()
+            File.Delete(Path.Combine(AppDir, "crest.png"))
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Designed_document_merged_for_a_student_holds_her_fields()
         Dim f = Prints()
         Student("Smith", "Anna", "12")
@@ -358,6 +399,19 @@ Public Class PrintsTests
         Assert.Equal({"Before sending an email you must specify both your school email address and your school email provider code"}, Messages)
         Fill(f.txtProvider, "mail.school.example")
         Assert.Equal("mail.school.example", gw.get_default("Provider"))
+    End Sub
+
+    <Fact>
+    Public Sub Address_typed_on_the_email_tab_is_the_one_selected()
+        Dim f = Prints()
+        Student("Smith", "Anna", "12")
+        f.cmdPredesigned.PerformClick()
+        f.optList1.Checked = True
+        f.cmdGeneratelist.PerformClick()
+        f.cmdEmail.PerformClick()
+        f.TextBox5.Text = "admin@work.example"
+        Raise(f.TextBox5, "KeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal({"admin@work.example"}, f.lstEmails.SelectedItems.Cast(Of String).ToArray())
     End Sub
 
     <Fact>
@@ -425,6 +479,18 @@ Public Class PrintsTests
         f.cmdTEC.PerformClick()
         f.cmdTECGenerate.PerformClick()
         Assert.Contains("There are no placements waiting for a TEC return", Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TEC_return_learning_plan_gives_each_standards_credits()
+        Dim f = Prints()
+        Dim lKid = Student("Smith", "Anna", "12")
+        Dim lPlace = Placement(lKid, Employer("Acme"), "Shop work", "01/02/2024", "")
+        Run("Insert into [Placement units] ([Student ID], [Placement ID], [Unit], [Version], [Title], [Level], [Credits]) values (?, ?, '497', 5, 'Serve customers', '2', '4')", lKid, lPlace)
+        f.cmdTEC.PerformClick()
+        Application.DoEvents()
+        f.cmdTECGenerate.PerformClick()
+        Assert.Contains("497" & vbCrLf & "Serve customers" & vbCrLf & "2" & vbCrLf & "4" & vbCrLf, f.cpd2.Text)
     End Sub
 
     <Fact>

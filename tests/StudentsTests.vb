@@ -108,6 +108,20 @@ Public Class StudentsTests
     End Sub
 
     <Fact>
+    Public Sub The_photo_named_by_the_folder_and_format_is_shown()
+        Dim sDir = TempDir()
+        Call New Drawing.Bitmap(4, 4).Save(Path.Combine(sDir, "123456789.png"), Drawing.Imaging.ImageFormat.Png)
+        Dim f = Students(Sub()
+                             Student("Brown", "Liam", "13")
+                             gw.save_default("Picdir", sDir)
+                             gw.save_default("Picformat", "NSID.jpg  eg  '135798642.png'")
+                         End Sub)
+        Pick(f, "Brown")
+        Assert.NotNull(f.picPhoto.Image)
+        Directory.Delete(sDir, True)
+    End Sub
+
+    <Fact>
     Public Sub Next_and_back_walk_the_list_and_a_deleted_student_takes_his_records()
         Dim f = Students()
         Dim lBrown = Student("Brown", "Liam", "13")
@@ -272,6 +286,35 @@ Public Class StudentsTests
         f.vsiStudent.SelectedIndex = 1
         f.Button19.PerformClick()
         Assert.Equal(f.PictureBox5.Right, f.Panel20.Width)
+    End Sub
+
+    <Fact>
+    Public Sub A_visit_typed_prints_whole_on_the_learning_plan()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Run("Insert into [Placements] ([Student ID], [Title]) values (?, 'Builder')", l)
+        Happy(124)
+        f.cmdGateway.PerformClick()
+        Placement(f, "Brown")
+        f.grdVisits.Cell(1, 1).Text = "Ms Jones"
+        f.grdVisits.Cell(1, 2).Text = "05/03/2025"
+        Raise(f.grdVisits, "Leave")
+        Raise(f.PictureBox5, "Click")
+        f.cmdForms11.PerformClick()
+        Assert.Contains("Ms Jones" & vbCrLf & "05/03/2025", f.cpd1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub The_enrolment_form_prints_the_weeks_and_the_hours_per_week()
+        Dim f = Students()
+        Dim l = Student("Brown", "Liam", "13")
+        Run("Insert into [Placements] ([Student ID], [Title], [Duration], [Hours], [Times]) values (?, 'Builder', '12 weeks', '20', '9am-2pm')", l)
+        f.cmdGateway.PerformClick()
+        Placement(f, "Brown")
+        Raise(f.PictureBox5, "Click")
+        f.cmdForms0.PerformClick()
+        Assert.Contains("12 weeks (weeks)" & vbCrLf, f.cpd1.Text)
+        Assert.Contains("20 (hours)" & vbCrLf, f.cpd1.Text)
     End Sub
 
     ' ---------------------------------------------------------------- courses and results

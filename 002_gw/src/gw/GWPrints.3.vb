@@ -170,7 +170,7 @@ Partial Module GWPrints
         If rsT3.Rows.Count > 0 Then
             For i = 0 To rsT3.Rows.Count - 1
                 sTable = "<0.8|<3.0|<0.6|<0.6|<2.0|"
-                sRow = "" & rsT3.Rows(i)(3) & "|" & rsT3.Rows(i)(5) & "|" & rsT3.Rows(i)(6) & "|" & rsT3.Rows(i)(6) & "|"
+                sRow = "" & rsT3.Rows(i)(3) & "|" & rsT3.Rows(i)(5) & "|" & rsT3.Rows(i)(6) & "|" & rsT3.Rows(i)(7) & "|"
                 rendertable(cpd, sTable, sRow, 8, False, Color.White, 0, "", False)
             Next
         End If
@@ -228,7 +228,7 @@ Partial Module GWPrints
                     If rsT2.Rows.Count > 0 Then
                         For j = 0 To rsT2.Rows.Count - 1
                             sTable = "<0.8|<3.0|<0.6|<0.6|<2.0|"
-                            sRow = "" & rsT2.Rows(j)(3) & "|" & rsT2.Rows(j)(5) & "|" & rsT2.Rows(j)(6) & "|" & rsT2.Rows(j)(6) & "|"
+                            sRow = "" & rsT2.Rows(j)(3) & "|" & rsT2.Rows(j)(5) & "|" & rsT2.Rows(j)(6) & "|" & rsT2.Rows(j)(7) & "|"
                             rendertable(cpd, sTable, sRow, 8, False, Color.White, 0, "", False)
                         Next
                     End If
@@ -573,7 +573,6 @@ Partial Module GWPrints
                     sVisits = sRight(sVisits, Len(sVisits) - i)
                     'render line
                     If sLeft(sLine, 1) <> "*" Then
-                        sLine = sRight(sLine, Len(sLine) - 1)
                         i = InStr(sLine, "|")
                         If i > 0 Then
                             sOne = sLeft(sLine, i - 1) & "|"

@@ -440,12 +440,12 @@ Partial Module GWPrints
             cpd.RenderDirectText(73, 243, S, 137, 30, lDocstyleA20B)
             S = specs.sPec(105)
             cpd.RenderDirectText(35, 262, S, 137, 30, lDocstyleA20B)
-            S = specs.sPec(108)
+            S = specs.sPec(107)
             ' Weeks and hours are printed only when present, each with its unit in brackets.
             If S <> "" Then
                 cpd.RenderDirectText(65, 268, S & " (weeks)", 137, 30, lDocstyleA20B)
             End If
-            S = specs.sPec(107)
+            S = specs.sPec(108)
             If S <> "" Then
                 cpd.RenderDirectText(65, 276, S & " (hours)", 137, 30, lDocstyleA20B)
             End If

@@ -41,7 +41,7 @@ Partial Module GWPrints
             ' If the logo file is missing, no image is drawn, but AdvanceBlockFlow(6) still runs.
             If Dir(sApppath & "\" & sLogoname) <> "" Then
                 Dim img As System.Drawing.Image
-                img = System.Drawing.Image.FromFile(sApppath & "\" & sLogoname)
+                img = System.Drawing.Image.FromFile(IO.Path.Combine(sApppath, sLogoname))
                 Dim renderImage As New C1.C1PrintDocument.RenderImage(cpd)
 
                 renderImage.Style.ImageAlign.StretchHorz = True

@@ -2979,7 +2979,7 @@ Partial Public Class frmGWPrints
 
             ElseIf optList22.Checked Or optList23.Checked Then
                 ' List of employers with details
-                print_employers()
+                print_employers(iStudentcount)
 
             ElseIf optList21.Checked Then
                 ' list of providers with standards

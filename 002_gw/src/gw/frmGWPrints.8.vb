@@ -94,7 +94,7 @@ Partial Public Class frmGWPrints
     ''' </summary>
     Private Sub move_logo()
         Dim dScale As Double = Panel14.Width / If(optDocPortrait.Checked, 827, 1327)
-        Dim sLogo As String = sApppath & "\" & sDocDetails(4)
+        Dim sLogo As String = IO.Path.Combine(sApppath, sDocDetails(4))
         picLogoFrame.SetBounds(CInt(iLogoLeft * dScale), CInt(iLogoTop * dScale), CInt(iLogowidth * dScale), CInt(iLogoheight * dScale))
         If picLogoFrame.Image Is Nothing AndAlso sDocDetails(4) <> "" AndAlso Dir(sLogo) <> "" Then picLogoFrame.Image = Image.FromFile(sLogo)
         picLogoFrame.Visible = sDocDetails(4) <> ""
@@ -157,8 +157,9 @@ Partial Public Class frmGWPrints
     ''' <summary>
     ''' Lists 22 and 23: this year's employers and those of the years marked in grdYears3 (non-current
     ''' ones only when asked), by name or by category; list 23 adds each employer's placements.
+    ''' iCount counts employers.
     ''' </summary>
-    Private Sub print_employers()
+    Private Sub print_employers(ByRef iCount As Integer)
         Dim sCurrent As String = sRight(frmGWMain.lblYear.Text, 4)
         Dim sYears As String = sCurrent
         Dim sHold As String = dbname
@@ -211,6 +212,7 @@ Partial Public Class frmGWPrints
         bPrintstarted = True
         rendertable(cpd2, sFmt, "Employer|Postal address|Physical address|Contact details|", 9, True, Color.PaleGoldenrod, 0, "", False)
         For j = 1 To grdHold.Rows - 1
+            iCount = iCount + 1
             If chkBycat.Checked And grdHold.Cell(j, 5).Text <> sCategory Then
                 sCategory = grdHold.Cell(j, 5).Text
                 cpd2.RenderBlockText(vbCr & "Category : " & sCategory & vbCr & vbCr, lDocstyleA14B)

@@ -597,7 +597,7 @@ Partial Public Class frmGWPrints
     Private Sub TextBox5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox5.KeyDown
         If e.KeyCode = Keys.Enter And Trim(TextBox5.Text) <> "" Then
             lstEmails.Items.Add(Trim(TextBox5.Text))
-            lstEmails.SelectedIndex = lstEmails.Items.Count - 1
+            lstEmails.SelectedIndex = lstEmails.Items.IndexOf(Trim(TextBox5.Text))
             TextBox5.Text = ""
         End If
     End Sub
@@ -1002,7 +1002,7 @@ Partial Public Class frmGWPrints
         If ofd1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         sName = IO.Path.GetFileName(ofd1.FileName)
         If Dir(sApppath & "\" & sName) = "" Then FileCopy(ofd1.FileName, sApppath & "\" & sName)
-        Using img As Image = Image.FromFile(sApppath & "\" & sName)
+        Using img As Image = Image.FromFile(IO.Path.Combine(sApppath, sName))
             grdDocs.Cell(iDocrow, 4).Text = img.Width
             grdDocs.Cell(iDocrow, 5).Text = img.Height
         End Using

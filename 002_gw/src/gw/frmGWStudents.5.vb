@@ -188,7 +188,7 @@ Partial Public Class frmGWStudents
             ' from the Picdir and Picformat defaults.
             If Not sPhoto = "" And Not Dir(sPhoto) = "" Then
                 ' Image.FromFile keeps the file open while the image is in use.
-                picPhoto.Image = System.Drawing.Image.FromFile(sPhoto)
+                picPhoto.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(sPhoto))
             Else
 
                 sDir = get_default("Picdir")
@@ -387,7 +387,7 @@ Partial Public Class frmGWStudents
                     ' Dir returns an empty string when the file is not there.
                     If Not sName = "" AndAlso Not Dir(sName) = "" Then
                         sPhoto = sName
-                        picPhoto.Image = System.Drawing.Image.FromFile(sName)
+                        picPhoto.Image = System.Drawing.Image.FromFile(IO.Path.GetFullPath(sName))
                         ' Only paths of 50 characters or fewer are written back to [Photo]. A
                         ' longer path is still shown, but it is rebuilt from the pattern on every
                         ' load.

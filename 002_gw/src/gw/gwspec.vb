@@ -62,7 +62,8 @@ Public Class gwspec
             Case 101 : Return v(1, 3)
             Case 102 : Return v(1, "Pathway")
             Case 103 : Return v(1, 4)
-            Case 105 To 108 : Return v(1, n - 100)
+            Case 105 To 107 : Return v(1, n - 100)
+            Case 108 : Return v(1, "Hours")
             Case 159 : Return sYr
             Case 100 To 199 : Return emp(n)
             Case 201 To 212 : Return v(3, n - 200)
