@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' The programs and servers outside, through their stand-ins under stubs/: MUSAC's cm.mdb and the
-''' mail server.
+''' The programs and servers outside, through their stand-ins under stubs/: MUSAC's cm.mdb, KAMAR's
+''' selbetor.csv and the mail server.
 ''' </summary>
 Public Class OutsideTests
     ' A file under the checkout's stubs/ folder, found above the tests' folder.
@@ -15,6 +15,42 @@ Public Class OutsideTests
         Return Path.Combine(d.FullName, "stubs", sName)
     End Function
 
+    ''' <summary>A folder holding MUSAC's cm.mdb made from the stand-in's schema and sample school.</summary>
+    Private Function Musac() As String
+        Dim sDir As String = TempDir()
+        Dim p As New Diagnostics.ProcessStartInfo("sqlite3", """" & Path.Combine(sDir, "cm.mdb") & """ "".read '" & StubFile("musac/cm.sql") & _
+                                                  "'"" "".read '" & StubFile("musac/sample.sql") & "'""")
+        p.UseShellExecute = False
+        Diagnostics.Process.Start(p).WaitForExit()
+        Return sDir
+    End Function
+
+    ''' <summary>Runs act with the KAMAR export beside gw.exe, then takes it away.</summary>
+    Private Sub WithKamar(ByVal act As Action)
+        File.Copy(StubFile("kamar/selbetor.csv"), Path.Combine(AppDir, "selbetor.csv"), True)
+        Try
+            act()
+        Finally
+            File.Delete(Path.Combine(AppDir, "selbetor.csv"))
+            gw.bKamar = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Starts on the school system sCMPath (MUSAC's folder or "KAMAR") with Brown, NSN 987654321, in
+    ''' Gateway, and opens Utilities on its update tab.
+    ''' </summary>
+    Private Function Update(ByVal sCMPath As String) As gw.frmGWUtilities
+        Dim m = Start()
+        gw.save_default("CMPath", sCMPath)
+        gw.bKamar = sCMPath = "KAMAR"
+        Run("Insert into [Students] ([Family name], [First names], [NSN]) values ('Brown', 'Liam', '987654321')")
+        m.cmdUtilities.PerformClick()
+        Dim u = My.MyProject.Forms.frmGWUtilities
+        u.cmdUpdate.PerformClick()
+        Return u
+    End Function
+
     ''' <summary>Presses and releases the mouse on the row of the list that holds sFamily.</summary>
     Private Sub Pick(ByVal g As FlexCell.Grid, ByVal sFamily As String)
         ClickCell(g, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = sFamily), 1)
@@ -22,11 +58,7 @@ Public Class OutsideTests
 
     <Fact>
     Public Sub A_student_picked_from_MUSAC_comes_in_with_the_NSN_and_year_it_holds()
-        Dim sDir As String = TempDir()
-        Dim p As New Diagnostics.ProcessStartInfo("sqlite3", """" & Path.Combine(sDir, "cm.mdb") & """ "".read '" & StubFile("musac/cm.sql") & _
-                                                  "'"" "".read '" & StubFile("musac/sample.sql") & "'""")
-        p.UseShellExecute = False
-        Diagnostics.Process.Start(p).WaitForExit()
+        Dim sDir As String = Musac()
         Start()
         gw.save_default("CMPath", sDir & "\")
         CloseAll()
@@ -41,6 +73,50 @@ Public Class OutsideTests
         Dim dt = Table("Select [First names], [Year], [NSN] from [Students] where [Family name] = 'Brown'")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal({"Liam", "13", "987654321"}, dt.Rows(0).ItemArray.Select(Function(o) "" & o.ToString).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub A_student_picked_from_KAMAR_comes_in_with_the_salutation_of_the_export()
+        WithKamar(Sub()
+                      Dim m = Start()
+                      gw.bKamar = True
+                      m.cmdStudents.PerformClick()
+                      Dim f = My.MyProject.Forms.frmGWStudents
+                      f.cmdSMS.PerformClick()
+                      Pick(f.grdPickkids, "Walker")
+                      Assert.Equal("Mr and Mrs Walker", Value("Select [Salutation] from [Students] where [Family name] = 'Walker'"))
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub The_MUSAC_update_keeps_each_students_own_missing_standard()
+        Dim u = Update(Musac())
+        Run("Insert into [Students] ([Family name], [First names], [NSN]) values ('Walker', 'Aroha', '123456789')")
+        u.cmdMusac1.PerformClick()
+        Assert.Equal("123456789|A;987654321|E", Value("Select group_concat([StudentNSN] || '|' || [Result], ';') from (Select * from [Missing_Standards] where [Standard] = '497' order by [StudentNSN])"))
+    End Sub
+
+    <Fact>
+    Public Sub After_the_update_routine_By_Class_brings_in_a_class_from_MUSAC_and_from_KAMAR()
+        Dim sIDs = "Select group_concat([Family name] || ' ' || [Local ID], '|') from [Students]"
+        Update(Musac()).cmdMusac2.PerformClick()
+        My.MyProject.Forms.frmGWMain.cmdStudents.PerformClick()
+        WithDialog(Of gw.frmGWCMCLasses)(Sub(d)
+                                              Raise(d, "Activated")
+                                              Dim g = d.grdOptions
+                                              ClickCell(g, Enumerable.Range(1, g.Rows - 1).First(Function(i) g.Cell(i, 1).Text = "GW12A"), 1)
+                                              d.cmdOK.PerformClick()
+                                          End Sub, Sub() My.MyProject.Forms.frmGWStudents.cmdClass.PerformClick())
+        Assert.Equal("Brown 2|Walker 1", Value(sIDs))
+        WithKamar(Sub()
+                      Update("KAMAR").cmdKamar2.PerformClick()
+                      My.MyProject.Forms.frmGWMain.cmdStudents.PerformClick()
+                      WithDialog(Of gw.frmGWKamar)(Sub(d)
+                                                       d.clbClasses.SetItemChecked(d.clbClasses.Items.IndexOf("12GW"), True)
+                                                       d.cmdOK.PerformClick()
+                                                   End Sub, Sub() My.MyProject.Forms.frmGWStudents.cmdClass.PerformClick())
+                      Assert.Equal("Brown 1002|Walker 1001", Value(sIDs))
+                  End Sub)
     End Sub
 
     <Fact>

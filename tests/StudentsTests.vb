@@ -42,20 +42,6 @@ Public Class StudentsTests
         ClickCell(f.grdPlacements, 1, 1)
     End Sub
 
-    ''' <summary>Runs act while a timer does what a person does in the dialog of type T.</summary>
-    Private Sub WithDialog(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action)
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each d In Application.OpenForms.OfType(Of T)().Where(Function(x) x.Visible).ToArray()
-                                     tmr.Stop()
-                                     answer(d)
-                                 Next
-                             End Sub
-        tmr.Start()
-        act()
-        tmr.Dispose()
-    End Sub
-
     ' ---------------------------------------------------------------- the student
 
     <Fact>

@@ -92,6 +92,20 @@ Public Module Support
         Next
     End Sub
 
+    ''' <summary>Runs act while a timer does what a person does in the dialog of type T.</summary>
+    Public Sub WithDialog(Of T As Form)(ByVal answer As Action(Of T), ByVal act As Action)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each d In Application.OpenForms.OfType(Of T)().Where(Function(x) x.Visible).ToArray()
+                                     tmr.Stop()
+                                     answer(d)
+                                 Next
+                             End Sub
+        tmr.Start()
+        act()
+        tmr.Dispose()
+    End Sub
+
     ''' <summary>Raises a control's event through its own On... method, as Windows does.</summary>
     Public Sub Raise(ByVal c As Control, ByVal sEvent As String, Optional ByVal e As EventArgs = Nothing)
         c.GetType().GetMethod("On" & sEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {If(e, EventArgs.Empty)})

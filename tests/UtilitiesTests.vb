@@ -128,6 +128,20 @@ Public Class UtilitiesTests
         Assert.EndsWith("gw2024.mdb", gw.dbname)
     End Sub
 
+    <Fact>
+    Public Sub Rollover_into_an_existing_year_makes_all_employers_non_current_when_chosen()
+        Dim m = Start({"2024", "2025"}, "2024")
+        Exec("Insert into [Employers] ([Employer], [Current]) Values ('Acme', 1)")
+        Dim u = Utilities(m)
+        u.cmdEOY.PerformClick()
+        u.optEmp3.Checked = True
+        Answers.Enqueue(DialogResult.No)
+        Answers.Enqueue(DialogResult.No)
+        u.cmdRollover.PerformClick()
+        Pump(Function() Messages.Where(Function(s) s.StartsWith("All done!")).Count() = 2)
+        Assert.Equal("False", Value("Select [Current] from [Employers] where [Employer] = 'Acme'", "2025"))
+    End Sub
+
     ' ---- emails, backup ----
 
     <Fact>
@@ -383,6 +397,18 @@ Public Class UtilitiesTests
     End Sub
 
     <Fact>
+    Public Sub A_note_right_clicked_is_deleted()
+        Dim m = Start()
+        Exec("Insert into [Notes] ([Date], [Details]) Values ('01/02/2025', 'Ring'), ('02/02/2025', 'Write')")
+        Dim u = Utilities(m)
+        u.cmdNotes.PerformClick()
+        ClickCell(u.grdNotes, 1, 1, MouseButtons.Right)
+        Assert.Equal("Do you wish to remove this entry?", Messages.Last())
+        Assert.Equal("Write", Value("Select group_concat([Details]) from [Notes]"))
+        Assert.Equal("Write", u.grdNotes.Cell(1, 2).Text)
+    End Sub
+
+    <Fact>
     Public Sub Audit_trail_shows_the_newest_entry_first()
         Dim m = Start()
         Exec("Insert into [Audit Trail] ([Date], [User], [Details]) Values ('01/02/2025', 'ann', 'Added Smith'), ('02/02/2025', 'bob', 'Deleted Jones')")
@@ -437,6 +463,21 @@ Public Class UtilitiesTests
         p.Button1.PerformClick()
         Assert.Contains("Gateway Progress Report for", p.cpd1.Text)
         Assert.Contains("Number of credits passed" & vbCrLf & "9", p.cpd1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Progress_report_leaves_out_course_standards_marked_X_and_prints_the_students_taking_standards()
+        Dim m = Start()
+        Exec("Insert into [Students] ([Family name]) Values ('A'), ('B')")
+        Exec("Insert into [Placement units] ([Student ID], [Credits], [Result]) Values (1, '4', 'A')")
+        Exec("Insert into [Student course units] ([Student ID], [Credits], [Result]) Values (2, '5', 'X')")
+        m.cmdProgress.PerformClick()
+        Application.DoEvents()
+        Dim p = My.MyProject.Forms.frmGWProgress
+        Assert.Equal({"1", "4", "1"}, {p.txtResults1.Text, p.txtResults5.Text, p.txtResults9.Text})
+        gw.save_default("Margins 0", "20|20|10|10|Happy")
+        p.Button1.PerformClick()
+        Assert.Contains("Number of students taking standards" & vbCrLf & "1", p.cpd1.Text)
     End Sub
 
     <Fact>

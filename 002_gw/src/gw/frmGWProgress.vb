@@ -132,9 +132,8 @@ Public Class frmGWProgress
                 da.FillDataTable(dt2)
                 If dt2.Rows.Count > 0 Then
                     For y = 0 To dt2.Rows.Count - 1
-                        ' Course units also use column 11 for the "X" exclusion, but the pass
-                        ' result comes from column 8.
-                        If "" & dt2.Rows(y)(11) <> "X" Then
+                        ' Course units keep the result, "X" included, in column 8.
+                        If "" & dt2.Rows(y)(8) <> "X" Then
                             If b = False Then txtResults9.Text = "" & Val("" & txtResults9.Text) + 1       'number of candidates
                             txtResults1.Text = "" & Val("" & txtResults1.Text) + 1                       'number of standard units taken
                             txtResults5.Text = "" & Val("" & txtResults5.Text) + Val("" & dt2.Rows(y)(7))
@@ -241,7 +240,7 @@ Public Class frmGWProgress
             Select Case I
                 Case 0
                     rt.Body.Cell(0, 0).RenderText.Text = "Number of students taking standards"
-                    rt.Body.Cell(0, 1).RenderText.Text = "" & txtResults0.Text
+                    rt.Body.Cell(0, 1).RenderText.Text = "" & txtResults9.Text
                 Case 1
                     rt.Body.Cell(0, 0).RenderText.Text = "Number of placements taken"
                     rt.Body.Cell(0, 1).RenderText.Text = "" & txtResults11.Text

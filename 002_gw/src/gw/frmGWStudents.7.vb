@@ -505,9 +505,7 @@ Partial Public Class frmGWStudents
             ' unchanged and cuts a 60-character name to its first 50; Trim then drops the padding.
             sSDetails(19) = Trim(sLeft(txtCG1Name.Text & Space(50), 50))
             sSDetails(31) = Trim(sLeft(txtCG2Name.Text & Space(50), 50))
-            ' Stores the text "True" or "False", true when the salutation matches the first
-            ' caregiver name after the same 50-character cut.
-            sSDetails(36) = (sSDetails(19) = Trim(sLeft(txtSalutation.Text & Space(50), 50)))
+            sSDetails(36) = Trim(sLeft(txtSalutation.Text & Space(50), 50))
             sSDetails(29) = txtDateofbirth.Text
             ' -999 marks a student that has no saved record yet.
             lCurrid = -999

@@ -88,18 +88,6 @@ Partial Public Class frmGWUtilities
             Dim m As Integer
             Dim Wdab As WDABase
             Dim dt As System.Data.DataTable
-            If optEmp2.Checked = True Then
-
-                Wdab = New WDABase
-                Wdab.update("Update [Employers] set [Current] = True")
-                Wdab.Dispose()
-
-            ElseIf optEmp3.Checked = True Then
-                Wdab = New WDABase
-                Wdab.update("Update [Employers] set [Current] = False")
-                Wdab.Dispose()
-
-            End If
             dbname = sNewdb
 
             Wdab = New WDABase
@@ -190,6 +178,18 @@ Partial Public Class frmGWUtilities
                 Wdab.Dispose()
 
             Next i
+            If optEmp2.Checked = True Then
+
+                Wdab = New WDABase
+                Wdab.update("Update [Employers] set [Current] = True")
+                Wdab.Dispose()
+
+            ElseIf optEmp3.Checked = True Then
+                Wdab = New WDABase
+                Wdab.update("Update [Employers] set [Current] = False")
+                Wdab.Dispose()
+
+            End If
 
             lblProg2.BackColor = Color.FromArgb(235, 241, 255)
             lblProg3.BackColor = Color.PaleGreen

@@ -433,7 +433,7 @@ Partial Public Class frmGWUtilities
 
                             cc1 = New WDABase               ' Does Missing_Standards row exists?
                             cc1.OpenConnection("")
-                            cc1.SQL = "Select * from [Missing_Standards] where [Standard] = '" & Val(sLeft(sStandards(z, 0), 5)).ToString & "' and [Version] = '" & Val(Mid(sStandards(z, 0), 6, 2)).ToString & "'"
+                            cc1.SQL = "Select * from [Missing_Standards] where [StudentNSN] = '" & Replace(songoalfile, "'", "''") & "' and [Standard] = '" & Val(sLeft(sStandards(z, 0), 5)).ToString & "' and [Version] = '" & Val(Mid(sStandards(z, 0), 6, 2)).ToString & "'"
                             cc1.InitialiseCommand()
                             cc1.InitialiseDataAdapter()
                             dsubjectlevel = New System.Data.DataTable
@@ -443,7 +443,7 @@ Partial Public Class frmGWUtilities
                                 ' Do not update if already manually ticked from Gateway
                                 If "" & dsubjectlevel.Rows(0)(6) <> "X" Then
                                     rcc1 = New WDABase
-                                    rcc1.update("Update [Missing_Standards] set [Result] = '" & Replace(sStandards(z, 1), "'", "''") & "' where [Standard] = '" & Val(sLeft(sStandards(z, 0), 5)).ToString & "' and [Version] = '" & Val(Mid(sStandards(z, 0), 6, 2)).ToString & "'")
+                                    rcc1.update("Update [Missing_Standards] set [Result] = '" & Replace(sStandards(z, 1), "'", "''") & "' where [StudentNSN] = '" & Replace(songoalfile, "'", "''") & "' and [Standard] = '" & Val(sLeft(sStandards(z, 0), 5)).ToString & "' and [Version] = '" & Val(Mid(sStandards(z, 0), 6, 2)).ToString & "'")
                                     rcc1.Dispose()
                                 End If
                             Else

@@ -68,6 +68,17 @@ Partial Public Class frmGWUtilities
         load_notes()
     End Sub
 
+    ''' <summary>A right click on a note offers to delete it.</summary>
+    Private Sub grdNotes_MouseDown(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles grdNotes.MouseDown
+        Dim iRow As Integer = grdNotes.MouseRow
+        If e.Button = MouseButtons.Right And iRow > 0 AndAlso grdNotes.Cell(iRow, 0).Text <> "" Then
+            If MsgBox("Do you wish to remove this entry?", vbYesNoCancel) = vbYes Then
+                run_sql("Delete from [Notes] where [ID] = ?", Val(grdNotes.Cell(iRow, 0).Text))
+                load_notes()
+            End If
+        End If
+    End Sub
+
     Private Sub cmdAudit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAudit.Click
         clear_buttons()
         cmdAudit.BackColor = Color.Moccasin
@@ -134,7 +145,8 @@ Partial Public Class frmGWUtilities
     End Function
 
     ''' <summary>
-    ''' Updates each student's names and year from MUSAC, finding the student by NSN.
+    ''' Updates each student's names, year and local ID (the MUSAC row) from MUSAC, finding the student
+    ''' by NSN; then classes may be attached ("Locals loaded").
     ''' </summary>
     Private Sub cmdMusac2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMusac2.Click
         Dim lRow As Long
@@ -152,6 +164,7 @@ Partial Public Class frmGWUtilities
             If lRow = 0 Then
                 lstChanges.Items.Add("Not found in MUSAC : " & lblWho.Text)
             Else
+                run_sql("Update [Students] set [Local ID] = ? where [ID] = ?", "" & lRow, r(0))
                 sFamily = retrievexMUSAC(1, 1, lRow, "cm.mdb")
                 sFirst = retrievexMUSAC(2, 1, lRow, "cm.mdb")
                 sYr = retrievexMUSAC(16, 0, lRow, "cm.mdb")
@@ -163,6 +176,7 @@ Partial Public Class frmGWUtilities
                 End If
             End If
         Next
+        save_default("Locals loaded", "Y")
         lstChanges.Items.Add("Process complete")
         lblWho.Text = "Process complete"
     End Sub
@@ -235,8 +249,8 @@ Partial Public Class frmGWUtilities
 
     ''' <summary>
     ''' Updates each student's basic details from the S lines of selbetor.csv, finding the student by
-    ''' NSN (fields: 5 family name, 6/7 preferred, 8/9 first names, 13 year, 14 gender, 17 date of
-    ''' birth, 23 phone, 24 email, 25-28 address, 29 postcode).
+    ''' NSN (fields: 2 local ID, 5 family name, 6/7 preferred, 8/9 first names, 13 year, 14 gender,
+    ''' 17 date of birth, 23 phone, 24 email, 25-28 address, 29 postcode); then classes may be attached.
     ''' </summary>
     Private Sub cmdKamar2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdKamar2.Click
         Dim s() As String
@@ -257,12 +271,13 @@ Partial Public Class frmGWUtilities
                     s(13) = sLeft(s(13), 1)
                     If s(13) <> "M" And s(13) <> "F" Then s(13) = "D"
                     If IsDate(s(16)) Then s(16) = Format(CDate(s(16)), "dd/MM/yyyy")
-                    run_sql("Update [Students] set [Family name] = ?, [First names] = ?, [Preferred name] = ?, [Year] = ?, [Gender] = ?, [Date of birth] = ?, [Home phone] = ?, [Email] = ?, [Address1] = ?, [Address2] = ?, [Address3] = ?, [Address4] = ?, [Postcode] = ? where [ID] = ?", _
-                        s(4), s(8), s(6), s(12), s(13), s(16), s(22), s(23), s(24), s(25), s(26), s(27), s(28), dt.Rows(0)(0))
+                    run_sql("Update [Students] set [Family name] = ?, [First names] = ?, [Preferred name] = ?, [Year] = ?, [Gender] = ?, [Date of birth] = ?, [Home phone] = ?, [Email] = ?, [Address1] = ?, [Address2] = ?, [Address3] = ?, [Address4] = ?, [Postcode] = ?, [Local ID] = ? where [ID] = ?", _
+                        s(4), s(8), s(6), s(12), s(13), s(16), s(22), s(23), s(24), s(25), s(26), s(27), s(28), s(1), dt.Rows(0)(0))
                     lstKamar.Items.Add("Updated " & s(4) & ", " & s(8))
                 End If
             End If
         Next
+        save_default("Locals loaded", "Y")
         lstKamar.Items.Add("Process complete")
     End Sub
 
