@@ -331,6 +331,8 @@ Public Class PrintsTests
                                      d.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
                                  Next
                              End Sub
+        ' The dialog opens in the picture's folder, as a person goes there first.
+        f.ofd1.InitialDirectory = Path.GetDirectoryName(sPng)
         tmr.Start()
         Try
             Raise(f.txtLogo, "Click")
