@@ -453,6 +453,10 @@ Public Class PrintsTests
             Dim sMail = File.ReadAllText(Directory.GetFiles(sDir, "*.eml").Single())
             Assert.Matches("(?m)^To: .*anna@school\.example", sMail)
             Assert.Contains("Basic Student Information " & Format(Today, "ddMMyyyy") & ".pdf", sMail)
+            ' The sent document is let go, so it can be saved again.
+            f.cmdPredesigned.PerformClick()
+            f.cmdGeneratelist.PerformClick()
+            f.cmdPDF.PerformClick()
         Finally
             Diagnostics.Process.Start("kill", CStr(oSink.Id)).WaitForExit()
         End Try

@@ -642,8 +642,13 @@ Partial Public Class frmGWPrints
                     oMail.Subject = If(txtSubject.Text = "", IO.Path.GetFileNameWithoutExtension(sClicked), txtSubject.Text)
                     oMail.Body = If(txtEmailMessage.Text = "", "Please find attached a document relating to your Gateway programme", txtEmailMessage.Text)
                     oMail.Attachments.Add(New System.Net.Mail.Attachment(sClicked))
-                    .Send(oMail)
-                    oMail.Dispose()
+                    Try
+                        .Send(oMail)
+                    Finally
+                        ' Under Mono, disposing the message leaves the attachment's file open.
+                        oMail.Attachments(0).Dispose()
+                        oMail.Dispose()
+                    End Try
                 Next
             End With
             MsgBox("The email has been sent")
