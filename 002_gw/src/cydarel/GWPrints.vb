@@ -50,12 +50,12 @@ Partial Module GWPrints
             ' feeds neither.
             If Val(grdsds.Cell(i, 3).Text) > 1 Then
                 iCounts(5) = iCounts(5) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(10) = iCounts(10) + Val(grdsds.Cell(i, 11).Text)
                 End If
             ElseIf Val(grdsds.Cell(i, 3).Text) = 1 Then
                 iCounts(11) = iCounts(11) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(12) = iCounts(12) + Val(grdsds.Cell(i, 11).Text)
                 End If
             End If
@@ -64,25 +64,25 @@ Partial Module GWPrints
             a = "|" & grdsds.Cell(i, 1).Text & "|"
             If InStr(strLines(1), a) > 0 Then
                 iCounts(1) = iCounts(1) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(6) = iCounts(6) + Val(grdsds.Cell(i, 11).Text)
                 End If
             End If
             If InStr(strLines(2), a) > 0 Then
                 iCounts(2) = iCounts(2) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(7) = iCounts(7) + Val(grdsds.Cell(i, 11).Text)
                 End If
             End If
             If InStr(strLines(3), a) > 0 Then
                 iCounts(3) = iCounts(3) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(8) = iCounts(8) + Val(grdsds.Cell(i, 11).Text)
                 End If
             End If
             If InStr(strLines(4), a) > 0 Then
                 iCounts(4) = iCounts(4) + Val(grdsds.Cell(i, 11).Text)
-                If InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
+                If grdsds.Cell(i, 10).Text <> "" And InStr("AME", grdsds.Cell(i, 10).Text) > 0 And grdsds.Cell(i, 11).Text <> "" Then
                     iCounts(9) = iCounts(9) + Val(grdsds.Cell(i, 11).Text)
                 End If
             End If
