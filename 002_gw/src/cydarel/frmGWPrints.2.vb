@@ -284,13 +284,13 @@ Partial Public Class frmGWPrints
         Else
             If grdPrintdocs.Cell(iRow1, 9).BackColor = Color.Aqua Then
                 ' The state of the whole range follows the pressed row, not each row's own state.
-                ' For counts upward only, so when the mouse is released above the pressed row the
-                ' loop does not run and no row changes.
-                For irow = iRow1 To iRow2
+                ' The loop steps toward the released row, so a drag in either direction covers
+                ' every row in the range.
+                For irow = iRow1 To iRow2 Step Math.Sign(iRow2 - iRow1)
                     grdPrintdocs.Cell(irow, 9).BackColor = Color.White
                 Next
             Else
-                For irow = iRow1 To iRow2
+                For irow = iRow1 To iRow2 Step Math.Sign(iRow2 - iRow1)
                     grdPrintdocs.Cell(irow, 9).BackColor = Color.Aqua
                 Next
             End If
@@ -423,6 +423,7 @@ Partial Public Class frmGWPrints
                 sDocDetails(1) = txtTitle.Text
                 With New WDABase
                     .save_document(lDocrec, "")
+                    .Dispose()
                 End With
 
 
