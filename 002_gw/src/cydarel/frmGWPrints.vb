@@ -76,6 +76,7 @@ Partial Public Class frmGWPrints
                         selDt2 = New DataTable
                         selDa2.FillDataTable(selDt2)
 
+                        sStuList2 = ""
                         If selDt2.Rows.Count > 0 Then
                             For iCurrents = 0 To selDt2.Rows.Count - 1
                                 iCurrent(1) = iCurrent(1) + 1
@@ -86,8 +87,8 @@ Partial Public Class frmGWPrints
 
                                 ' The brackets keep IDs distinct, so student 1 is not matched
                                 ' inside "[12]". InStr gives 0 when the ID is absent, and 0 equals
-                                ' False. The list is cleared once per provider, not once per
-                                ' column.
+                                ' False. The list is cleared for each of these columns, so
+                                ' every column counts its own students.
                                 If InStr(sStuList2, "[" & selDt2.Rows(iCurrents).Item(0) & "]") = False Then
                                     iCurrent(3) = iCurrent(3) + 1
                                     sStuList2 = sStuList2 & "[" & selDt2.Rows(iCurrents).Item(0) & "]"
