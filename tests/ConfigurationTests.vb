@@ -326,7 +326,7 @@ Public Class ConfigurationTests
         Dim f = Config()
         Dim lAnna = Student("Smith", "Anna")
         With New gw.WDABase
-            .update("Insert into [Placements] ([Student ID], [Title], [Costs]) values (" & lAnna & ", 'Retail', '01/02/2025|Boots|25.00|Equipment|~')")
+            .update("Insert into [Placements] ([Student ID], [Title], [Costs]) values (" & lAnna & ", 'Retail', '01/02/2025|Boots|25.00|Equipment|~02/02/2025|Gloves|~')")
             .Dispose()
         End With
         Dim sSeen As String = ""
@@ -343,6 +343,7 @@ Public Class ConfigurationTests
         Raise(f.txtStuds7, "Click")
         Assert.StartsWith("Cost Category : Purchase of equipment/clothing", sSeen)
         Assert.Contains("|Smith, Anna|01/02/2025|Placement : Retail|Boots|25.00|", sSeen)
+        Assert.Contains("|Gloves|0.00|", sSeen)
         Assert.EndsWith("|Total cost||||25.00", sSeen)
     End Sub
 

@@ -119,6 +119,7 @@ Public Class frmGWStudentCosts
                                             sType = "Equipment"
                                         End If
                                     Else
+                                        sCost = ""
                                         sType = "Equipment"
                                     End If
                                     ' iWhichlist maps the type name to a category number, and the
@@ -279,6 +280,7 @@ Public Class frmGWStudentCosts
                                             sType = "Equipment"
                                         End If
                                     Else
+                                        sCost = ""
                                         sType = "Equipment"
                                     End If
                                     ii = iWhichlist(sType)
@@ -393,12 +395,13 @@ Public Class frmGWStudentCosts
         wda1.Dispose()
 
         ' The total is rebuilt from the displayed text, not from the source data. sCashformat has
-        ' no thousands separator, so Val reads the whole figure back. For example 1234.5 is shown
+        ' no thousands separator, so the whole figure is parsed back. For example 1234.5 is shown
         ' as "1234.50" and adds 1234.5.
         dTotal = 0
         ' Starting at row 1 skips the header row. Rows with a blank cost add 0.
         For iScount = 1 To grdCosts.Rows - 1
-            dTotal += Val(grdCosts.Cell(iScount, 5).Text)
+            Dim dCell As Decimal
+            If Decimal.TryParse(grdCosts.Cell(iScount, 5).Text, dCell) Then dTotal += dCell
         Next
         ' The total row is always added, showing 0.00 when no costs match.
         grdCosts.Rows = grdCosts.Rows + 1
