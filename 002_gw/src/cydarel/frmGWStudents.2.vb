@@ -303,6 +303,7 @@ Partial Public Class frmGWStudents
         r = New WDABase
         r.update(sql)
         r.Dispose()
+        sDatain = CStr(iIndex)
 
     End Sub
 
@@ -327,7 +328,7 @@ Partial Public Class frmGWStudents
     End Sub
     Private Sub Panel17_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel17.Resize
         ' Stops the outcome box 18 pixels short of Label53 so it does not cover the label.
-        txtOutcome.Width = (Label53.Left - 18)
+        txtOutcome.Width = (Label53.Left - txtOutcome.Left - 18)
         txtOutcome.Height = (Panel17.Height - txtOutcome.Top - 8)
 
         cmbWithdrawn.Width = (Panel17.Width - cmbWithdrawn.Left - 10)
