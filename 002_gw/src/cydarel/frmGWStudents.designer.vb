@@ -174,7 +174,7 @@ Partial Class frmGWStudents
         'Label91
         '
         Me.Label91.AutoSize = True
-        Me.Label91.Location = New System.Drawing.Point(348, 103)
+        Me.Label91.Location = New System.Drawing.Point(348, 25)
         Me.Label91.Name = "Label91"
         Me.Label91.Size = New System.Drawing.Size(73, 16)
         Me.Label91.TabIndex = 1
@@ -183,7 +183,7 @@ Partial Class frmGWStudents
         'Label90
         '
         Me.Label90.AutoSize = True
-        Me.Label90.Location = New System.Drawing.Point(17, 103)
+        Me.Label90.Location = New System.Drawing.Point(17, 25)
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New System.Drawing.Size(87, 16)
         Me.Label90.TabIndex = 0
