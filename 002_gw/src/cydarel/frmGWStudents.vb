@@ -34,7 +34,7 @@ Partial Public Class frmGWStudents
 
         ' The database is read only when the export file is not in use and the path is not one of
         ' the listed placeholder values.
-        If bKamar = False And sCMPath <> "" And sCMPath <> "Not using CM" And sCMPath <> "The Edge" Then
+        If bKamar = False And sCMPath <> "" And sCMPath <> "Not using CM" And sCMPath <> "Neither" And sCMPath <> "The Edge" And sCMPath <> "KAMAR" Then
             ' The grid is filled only once for the life of the form. The flag is set before any
             ' data is read, so a load that fails partway is not retried on a later call.
             If bStudentsloaded = True Then
@@ -448,7 +448,7 @@ Partial Public Class frmGWStudents
             Exit Sub
         End If
 
-        ' Unlike the loader, this test also excludes "Neither" and "KAMAR". If neither branch
+        ' Like the loader, this test also excludes "Neither" and "KAMAR". If neither branch
         ' applies, sTemp stays "" and nothing is attached.
         If sCMPath <> "" And sCMPath <> "Not using CM" And sCMPath <> "Neither" And sCMPath <> "The Edge" And sCMPath <> "KAMAR" Then
             Me.Cursor = Cursors.WaitCursor
