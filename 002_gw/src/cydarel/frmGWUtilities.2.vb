@@ -72,21 +72,29 @@ Partial Public Class frmGWUtilities
                         ' Update record in database
                         ADO = New WDABase
                         ADO.OpenConnection("")
-                        ADO.SQL = "UPDATE [Units] SET [Level] = " & Val(txtLevel.Text) & ", [Credits] = " & Val(txtCredits.Text) & ", [Title] = '" & twinapostrophes(txtTitle.Text) & "', [Domain] = '" & twinapostrophes(txtDomain.Text) & "' where [Id] = " & unitID
-                        ADO.InitialiseCommand()
-                        rowsaffected = ADO.Command.ExecuteNonQuery
-                        ADO.Dispose()
+                        Try
+                            ADO.SQL = "UPDATE [Units] SET [Level] = " & Val(txtLevel.Text) & ", [Credits] = " & Val(txtCredits.Text) & ", [Title] = '" & twinapostrophes(txtTitle.Text) & "', [Domain] = '" & twinapostrophes(txtDomain.Text) & "' where [Id] = " & unitID
+                            ADO.InitialiseCommand()
+                            rowsaffected = ADO.Command.ExecuteNonQuery
+                        Finally
+                            ADO.CloseConnection()
+                            ADO.Dispose()
+                        End Try
                         MsgBox("Unit " & txtCode.Text & " successfully updated.")
                 End Select
             Else
                 ' Add the new record to the database
                 ADO = New WDABase
                 ADO.OpenConnection("")
-                SQL = "INSERT INTO [Units] ([Code],[Version],[Level],[Credits],[Title],[Domain]) VALUES ('" & twinapostrophes(code) & "','" & twinapostrophes(version) & "','" & twinapostrophes(level) & "','" & twinapostrophes(credits) & "','" & twinapostrophes(title) & "','" & twinapostrophes(domain) & "')"
-                ADO.SQL = SQL
-                ADO.InitialiseCommand()
-                rowsaffected = ADO.Command.ExecuteNonQuery
-                ADO.Dispose()
+                Try
+                    SQL = "INSERT INTO [Units] ([Code],[Version],[Level],[Credits],[Title],[Domain]) VALUES ('" & twinapostrophes(code) & "','" & Val(version) & "','" & Val(level) & "','" & Val(credits) & "','" & twinapostrophes(title) & "','" & twinapostrophes(domain) & "')"
+                    ADO.SQL = SQL
+                    ADO.InitialiseCommand()
+                    rowsaffected = ADO.Command.ExecuteNonQuery
+                Finally
+                    ADO.CloseConnection()
+                    ADO.Dispose()
+                End Try
                 MsgBox("New standard successfully added to the database.")
             End If
 
