@@ -160,6 +160,8 @@ Partial Public Class frmGWUtilities
                 lstFormats.Items.Add("" & dt.Rows(iRec).Item(1))
             Next
         End If
+        dt.Dispose()
+        db.Dispose()
     End Sub
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim iAns As Integer
@@ -415,8 +417,8 @@ Partial Public Class frmGWUtilities
         If iRow > 0 And grdExportfields.Cell(iRow, 2).Text <> "" Then
             bExists = False
             For iFound = 1 To grdFields.Rows - 1
-                ' A field counts as already chosen when its name matches, not its id.
-                If grdFields.Cell(iFound, 2).Text = grdExportfields.Cell(iRow, 2).Text Then
+                ' A field counts as already chosen when its id matches, not its name.
+                If grdFields.Cell(iFound, 1).Text = grdExportfields.Cell(iRow, 1).Text Then
                     Dim iAns As Integer
                     iAns = MsgBox("That field (" & grdExportfields.Cell(iRow, 2).Text & ") has already been selected. Do you wish to de-select it?", MsgBoxStyle.YesNo)
                     If iAns = vbYes Then
@@ -447,9 +449,9 @@ Partial Public Class frmGWUtilities
             sFile = sfd1.FileName
             ' The check ignores case, so ".CSV" and ".csv" are both accepted unchanged.
             If sRight(UCase(sFile), 4) <> ".CSV" Then
-                ' The name is cut at the first dot anywhere in the path, e.g. "list.old.txt"
+                ' The name is cut at the first dot in the file name, e.g. "list.old.txt"
                 ' becomes "list.csv".
-                iAns = InStr(sFile, ".")
+                iAns = InStr(InStrRev(sFile, IO.Path.DirectorySeparatorChar) + 1, sFile, ".")
                 If iAns > 0 Then sFile = sLeft(sFile, iAns - 1) & ".csv" Else sFile = sFile & ".csv"
             End If
             txtDestination.Text = sFile
