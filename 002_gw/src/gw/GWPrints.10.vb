@@ -92,7 +92,7 @@ Partial Module GWPrints
                             ' table never holds a null.
                             strvars(0, nstrvars) = "" & dt3.Rows(ii).Item(3)
                             strvars(1, nstrvars) = "" & dt3.Rows(ii).Item(4)
-                            strvars(2, nstrvars) = "" & Trim$(dt3.Rows(ii).Item(5))
+                            strvars(2, nstrvars) = "" & Trim$("" & dt3.Rows(ii).Item(5))
                             strvars(3, nstrvars) = "" & dt3.Rows(ii).Item(6)
                             strvars(4, nstrvars) = "" & dt3.Rows(ii).Item(7)
                             strvars(5, nstrvars) = "" & dt3.Rows(ii).Item(11)
@@ -170,7 +170,7 @@ Partial Module GWPrints
                                 ' shows * instead of a number, so the credits are counted once.
                                 If courstrvars(2, inlnd) = 0 Then
                                     inInh(3) = inInh(3) + Val(strvars(6, ii))
-                                    inInh(4) = inInh(4) + Val("" & strvars(6, ii))
+                                    If "" & strvars(5, ii) = "A" Or "" & strvars(5, ii) = "M" Or "" & strvars(5, ii) = "E" Then inInh(4) = inInh(4) + Val("" & strvars(6, ii))
                                 Else
                                     courstrvars(2, inlnd) = strvars(6, ii)
                                     strvars(6, ii) = "*"
@@ -184,6 +184,7 @@ Partial Module GWPrints
                                 End If
                             End If
                         Next ii
+                        nstrvars = 0
                     End If
                     ' Blank line after each placement, printed even when it had no units.
                     cpd.RenderBlockText(vbCr, lDocstyleA16B)
@@ -245,7 +246,7 @@ Partial Module GWPrints
                                 ReDim Preserve strvars(9, nstrvars)
                                 strvars(0, nstrvars) = "" & dt6.Rows(ii).Item(3)
                                 strvars(1, nstrvars) = "" & dt6.Rows(ii).Item(4)
-                                strvars(2, nstrvars) = "" & Trim$(dt6.Rows(ii).Item(5))
+                                strvars(2, nstrvars) = "" & Trim$("" & dt6.Rows(ii).Item(5))
                                 strvars(3, nstrvars) = "" & dt6.Rows(ii).Item(6)
                                 strvars(4, nstrvars) = "" & dt6.Rows(ii).Item(7)
                                 strvars(5, nstrvars) = "" & dt6.Rows(ii).Item(8)
@@ -310,7 +311,7 @@ Partial Module GWPrints
                                 bRepeated = True
                                 If courstrvars(2, inlnd) = 0 Then
                                     inInh(3) = inInh(3) + Val(strvars(6, ii))
-                                    inInh(4) = inInh(4) + Val("" & strvars(6, ii))
+                                    If "" & strvars(5, ii) = "A" Or "" & strvars(5, ii) = "M" Or "" & strvars(5, ii) = "E" Then inInh(4) = inInh(4) + Val("" & strvars(6, ii))
                                 Else
                                     courstrvars(2, inlnd) = strvars(6, ii)
                                     strvars(6, ii) = "*"
@@ -322,6 +323,7 @@ Partial Module GWPrints
                                 End If
                             End If
                         Next ii
+                        nstrvars = 0
                         'Get other achievements for this course
                         dbo7 = New WDABase
                         dbo7.OpenConnection("")
@@ -401,7 +403,7 @@ Partial Module GWPrints
                         bRepeated = True
                         If courstrvars(2, inlnd) = 0 Then
                             inInh(3) = inInh(3) + Val(strvars(6, ii))
-                            inInh(4) = inInh(4) + Val("" & strvars(6, ii))
+                            If "" & strvars(5, ii) = "A" Or "" & strvars(5, ii) = "M" Or "" & strvars(5, ii) = "E" Then inInh(4) = inInh(4) + Val("" & strvars(6, ii))
                         Else
                             courstrvars(2, inlnd) = strvars(6, ii)
                             strvars(6, ii) = "*"
