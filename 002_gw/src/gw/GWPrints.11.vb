@@ -156,6 +156,7 @@ Partial Module GWPrints
                                     grdsds.Cell(iCount, 10).Text = sResults
                                     'Now get sort out units - figure out credit point value
                                     bFound = False
+                                    iResult = 0
                                     wdaUnits = New WDABase
                                     wdaUnits.OpenConnection("")
                                     ' Quotes in the code are doubled for the SQL literal. Val
@@ -373,6 +374,7 @@ Partial Module GWPrints
                             grdsds.Cell(iCount, 10).Text = sResults
                             'Now get sort out units - figure out credit point value
                             bFound = False
+                            iResult = 0
                             wdaUnits = New WDABase
                             wdaUnits.OpenConnection("")
                             ' sUnitversion is built from Val above, so it is always numeric text
