@@ -39,6 +39,7 @@ Partial Module GWPrints
         iPlaces = 0
 
         WDA = New WDABase
+        Try
         WDA.OpenConnection("")
         WDA.SQL = "Select * from [Placements] where [Student ID] = " & lCurrid
         WDA.InitialiseCommand()
@@ -106,7 +107,7 @@ Partial Module GWPrints
                                     ReDim Preserve sStd(8, iPlaces)
                                     sStd(0, iPlaces) = "" & dt3.Rows(y).Item(3)
                                     sStd(1, iPlaces) = "" & dt3.Rows(y).Item(4)
-                                    sStd(2, iPlaces) = "" & Trim(dt3.Rows(y).Item(5))
+                                    sStd(2, iPlaces) = Trim("" & dt3.Rows(y).Item(5))
                                     sStd(3, iPlaces) = "" & dt3.Rows(y).Item(6)
                                     sStd(4, iPlaces) = "" & dt3.Rows(y).Item(7)
                                     sStd(5, iPlaces) = "" & dt3.Rows(y).Item(11)
@@ -234,7 +235,7 @@ Partial Module GWPrints
                                                 ReDim Preserve sStd(8, iPlaces)
                                                 sStd(0, iPlaces) = "" & dt6.Rows(xx).Item(3)
                                                 sStd(1, iPlaces) = "" & dt6.Rows(xx).Item(4)
-                                                sStd(2, iPlaces) = "" & Trim(dt6.Rows(xx).Item(5))
+                                                sStd(2, iPlaces) = Trim("" & dt6.Rows(xx).Item(5))
                                                 sStd(3, iPlaces) = "" & dt6.Rows(xx).Item(6)
                                                 sStd(4, iPlaces) = "" & dt6.Rows(xx).Item(7)
                                                 sStd(5, iPlaces) = "" & dt6.Rows(xx).Item(8)
@@ -267,10 +268,10 @@ Partial Module GWPrints
                                     iTotals(1) = iTotals(1) + 1
                                     If "" & sStd(5, xx) = "A" Or "" & sStd(5, xx) = "M" Or "" & sStd(5, xx) = "E" Then
                                         If InStr(sAllcodes, "|" & sStd(0, xx) & "|") = 0 Then
-                                            sTbl = "<0.7|<0.4|<4.4|<0.45|<0.55|<0.5|<0.55|"
+                                            sTbl = "<0.7|<0.4|<4.3|<0.45|<0.55|<0.5|<0.65|"
                                             rendertable(cpd, sTbl, "" & sStd(0, xx) & "|" & sStd(1, xx) & "|" & Trim(sStd(2, xx)) & "|" & sStd(3, xx) & "|" & sStd(4, xx) & "|" & sStd(5, xx) & "|" & sStd(6, xx) & "|", 10, False, Color.White, 0, "", False)
                                         Else
-                                            sTbl = "<0.7|<0.4|<4.4|<0.45|<0.55|<0.5|<0.55|"
+                                            sTbl = "<0.7|<0.4|<4.3|<0.45|<0.55|<0.5|<0.65|"
                                             rendertable(cpd, sTbl, "" & sStd(0, xx) & "|" & sStd(1, xx) & "|" & Trim(sStd(2, xx)) & "|" & sStd(3, xx) & "|" & sStd(4, xx) & "|" & sStd(5, xx) & "|" & sStd(6, xx) & "|", 10, False, Color.White, 0, "", True)
                                             bRepeat = True
                                         End If
@@ -278,10 +279,10 @@ Partial Module GWPrints
                                         iTotals(4) = iTotals(4) + Val("" & sStd(6, xx))
                                     Else
                                         If InStr(sAllcodes, "|" & sStd(0, xx) & "|") = 0 Then
-                                            sTbl = "<0.7|<0.4|<4.4|<0.45|<0.55|<0.5|<0.55|"
+                                            sTbl = "<0.7|<0.4|<4.3|<0.45|<0.55|<0.5|<0.65|"
                                             rendertable(cpd, sTbl, "" & sStd(0, xx) & "|" & sStd(1, xx) & "|" & Trim(sStd(2, xx)) & "|" & sStd(3, xx) & "|" & sStd(4, xx) & "|" & sStd(5, xx) & "||", 10, False, Color.White, 0, "", False)
                                         Else
-                                            sTbl = "<0.7|<0.4|<4.4|<0.45|<0.55|<0.5|<0.55|"
+                                            sTbl = "<0.7|<0.4|<4.3|<0.45|<0.55|<0.5|<0.65|"
                                             rendertable(cpd, sTbl, "" & sStd(0, xx) & "|" & sStd(1, xx) & "|" & Trim(sStd(2, xx)) & "|" & sStd(3, xx) & "|" & sStd(4, xx) & "|" & sStd(5, xx) & "||", 10, False, Color.White, 0, "", True)
                                             bRepeat = True
                                         End If
@@ -289,7 +290,7 @@ Partial Module GWPrints
                                 Next xx
                             End If
                         End If
-                        dt5.Dispose() : WDA4.Dispose()
+                        If dt5.Rows.Count > 0 Then
                         WDA6 = New WDABase
                         WDA6.OpenConnection("")
                         WDA6.SQL = "Select * from [Student course others] where [Student ID] = " & lCurrid & " and [Course ID] = " & dt5.Rows(0).Item(0)
@@ -312,14 +313,19 @@ Partial Module GWPrints
                             Next xx
                         End If
                         dt7.Dispose() : WDA6.Dispose()
+                        End If
+                        dt5.Dispose() : WDA4.Dispose()
                         ' Blank lines separate one attached course from the next.
                         cpd.RenderBlockText(vbCr & vbCr, lDocstyleA12R)
                     Next y
                 End If
                 dt4.Dispose() : WDA3.Dispose()
             Next x
-            dt1.Dispose() : WDA.Dispose()
         End If
+        Finally
+            If dt1 IsNot Nothing Then dt1.Dispose()
+            WDA.Dispose()
+        End Try
         ' This is printed once, after all placements, if any unit row in any placement or course
         ' matched sAllcodes.
         If bRepeat Then cpd.RenderBlockText(vbCr & "Duplicate standards found" & vbCr)
