@@ -71,9 +71,9 @@ Partial Module GWPrints
                             iprice = iprice + Val(xx)
                         End If
                     End If
+                    rendertable(cpd, lfmt, uName, 8, False, Color.White, 0)
                 End If
 
-                rendertable(cpd, lfmt, uName, 8, False, Color.White, 0)
                 JDX = InStr(s, "~")
             Loop
             ' Worked example: base fee 100 and student costs 20 and 5 give iGrand 125 before unit
