@@ -82,6 +82,7 @@ Partial Module GWPrints
                         V = InStr(V, sField, "\")
                         If V > 0 Then
                             I = InStr(V, sField, " ")
+                            If I = 0 Then I = Len(sField)
                             sField = Left(sField, V - 1) + Right(sField, Len(sField) - I)
                         End If
                     Loop While V
@@ -143,10 +144,9 @@ Partial Module GWPrints
                                     txt = Staff.sPec(CInt(lStaff))
                                 End If
                                 ' Replaces carriage returns with ", ", e.g. "Main
-                                ' Road"+vbCr+"Leeds" becomes "Main Road, Leeds". A return within
-                                ' the first nine characters ends the loop and is left in place.
+                                ' Road"+vbCr+"Leeds" becomes "Main Road, Leeds".
                                 y = InStr(txt, vbCr)
-                                Do While y > 9
+                                Do While y > 0
                                     txt = Left(txt, y - 1) & ", " & Right(txt, Len(txt) - y)   'Safer to put ", " in case there's no space
                                     y = InStr(txt, vbCr)
                                 Loop
@@ -159,7 +159,7 @@ Partial Module GWPrints
                     End If
                 End If
                 ' Moves past the two characters of "\}".
-                line = p2 + 2
+                If p2 > 0 Then line = p2 + 2
                 ' Reset so that the tail copy after the loop takes everything to the end of raw.
                 mLen = Len(raw)
                 p1 = InStr(p1 + 1, raw, "\{", CompareMethod.Binary)  'Next start of identifier
@@ -269,8 +269,9 @@ Partial Module GWPrints
             If pointer > 0 Then s2 = Left(s2, pointer - 1)
             'iterate thru map and replace \f3 with new number etc
             For y = s2j To 0 Step -1
-                s2 = Replace(s2, "\f" & CStr(y), "\f" & map(y))
+                s2 = Replace(s2, "\f" & CStr(y), "\f" & ChrW(1) & map(y))
             Next
+            s2 = Replace(s2, ChrW(1), "")
 
 
             s3 = s1 & s2
@@ -278,7 +279,7 @@ Partial Module GWPrints
         Return s3
     End Function
     'new 22.04.08
-    Public Function TableToArray(ByVal Src As String, ByVal n As Integer, ByVal Arr() As String) As Long
+    Public Function TableToArray(ByVal Src As String, ByRef n As Integer, ByRef Arr() As String) As Long
         ' \f  FontTable Number 
         'requires a value to start the loop
         Static t As Integer
@@ -353,6 +354,7 @@ Partial Module GWPrints
                         V = InStr(V, sField, "\")
                         If V > 0 Then
                             I = InStr(V, sField, " ")
+                            If I = 0 Then I = Len(sField)
                             sField = sLeft(sField, V - 1) + sRight(sField, Len(sField) - I)
                         End If
                     Loop While V
@@ -377,7 +379,7 @@ Partial Module GWPrints
                     End If
                 End If
                 ' Moves past the two characters of "\}".
-                line = p2 + 2
+                If p2 > 0 Then line = p2 + 2
                 n = Len(raw)
                 p1 = InStr(p1 + 1, raw, "\{", CompareMethod.Binary)  'Next start of identifier
             Loop While p1
