@@ -262,7 +262,7 @@ Partial Module GWPrints
                         If l = 5 Then
                             X = X + 1 : l = 1
                         End If
-                        .RenderDirectText(16 + (l - 1) * 45, 110 + (X - 1) * 9, tarr(2, i), 137, 30, lDocstyleA14R)
+                        If X <= 15 Then .RenderDirectText(16 + (l - 1) * 45, 110 + (X - 1) * 9, tarr(2, i), 137, 30, lDocstyleA14R)
 
 
                     End If
