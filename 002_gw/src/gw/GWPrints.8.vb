@@ -31,7 +31,7 @@ Partial Module GWPrints
                 .RenderDirectText(16, 15, "Learning Plan Details if Known", 150, 27, lDocstyle1)
             End If
 
-            If iCount > 1 Then
+            If iCount > 0 Then
 
                 If iCount = 1 Then
                     lstandard = "Unit Standards/Achievement Standards"
@@ -403,7 +403,7 @@ Partial Module GWPrints
 
                 lstring2 = lp.sPec(119)
                 .RenderDirectText(58, 204, lstring2, 137, 30, lDocstyleA20B)
-                lstring2 = lp.sPec(120) & lstring2
+                lstring2 = lp.sPec(120)
                 .RenderDirectText(145, 204, lstring2, 137, 30, lDocstyleA20B)
 
 
