@@ -421,7 +421,7 @@ Namespace C1.C1PrintDocument
             Next
         End Sub
 
-        Public Sub RenderBlockRichText(ByVal rtf As Object)
+        Public Sub RenderBlockRichText(ByVal rtf As Object, Optional ByVal style As C1DocStyle = Nothing)
             Dim s As String = Norm(rtf)
             Try
                 Using rtb As New System.Windows.Forms.RichTextBox
@@ -430,7 +430,7 @@ Namespace C1.C1PrintDocument
                 End Using
             Catch
             End Try
-            RenderBlockText(s)
+            RenderBlockText(s, style)
         End Sub
 
         Public Sub RenderBlock(ByVal tbl As RenderTable)

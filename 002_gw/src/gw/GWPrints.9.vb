@@ -143,7 +143,7 @@ Partial Module GWPrints
                     bs = "3mm"
                     br.LeftUnit = bs
                     cs.Padding = br
-                    cpd.RenderBlockRichText(sRTFs(n))
+                    cpd.RenderBlockRichText(sRTFs(n), cs)
                 End If
             End If
         Next n
