@@ -175,21 +175,20 @@ Partial Module GWPrints
 
         For i = 0 To iQuantumStandards - 1
             t = ""
-            If i < iQuantumStandards - 2 Then
-                bDup = False
+            If i < iQuantumStandards - 1 Then
                 If sHoldem(0, i) = sHoldem(0, i + 1) Then
                     bDup = True
                     ' Once the list is sorted, repeats of a standard sit next to each other. The
                     ' first copy's credits come off the available total, so two 5-credit rows add
                     ' 5 rather than 10.
                     iTransferredStandards = iTransferredStandards - Val("" & sHoldem(4, i))
-                    If (sHoldem(5, i) = "") And (InStr("AME", sHoldem(5, i + 1)) > 0) Then
+                    If (InStr("AME", sHoldem(5, i)) = 0) And (InStr("AME", sHoldem(5, i + 1)) > 0) Then
                         GoTo next_standard
                     End If
-                    If InStr("AME", sHoldem(5, i + 1)) > 0 And sHoldem(5, i + 1) = "" Then
+                    If InStr("AME", sHoldem(5, i)) > 0 And InStr("AME", sHoldem(5, i + 1)) = 0 Then
                         GoTo next_standard
                     End If
-                    If sHoldem(5, i) = "" And sHoldem(5, i + 1) = "" Then
+                    If InStr("AME", sHoldem(5, i)) = 0 And InStr("AME", sHoldem(5, i + 1)) = 0 Then
                         GoTo next_standard
                     End If
                     m = m - Val("" & sHoldem(4, i))
