@@ -18,10 +18,10 @@ Partial Module basGW
             Case "European", "NZ European", "NZ European/Pakeha", "Australian", "British/Irish", "German", "Dutch", "Greek", "Other European", "Italian", "Polish", "South Slav Gps", "South Slav", "New Zealand European"
                 get_ethnicity = "European"
 
-            Case "Pasifika", "Niue", "Niuean", "Tongan", "Tokelauan", "Samoan", "Fijian", "Pacific Isl.", "Other Pacific Island Groups", "Cook Isl Maori", "Cook Island Maori", "Other Pacific Peoples", "Other Pasifika", "Other Pacific"
+            Case "Pasifika", "Niue", "Niuean", "Tongan", "Tokelauan", "Samoan", "Fijian", "Pacific Isl.", "Other Pacific Island Groups", "Cook Isl Maori", "Cook Island Maori", "Other Pacific Peoples", "Other Pasifika", "Other Pacific", "Pacific Peoples"
                 get_ethnicity = "Pasifika"
 
-            Case "Asian", "Chinese", "Indian", "Japanese", "SE Asian Other", "Other South East Asian", "Sri Lankan", "Vietnamese", "Taiwanese", "Other Asian", "Filipino", "Khymer", "Khymer/Kampuchean/Cambodian", "Korean", "Sth East Asian", "Khmer,Kamp/Cam", "Cambodian"
+            Case "Asian", "Chinese", "Indian", "Japanese", "SE Asian Other", "Other South East Asian", "Sri Lankan", "Vietnamese", "Taiwanese", "Other Asian", "Filipino", "Khymer", "Khymer/Kampuchean/Cambodian", "Korean", "Sth East Asian", "Khmer,Kamp/Cam", "Cambodian", "Other Southeast Asian", "Khmer"
                 get_ethnicity = "Asian"
 
             Case "Other", "Middle Eastern", "Latin American/Hispanic", "African/African origins", "Other groups", "African origin", "Latin Am/Hisp.", "Latin American", "African", "Other Ethnicity", "Other Ethnic.", "Not Stated"
@@ -226,6 +226,7 @@ Partial Module basGW
                         i = InStr(i, sf, "\")
                         If i > 0 Then
                             iSpace = InStr(i, sf, " ")
+                            If iSpace = 0 Then iSpace = Len(sf)
                             sf = sLeft(sf, i - 1) & sRight(sf, Len(sf) - iSpace)
                         End If
                     Loop Until i = 0
@@ -265,7 +266,7 @@ Partial Module basGW
                             lSpecid = Val(sLeft(sf, Len(sf) - 1))
                             spec = gwsp.sPec(lSpecid)
                             i = InStr(spec, Chr(13))
-                            Do While (i > 9)
+                            Do While (i > 0)
                                 spec = Left(spec, i - 1) & ", " & Right(spec, Len(spec) - i)
                                 i = InStr(spec, Chr(13))
                             Loop
@@ -275,7 +276,7 @@ Partial Module basGW
                         s = Join(s, spec)
                     End If
                 End If
-                istart = n + 2
+                If n > 0 Then istart = n + 2
                 iend = Len(raw)
                 m = InStr(m + 1, raw, "\{")
             Loop
@@ -389,15 +390,16 @@ Partial Module basGW
 
             'change font table references from s2
             For i = size2 To 0 Step -1
-                s2 = Replace(s2, "\f" & i, "\f" & map(i))
+                s2 = Replace(s2, "\f" & i, "\f" & ChrW(1) & map(i))
             Next
+            s2 = Replace(s2, ChrW(1), "")
             'then append and join them all together
             s = s1 & s2
         End If
         Join = s
 
     End Function
-    Public Function TableToArray(ByVal Src As String, ByVal n As Integer, ByVal Arr() As String) As Long
+    Public Function TableToArray(ByVal Src As String, ByRef n As Integer, ByRef Arr() As String) As Long
 
         start = InStr(Src, "\f" & n + 1)
         If start > 0 Then
