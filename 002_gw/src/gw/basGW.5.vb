@@ -153,11 +153,11 @@ Partial Module basGW
         lDocstyleA8R = New C1.C1PrintDocument.C1DocStyle(cpd)
         lDocstyleA8R.Font = sfont10
         lDocstyleA5R = New C1.C1PrintDocument.C1DocStyle(cpd)
-        lDocstyleA5R.Font = sfont10
+        lDocstyleA5R.Font = sfont13
         lDocstyleA26R = New C1.C1PrintDocument.C1DocStyle(cpd)
-        lDocstyleA26R.Font = sfont11
+        lDocstyleA26R.Font = sfont12
         lDocstyleA26B = New C1.C1PrintDocument.C1DocStyle(cpd)
-        lDocstyleA26B.Font = sfont12
+        lDocstyleA26B.Font = sfont11
 
         ' The Arial styles above already hold their fonts, so reusing sfont1 to sfont12 for Times
         ' New Roman here leaves them Arial. Moving these lines above the Arial styles would turn
