@@ -185,7 +185,7 @@ add_vp:
     End Sub
     ''' <summary>
     ''' Creates Standards when the SELECT fails or returns no rows. If an empty Standards table
-    ''' already exists, CREATE TABLE fails and the empty Catch below ignores it, so the existing
+    ''' already exists, CREATE TABLE fails and the Catch below ignores it, so the existing
     ''' table is kept.
     ''' </summary>
     Private Sub add_standards_table()
@@ -211,8 +211,8 @@ add_vp:
             addingtable = True
         End Try
         If addingtable Then
+            Dim Connection As System.Data.OleDb.OleDbConnection = Nothing
             Try
-                Dim Connection As System.Data.OleDb.OleDbConnection
                 Dim Command As System.Data.OleDb.OleDbCommand
                 Dim sSQL As String
                 sSQL = "CREATE TABLE Standards (ID int NOT NULL,StudentNSN varchar(10), Standard varchar(5), Version varchar(2), Level varchar(2), Credits varchar(2), Result varchar(1))"
@@ -224,6 +224,7 @@ add_vp:
                 Connection.Close()
                 Connection.Dispose()
             Catch
+                If Connection IsNot Nothing Then Connection.Dispose()
             End Try
         End If
     End Sub
@@ -297,7 +298,7 @@ add_iwi2:
         "Nga Ruahine|Ngā Ruahine*" & _
         "Ngai Tahu / Kai Tahu|Ngāi Tahu / Kāi Tahu*" & _
         "Ngai Tai (Hauraki)|Ngāi Tai (Hauraki)*" & _
-        "Ngai Tai (Tauranga (Moana/Mataatua)|Ngāi Tahu / Kāi Tahu*" & _
+        "Ngai Tai (Tauranga (Moana/Mataatua)|Ngāi Tai (Tauranga Moana/Mātaatua)*" & _
         "Ngai Tai, area unspecified|Ngāi Tai, region not known*" & _
         "Ngai Takoto|Ngāi Takoto*" & _
         "Ngai Tamanuhiri|Ngāi Tāmanuhiri*" & _
