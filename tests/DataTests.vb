@@ -19,6 +19,14 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub Category_remap_keeps_an_area_already_in_the_new_list()
+        Start()
+        Run("Insert into [Placements] ([Title], [Area of Study]) values ('Digger', 'Mining'), ('Weaver', 'Basketry')")
+        gw.adjust_categories()
+        Assert.Equal("Mining|", Value("Select group_concat([Area of Study], '|') from [Placements]"))
+    End Sub
+
+    <Fact>
     Public Sub Column_probe_adds_a_missing_column_and_keeps_an_existing_one()
         Start()
         gw.dbname = Path.Combine(Path.GetTempPath(), "gwprobe.mdb")

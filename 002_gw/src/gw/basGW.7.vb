@@ -4,7 +4,8 @@ Partial Module basGW
 
     ''' <summary>
     ''' Remaps old Area of Study values onto the category list saved below. It then clears the area
-    ''' of every placement that none of the remaps touched and reports how many were cleared.
+    ''' of every placement that none of the remaps touched and whose area is not already in that
+    ''' list, and reports how many were cleared.
     ''' </summary>
     Public Sub adjust_categories()
         Dim s As String
@@ -31,31 +32,35 @@ Partial Module basGW
         Dim oWDA9 As WDABase
         Dim count As Integer
         Dim Str As String
+        Dim areas As String
         ' s starts with a separator and every ID is added with one after it, so each ID sits
         ' between two pipes, e.g. "|5|12|".
         s = "|"
         count = 0
+        areas = "Mining|Manufacturing|Electricity, Gas, Water and Waste Services|Construction|Wholesale Trade|Retail Trade and Accommodation|Transport, Postal and Warehousing|Information Media and Telecommunications|Financial and Insurance Services|Rental, Hiring and Real Estate Services|Professional, Scientific, Technical, Administrative and Support Services|Public Administration and Safety|Education and Training|Health Care and Social Assistance|Arts, Recreation and Other Services|"
 
         'Get all the 'Areas of Study' and save them in a delimited string
         oWDA = New WDABase
         oWDA.OpenConnection("")
-        ' The full ID list must be read before any remap. IDs are struck from it as they are
+        ' The ID list must be read before any remap. IDs are struck from it as they are
         ' remapped, and whatever remains is cleared at the end.
-        oWDA.SQL = "Select [ID] from [Placements]"
+        oWDA.SQL = "Select [ID], [Area of Study] from [Placements]"
         oWDA.InitialiseCommand()
         oWDA.InitialiseDataAdapter()
         oColData = New DataTable
         oWDA.FillDataTable(oColData)
         If oColData.Rows.Count > 0 Then
             For i = 0 To oColData.Rows.Count - 1
-                s = s & oColData.Rows(i).Item(0) & "|"
+                If InStr("|" & areas, "|" & oColData.Rows(i).Item(1) & "|") = 0 Then
+                    s = s & oColData.Rows(i).Item(0) & "|"
+                End If
             Next
         End If
         oColData.Dispose()
         oWDA.Dispose()
 
         'Set up the default 'Areas of Study' values
-        save_default("Areas of Study", "Mining|Manufacturing|Electricity, Gas, Water and Waste Services|Construction|Wholesale Trade|Retail Trade and Accommodation|Transport, Postal and Warehousing|Information Media and Telecommunications|Financial and Insurance Services|Rental, Hiring and Real Estate Services|Professional, Scientific, Technical, Administrative and Support Services|Public Administration and Safety|Education and Training|Health Care and Social Assistance|Arts, Recreation and Other Services|")
+        save_default("Areas of Study", areas)
 
         'Check the new 'Areas of Study' against the old values and if there are placements with values in the old list which are not in the new list, combine them together into one of the new list
 
@@ -328,17 +333,23 @@ Partial Module basGW
             Catch ex2 As Exception
                 MsgBox("Error : " & ex2.Message)
             End Try
-            ' Errors from this and the next ALTER are not caught in this method and pass to the
+            ' Errors from this and the next ALTER close the connection and then pass to the
             ' caller.
-            str = "ALTER TABLE [Placements] ADD [Outcome-Education] varchar(50)"
-            ocmd = New OleDb.OleDbCommand(str, oConn)
-            ocmd.ExecuteNonQuery()
-            ocmd.Dispose()
+            Try
+                str = "ALTER TABLE [Placements] ADD [Outcome-Education] varchar(50)"
+                ocmd = New OleDb.OleDbCommand(str, oConn)
+                ocmd.ExecuteNonQuery()
+                ocmd.Dispose()
             ' TPF holds a single character and defaults to 'N' for rows inserted later.
-            str = "ALTER TABLE [Placements] ADD [TPF] varchar(1) DEFAULT 'N'"
-            ocmd = New OleDb.OleDbCommand(str, oConn)
-            ocmd.ExecuteNonQuery()
-            ocmd.Dispose()
+                str = "ALTER TABLE [Placements] ADD [TPF] varchar(1) DEFAULT 'N'"
+                ocmd = New OleDb.OleDbCommand(str, oConn)
+                ocmd.ExecuteNonQuery()
+                ocmd.Dispose()
+            Catch ex3 As Exception
+                oConn.Close()
+                oConn.Dispose()
+                Throw
+            End Try
         End Try
         oConn.Close()
         oConn.Dispose()
@@ -580,14 +591,14 @@ L0:
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "I look forward to hearing from you.\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
-            sDocDetails(3) = sDocDetails(3) & "Yours(sincerely \ par)" & vbCr
+            sDocDetails(3) = sDocDetails(3) & "Yours sincerely\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
-            sDocDetails(3) = sDocDetails(3) & "Pat(Example \ par)" & vbCr
+            sDocDetails(3) = sDocDetails(3) & "Pat Example\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "\par" & vbCr
-            sDocDetails(3) = sDocDetails(3) & "Gateway(Coordinator \ par)" & vbCr
+            sDocDetails(3) = sDocDetails(3) & "Gateway Coordinator\par" & vbCr
             sDocDetails(3) = sDocDetails(3) & "}"
 
             sDocDetails(4) = "samplelogo.jpg"
