@@ -64,6 +64,16 @@ Namespace System.Data.OleDb
             Return iRows
         End Function
 
+        Public Function ExecuteScalar() As Object
+            Try
+                Using oCmd As SqliteCommand = sqlite_command()
+                    Return oCmd.ExecuteScalar()
+                End Using
+            Catch ex As SqliteException
+                Throw New OleDbException(ex)
+            End Try
+        End Function
+
         Public Sub Dispose()
         End Sub
 

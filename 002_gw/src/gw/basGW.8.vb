@@ -20,10 +20,14 @@ Partial Module basGW
         ' The handler is set only after Open, so a failure to open the database is not sent to
         ' trycreate.
         On Error GoTo trycreate
-        strsql = "Select [Employer Sample] from [User lists]"
+        strsql = "Select Count(*) from [User lists] where [Title] = 'Employer Sample'"
         pcomm = New OleDb.OleDbCommand(strsql, con1)
-        ' The select is run only to see whether it raises an error; the row count is never used.
-        nrows = pcomm.ExecuteNonQuery()
+        ' The count of rows with this title decides whether the sample row is inserted.
+        nrows = pcomm.ExecuteScalar()
+        If nrows = 0 Then
+            On Error GoTo 0
+            GoTo trycreate
+        End If
         pcomm.Dispose()
         con1.Close()
         con1.Dispose()
@@ -108,7 +112,7 @@ trycreate:
         rtf = rtf & "\par" & vbCr
         rtf = rtf & "Contact phone number : \{gw.spec(12)\} \tab\tab\tab Mobile : \{gw.spec(13)\}\par" & vbCr
         rtf = rtf & "\par" & vbCr
-        rtf = rtf & "vDate of Birth : \{gw.spec(20)\} \tab\tab Gender : \{gw.spec(15)\} \tab\tab School year : \{gw.spec(4)\}\par" & vbCr
+        rtf = rtf & "Date of Birth : \{gw.spec(20)\} \tab\tab Gender : \{gw.spec(15)\} \tab\tab School year : \{gw.spec(4)\}\par" & vbCr
         rtf = rtf & "\par" & vbCr
         rtf = rtf & "\par" & vbCr
         rtf = rtf & "\{Spec.Table(421)\} \par" & vbCr
@@ -219,8 +223,8 @@ trycreate:
                     w2.update("Update [Placement units] Set [Credits] = '" & twinapostrophes("" & d1.Rows(0)(0)) & "' where [ID] = " & dt.Rows(i)(0))
                     w2.Dispose()
                 End If
-                dt.Dispose()
-                wd.Dispose()
+                d1.Dispose()
+                w1.Dispose()
             Next
         End If
         dt.Dispose()
