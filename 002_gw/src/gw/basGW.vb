@@ -268,6 +268,7 @@ Partial Module basGW
         ' Remember passed db
         hold_db = dbname
         dbname = dname
+        Try
 
         ' Check for structests table
         Try
@@ -387,7 +388,9 @@ Partial Module basGW
             add_check("add_iwi2")
         End If
 
-        dbname = hold_db
+        Finally
+            dbname = hold_db
+        End Try
 
     End Sub
     Sub update_multischool()
@@ -459,7 +462,7 @@ add:
         WT.InitialiseCommand()
         iReta = WT.Command.ExecuteNonQuery()
         WT.Dispose()
-        If iReta = 0 Then
+        If Not check_done(sTest) Then
             Try
                 ' new record
                 WT = New WDABase
@@ -510,10 +513,13 @@ add:
                 Connection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbname & ";Jet OLEDB:database Password=DB_PASSWORD;")
                 Connection.Open()
                 Command = New System.Data.OleDb.OleDbCommand(tt, Connection)
-                Command.ExecuteNonQuery()
-                Command.Dispose()
-                Connection.Close()
-                Connection.Dispose()
+                Try
+                    Command.ExecuteNonQuery()
+                Finally
+                    Command.Dispose()
+                    Connection.Close()
+                    Connection.Dispose()
+                End Try
 
             Catch
 
@@ -529,8 +535,13 @@ add:
             Connection.Open()
             tt = "Alter Table [Structests] ADD [Date] DateTime"
             Command = New System.Data.OleDb.OleDbCommand(tt, Connection)
-            Command.ExecuteNonQuery()
-            Command.Dispose()
+            Try
+                Command.ExecuteNonQuery()
+            Finally
+                Command.Dispose()
+                Connection.Close()
+                Connection.Dispose()
+            End Try
         Catch
 
         End Try
@@ -553,7 +564,7 @@ add:
             WT.FillDataTable(Sponcy)
             If Sponcy.Rows.Count > 0 Then
                 Fred = Sponcy.Rows(0)
-                get_default = Fred(0)
+                get_default = "" & Fred(0)
             End If
             WT.Dispose()
         Catch myException As System.Data.OleDb.OleDbException
@@ -650,7 +661,7 @@ add:
                 WT = New WDABase
                 WT.OpenConnection("")
 
-                WT.SQL = "Delete * from [" & sTablename & "] where [" & sFieldname & "] = '" & twinapostrophes(sFieldentry) & "'"
+                WT.SQL = "Insert Into [" & sTablename & "] ([" & sTestfield & "], [" & sFieldname & "]) Values ('" & twinapostrophes(sTestvalue) & "' , '" & twinapostrophes(sFieldentry) & "')"
                 WT.InitialiseCommand()
                 iReta = WT.Command.ExecuteNonQuery()
                 WT.Dispose()
