@@ -6,6 +6,7 @@ Public Class frmBackup
     Dim DIs() As IO.DriveInfo
 
     DIs = IO.DriveInfo.GetDrives()
+    Me.ListBox1.Items.Clear()
     For Each DI In DIs
       ' Only C: is left out; drives that are not ready still appear.
       If UCase(DI.Name) <> "C:\" Then
@@ -35,6 +36,7 @@ Public Class frmBackup
       Try
         FN = FreeFile()
         FileOpen(FN, ListBox1.SelectedItem & s, OpenMode.Binary, OpenAccess.ReadWrite, OpenShare.Shared, -1)
+        FileClose(FN)
       Catch ex As Exception
 
       End Try
