@@ -7,12 +7,15 @@ Public Class frmGWCMCLasses
     Dim currentoptionset As Long
     Dim showset As Long
     Public sSelected As String
+    Dim bOptionsLoaded As Boolean
 
     ''' <summary>
-    ''' Activated fires each time the form regains focus, so the grid is reloaded and any
-    ''' highlighted selections are lost.
+    ''' Activated fires each time the form regains focus; the grid is loaded only on the first
+    ''' activation after the form is shown, so highlighted selections are kept.
     ''' </summary>
     Private Sub frmGWCMCLasses_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If bOptionsLoaded Then Exit Sub
+        bOptionsLoaded = True
         optlines = 14
         numlevels = 15
         optsets = 70
@@ -28,6 +31,10 @@ Public Class frmGWCMCLasses
 
         show_options()
 
+    End Sub
+
+    Private Sub frmGWCMCLasses_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Me.Visible Then bOptionsLoaded = False
     End Sub
 
     Private Sub frmGWCMCLasses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
