@@ -224,7 +224,7 @@ Partial Public Class frmGWPrints
                         sHolder = "" & tblPlacements.Rows(0)(38)
 
                     Case 434 'FirstAid
-                        sHolder = "" & tblPlacements.Rows(0)(38)
+                        sHolder = "" & tblPlacements.Rows(0)(39)
 
                     Case 435 'Date start
                         sHolder = "" & tblPlacements.Rows(0)(40)
@@ -298,7 +298,7 @@ Partial Public Class frmGWPrints
                             Else
                                 sTemp = basGW.sRight("0000000" & basGW.sLeft(sTemp, ix - 1), 7) & basGW.sRight(sTemp, Len(sTemp) - ix + 1)
                             End If
-                        Case 421, 422 ' dates
+                        Case 413, 414, 421, 422 ' dates
                             If IsDate(sTemp) Then
                                 ' yyyyMMdd makes text order follow date order. Text that IsDate
                                 ' rejects goes into the key unchanged.
@@ -413,7 +413,7 @@ Partial Public Class frmGWPrints
                         sHolder = "" & tblCourses.Rows(0)(5)
                     Case 508 ' acdate
                         sHolder = "" & tblCourses.Rows(0)(5)
-                    Case 509, 511, 512 'Provider stuff
+                    Case 509, 510, 511, 512 'Provider stuff
                         objPass = New WDABase
                         objPass.OpenConnection("")
                         ' Providers are matched on the name text held in course column 7, not on
@@ -565,7 +565,7 @@ Partial Public Class frmGWPrints
                             Else
                                 sTemp = basGW.sRight("0000000" & basGW.sLeft(sTemp, ix - 1), 7) & basGW.sRight(sTemp, Len(sTemp) - ix + 1)
                             End If
-                        Case 506, 507 ' dates
+                        Case 508 ' dates
                             If IsDate(sTemp) Then
                                 sTemp = Format$(CDate(sTemp), "yyyyMMdd")
 
