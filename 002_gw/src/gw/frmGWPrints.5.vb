@@ -52,7 +52,7 @@ Partial Public Class frmGWPrints
             Case 102 ''last name
                 sData = gwKid.sPec(2)
             Case 103 ''full name
-                sData = gwKid.sPec(1) & ", " & gwKid.sPec(3)
+                sData = gwKid.sPec(2) & ", " & gwKid.sPec(3)
             Case 104 ''first name
                 sData = gwKid.sPec(3)
             Case 105 ''dob
@@ -576,7 +576,9 @@ Partial Public Class frmGWPrints
 
         If optList1.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists1.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
@@ -587,7 +589,9 @@ Partial Public Class frmGWPrints
 
         If optList2.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists2.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
@@ -598,7 +602,9 @@ Partial Public Class frmGWPrints
 
         If optList3.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists3.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
@@ -609,7 +615,9 @@ Partial Public Class frmGWPrints
 
         If optList5.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists5.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
@@ -621,7 +629,9 @@ Partial Public Class frmGWPrints
 
         If optList22.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists22.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
@@ -641,7 +651,9 @@ Partial Public Class frmGWPrints
 
         If optList23.Checked = True Then
             Try
+                Dim imgOld As System.Drawing.Image = picSample.Image
                 picSample.Image = System.Drawing.Image.FromFile(sApppath & "\Images\prelists23.jpg")
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             Catch ex As Exception
 
             End Try
