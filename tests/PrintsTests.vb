@@ -97,6 +97,11 @@ Public Class PrintsTests
         f.txtDate2.Text = "18/01/2026"
         f.cmdGeneratelist.PerformClick()
         Assert.DoesNotContain("Out on", f.cpd2.Text)
+        f.cmdPredesigned.PerformClick()
+        f.txtDate1.Text = ""
+        f.txtDate2.Text = "12/01/2026"
+        f.cmdGeneratelist.PerformClick()
+        Assert.Contains("Out on 12/01/2026" & vbCrLf & "Smith, Anna", f.cpd2.Text)
     End Sub
 
     <Fact>

@@ -170,7 +170,7 @@ Partial Public Class frmGWPrints
 
                 ' FileOpen in Output mode replaces any existing file of that name on the desktop.
                 ' The file stays open across the whole report until FileClose further down; the
-                ' outer Catch does not close it.
+                ' outer Catch also closes it.
                 FileOpen(iCSVfile, sAppDesktop & "\Student Standards.csv", OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
 
                 ' heading
@@ -489,7 +489,7 @@ Partial Public Class frmGWPrints
 
                         With cpd2
 
-                            If iPurpose = 6 Or iPurpose = 20 Then
+                            If optList6.Checked Or optList20.Checked Then
                                 ' simple record for exports Or costs report, start on a new line
                                 sHeading = "" & ds.Rows(iCount)(1) & ", " & ds.Rows(iCount)(2) & vbCr & vbCr
 
@@ -1233,7 +1233,7 @@ Partial Public Class frmGWPrints
                                                 wda4.OpenConnection("")
 
                                                 ' Get course name
-                                                wda4.SQL = "Select * from [Student Course others] where [Student ID] = " & ds.Rows(iCount).Item(0) & " and [Course ID] = " & T5.Rows(iCount2).Item(2)
+                                                wda4.SQL = "Select * from [Courses] where [ID] = " & T5.Rows(iCount2).Item(2)
 
                                                 wda4.InitialiseCommand()
                                                 wda4.InitialiseDataAdapter()
@@ -1243,9 +1243,9 @@ Partial Public Class frmGWPrints
 
                                                 If T4.Rows.Count > 0 Then
 
-                                                    ' The first matching other-assessment row supplies
-                                                    ' the text shown after "Course : ". With no such
-                                                    ' row, nothing follows the label.
+                                                    ' The course record supplies the name shown after
+                                                    ' "Course : ". With no such record, nothing follows
+                                                    ' the label.
                                                     sHold = "" & T4.Rows(0).Item(1)
 
                                                 End If
@@ -1976,7 +1976,7 @@ Partial Public Class frmGWPrints
                                     End If
 
                                     ' level totals
-                                    If Val("" & grdHold.Cell(iRowref, 5).Text) > 0 And Val("" & grdHold.Cell(iRowref, 5).Text) < 5 Then
+                                    If Val("" & grdHold.Cell(iRowref, 5).Text) > 0 And Val("" & grdHold.Cell(iRowref, 5).Text) < 6 Then
 
                                         iLeveltots(Val("" & grdHold.Cell(iRowref, 5).Text)) = iLeveltots(Val("" & grdHold.Cell(iRowref, 5).Text)) + Val("" & grdHold.Cell(iRowref, 6).Text)
                                         iLevelTotal(Val("" & grdHold.Cell(iRowref, 5).Text)) = iLevelTotal(Val("" & grdHold.Cell(iRowref, 5).Text)) + Val("" & grdHold.Cell(iRowref, 6).Text)
@@ -1989,7 +1989,7 @@ Partial Public Class frmGWPrints
                                         End If
 
                                         ' complete totals
-                                        If Val("" & grdHold.Cell(iRowref, 5).Text) > 0 And Val("" & grdHold.Cell(iRowref, 5).Text) < 5 Then
+                                        If Val("" & grdHold.Cell(iRowref, 5).Text) > 0 And Val("" & grdHold.Cell(iRowref, 5).Text) < 6 Then
 
                                             iCompletetots(Val("" & grdHold.Cell(iRowref, 5).Text)) = iCompletetots(Val("" & grdHold.Cell(iRowref, 5).Text)) + Val("" & grdHold.Cell(iRowref, 6).Text)
                                             iCompleteTotal(Val("" & grdHold.Cell(iRowref, 5).Text)) = iCompleteTotal(Val("" & grdHold.Cell(iRowref, 5).Text)) + Val("" & grdHold.Cell(iRowref, 6).Text)
@@ -2002,7 +2002,7 @@ Partial Public Class frmGWPrints
                                     ' below reads it.
                                     bSkillpassprinted = True
 
-                                    If iRowref < grdHold.Rows - 2 Then
+                                    If iRowref < grdHold.Rows - 1 Then
 
                                         bDuplicates = False
 
@@ -2137,6 +2137,7 @@ Partial Public Class frmGWPrints
                 If chkCSV.Checked Then
                     ' close CSV file
                     FileClose(iCSVfile)
+                    iCSVfile = 0
 
                     MsgBox("The export file 'Students Standards.csv' is on your desktop.")
 
@@ -2194,16 +2195,16 @@ Partial Public Class frmGWPrints
                                 If sStudentHeading <> "" Then
                                     sStudentHeading = sStudentHeading & vbCr
                                 End If
-                                sStudentHeading = sStudentHeading & T14.Rows(iCount).Item(31) & vbCr & T14.Rows(iCount).Item(32) & "|"
+                                sStudentHeading = sStudentHeading & T14.Rows(iCount).Item(31) & vbCr & T14.Rows(iCount).Item(32)
 
                                 If sStudentPhone <> "" Then
                                     sStudentPhone = sStudentPhone & vbCr
                                 End If
-                                sStudentPhone = sStudentPhone & "Phone : " & T14.Rows(iCount).Item(33) & vbCr & "Cell : " & T14.Rows(iCount).Item(34) & "|"
+                                sStudentPhone = sStudentPhone & "Phone : " & T14.Rows(iCount).Item(33) & vbCr & "Cell : " & T14.Rows(iCount).Item(34)
 
                             End If
 
-                            sHeading = sHeading & sStudentHeading & sStudentPhone
+                            sHeading = sHeading & sStudentHeading & "|" & sStudentPhone & "|"
 
                             ' Column 23 holds the doctor's ID. Val gives 0 for a blank, which
                             ' skips the lookup.
@@ -2236,9 +2237,12 @@ Partial Public Class frmGWPrints
                                 T43.Dispose()
                                 wda43.Dispose()
 
-                                Call rendertable(cpd2, sHead, sHeading, 9, False, Color.White, 0, "", False)
-
+                            Else
+                                ' No doctor recorded
+                                sHeading = sHeading & "|||"
                             End If
+
+                            Call rendertable(cpd2, sHead, sHeading, 9, False, Color.White, 0, "", False)
 
                             If optList13.Checked Then
 
@@ -2547,10 +2551,10 @@ Partial Public Class frmGWPrints
                                     bEven = False
 
                                     ' A placement is checked only when it has a start date and the
-                                    ' start box holds a date.
-                                    If "" & T51.Rows(iCount2).Item(5) <> "" And txtDate1.Text <> "" Then
+                                    ' start box is empty or holds a date.
+                                    If "" & T51.Rows(iCount2).Item(5) <> "" Then
                                         ' date check
-                                        If IsDate("" & T51.Rows(iCount2).Item(5)) And IsDate(txtDate1.Text) Then
+                                        If IsDate("" & T51.Rows(iCount2).Item(5)) And (txtDate1.Text = "" Or IsDate(txtDate1.Text)) Then
 
                                             dStartdate1 = "" & T51.Rows(iCount2).Item(5)
 
@@ -2700,10 +2704,10 @@ Partial Public Class frmGWPrints
                                     ' Course start and end come from columns 4 and 5 of the
                                     ' student's course record. A blank end runs to the end of the
                                     ' year.
-                                    If "" & T53.Rows(iCount2).Item(4) <> "" And txtDate1.Text <> "" Then
+                                    If "" & T53.Rows(iCount2).Item(4) <> "" Then
                                         ' date check
 
-                                        If IsDate("" & T53.Rows(iCount2).Item(4)) And IsDate(txtDate1.Text) Then
+                                        If IsDate("" & T53.Rows(iCount2).Item(4)) And (txtDate1.Text = "" Or IsDate(txtDate1.Text)) Then
 
                                             dStartdate1 = "" & T53.Rows(iCount2).Item(4)
 
@@ -2834,10 +2838,10 @@ Partial Public Class frmGWPrints
 
                                     For iCount2 = 0 To T59.Rows.Count - 1
 
-                                        If "" & T59.Rows(iCount2).Item(5) <> "" And txtDate1.Text <> "" Then
+                                        If "" & T59.Rows(iCount2).Item(5) <> "" Then
                                             ' date check
 
-                                            If IsDate("" & T59.Rows(iCount2).Item(5)) And IsDate(txtDate1.Text) Then
+                                            If IsDate("" & T59.Rows(iCount2).Item(5)) And (txtDate1.Text = "" Or IsDate(txtDate1.Text)) Then
 
                                                 dStartdate1 = "" & T59.Rows(iCount2).Item(5)
 
@@ -3018,14 +3022,22 @@ Partial Public Class frmGWPrints
                 End Try
             End If
 
-            ' EndDoc is reached only when nothing above throws. Any exception goes to the empty
-            ' Catch below, which ends the handler with no EndDoc and no message.
+            ' EndDoc is reached here only when nothing above throws. Any exception goes to the
+            ' Catch below, which ends the document and shows the message.
             cpd2.EndDoc()
 
             sUDHeadings = ""
 
         Catch ex As Exception
-
+            If iCSVfile > 0 Then
+                FileClose(iCSVfile)
+            End If
+            Try
+                cpd2.EndDoc()
+            Catch
+            End Try
+            sUDHeadings = ""
+            MsgBox(ex.Message)
         End Try
 
 
