@@ -105,6 +105,17 @@ Public Class PrintsTests
     End Sub
 
     <Fact>
+    Public Sub Gender_analysis_leaves_out_a_student_without_a_year()
+        Dim f = Prints()
+        Student("Smith", "Anna", "12")
+        Student("Brown", "Tom", "")
+        f.cmdPredesigned.PerformClick()
+        f.optList26.Checked = True
+        f.cmdGeneratelist.PerformClick()
+        Assert.Contains("A total of 1 student(s) were omitted", f.cpd2.Text)
+    End Sub
+
+    <Fact>
     Public Sub Visits_of_the_last_days_leave_out_older_and_future_ones()
         Dim f = Prints()
         Dim lPlace = Placement(Student("Smith", "Anna", "12"), Employer("Acme"), "Shop work", "05/01/2026", "")

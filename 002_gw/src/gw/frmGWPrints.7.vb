@@ -205,7 +205,7 @@ Partial Public Class frmGWPrints
                             iYear = 0
                         Case "12"
                             iYear = 1
-                        Case 13
+                        Case "13"
                             iYear = 2
                         Case Else
                             ItemsSkipped = ItemsSkipped + 1
