@@ -44,6 +44,10 @@ Public Class frmGWSearch
       Exit Sub
     End If
 
+    If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
+      grdSearch.Range(0, 0, grdSearch.Rows - 1, grdSearch.Cols - 1).ClearAll()
+      Exit Sub
+    End If
     If InStr("abcedefghijklmnopqrstuvwxyzABCEDFGHIJKLMNOPQRSTUVWXYZ", Chr(e.KeyCode)) <= 0 Then Exit Sub   'avoid unexpexted codes
 
     ' KeyDown fires before the key reaches the box, so the pressed letter is appended to the
@@ -59,6 +63,7 @@ Public Class frmGWSearch
       bNameState = True
       Dim dtStudents As DataTable
       Dim wda As New WDABase
+      Try
       wda.OpenConnection("")
       ' Quotes are doubled so an apostrophe in the name stays inside the literal; % makes this a
       ' prefix match.
@@ -71,6 +76,7 @@ Public Class frmGWSearch
 
         For i = 0 To (dtStudents.Rows.Count - 1)
           j += 1
+          If j >= grdSearch.Rows Then Exit For
           ' Only the first nine rows get a number prefix, one per digit shortcut.
           If j < 10 Then
             grdSearch.Cell(j, 0).Text = "" & (dtStudents.Rows(i).Item(0).ToString)
@@ -84,9 +90,11 @@ Public Class frmGWSearch
       End If
 
       dtStudents.Dispose()
+      Finally
       wda.Dispose()
 
       bNameState = False
+      End Try
     End If
 
   End Sub
@@ -104,6 +112,7 @@ Public Class frmGWSearch
       bTECState = True
       Dim dtStudents As DataTable
       Dim wda As New WDABase
+      Try
       wda.OpenConnection("")
       wda.SQL = "Select [ID], [Family name], [First names], [TEC number] from [Students] where ucase([TEC number]) like '" & Replace(UCase(sSought), "'", "''") & "%'"
       wda.InitialiseCommand()
@@ -113,6 +122,7 @@ Public Class frmGWSearch
       If dtStudents.Rows.Count > 0 Then
 
         For i = 0 To (dtStudents.Rows.Count - 1)
+          If i + 1 >= grdSearch.Rows Then Exit For
           grdSearch.Cell(i + 1, 0).Text = "" & (dtStudents.Rows(i).Item(0).ToString)
           grdSearch.Cell(i + 1, 1).Text = " " & dtStudents.Rows(i).Item(3) & " " & dtStudents.Rows(i).Item(1) & ", " & dtStudents.Rows(i).Item(2)
         Next
@@ -120,9 +130,11 @@ Public Class frmGWSearch
       End If
 
       dtStudents.Dispose()
+      Finally
       wda.Dispose()
 
       bTECState = False
+      End Try
 
     End If
 
