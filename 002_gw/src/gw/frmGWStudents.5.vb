@@ -145,7 +145,7 @@ Partial Public Class frmGWStudents
 
             ' This relies on the column text converting to Boolean, as a bit column's
             ' "True"/"False" does.
-            If ("" & dt.Rows(i).Item(26)) = True Then
+            If ("" & dt.Rows(i).Item(26)) <> "" AndAlso ("" & dt.Rows(i).Item(26)) = True Then
                 optTetYes.Checked = True
                 optTetNo.Checked = False
             Else
@@ -169,7 +169,7 @@ Partial Public Class frmGWStudents
             sNotes = "" & dt.Rows(i).Item(18)
             display_notes(sNotes)
 
-            If ("" & dt.Rows(i).Item(39)) = True Then
+            If ("" & dt.Rows(i).Item(39)) <> "" AndAlso ("" & dt.Rows(i).Item(39)) = True Then
                 chkPass.Checked = True
             Else
                 chkPass.Checked = False
@@ -224,13 +224,13 @@ Partial Public Class frmGWStudents
 
 
                         Case "FirstnameSurname.bmp(apostrophes removed)", "FirstnameSurname.bmp"
-                            sName = sName & "\" & dt.Rows(i).Item(2) & " " & dt.Rows(i).Item(1) & ".bmp"
+                            sName = sName & "\" & dt.Rows(i).Item(2) & dt.Rows(i).Item(1) & ".bmp"
 
                         Case "FirstnameSurname.jpg(apostrophes removed)", "FirstnameSurname.jpg"
-                            sName = sName & "\" & dt.Rows(i).Item(2) & " " & dt.Rows(i).Item(1) & ".jpg"
+                            sName = sName & "\" & dt.Rows(i).Item(2) & dt.Rows(i).Item(1) & ".jpg"
 
                         Case "FirstnameSurname.jpg(apostrophes removed)", "FirstnameSurname.png"
-                            sName = sName & "\" & dt.Rows(i).Item(2) & " " & dt.Rows(i).Item(1) & ".png"
+                            sName = sName & "\" & dt.Rows(i).Item(2) & dt.Rows(i).Item(1) & ".png"
 
                         Case "firstname surname.bmp(apostrophes removed)", "firstname surname.bmp"
                             sName = sName & "\" & LCase(dt.Rows(i).Item(2)) & " " & LCase(dt.Rows(i).Item(1)) & ".bmp"
@@ -321,13 +321,13 @@ Partial Public Class frmGWStudents
                             sName = sName & "\" & LCase(dt.Rows(i).Item(3)) & LCase(dt.Rows(i).Item(1)) & ".png"
 
                         Case "PreferrednameSurname.jpg(apostrophes removed)", "PreferrednameSurname.jpg"
-                            sName = sName & "\" & dt.Rows(i).Item(3) & " " & dt.Rows(i).Item(1) & ".jpg"
+                            sName = sName & "\" & dt.Rows(i).Item(3) & dt.Rows(i).Item(1) & ".jpg"
 
                         Case "PreferrednameSurname.bmp(apostrophes removed)", "PreferrednameSurname.bmp"
-                            sName = sName & "\" & dt.Rows(i).Item(3) & " " & dt.Rows(i).Item(1) & ".bmp"
+                            sName = sName & "\" & dt.Rows(i).Item(3) & dt.Rows(i).Item(1) & ".bmp"
 
                         Case "PreferrednameSurname.bmp(apostrophes removed)", "PreferrednameSurname.png"
-                            sName = sName & "\" & dt.Rows(i).Item(3) & " " & dt.Rows(i).Item(1) & ".png"
+                            sName = sName & "\" & dt.Rows(i).Item(3) & dt.Rows(i).Item(1) & ".png"
 
 
                         Case "SurnameInitial eg 'ButlerR'.jpg"
