@@ -344,6 +344,8 @@ Public Class StudentsTests
         f.grdSummary.Cell(1, 6).Text = "Q"
         Assert.Contains(Messages, Function(s) s.StartsWith("Invalid result"))
         Assert.Equal("", Value("Select [Result] from [Placement units]"))
+        f.grdSummary.Cell(1, 6).Text = "NA"
+        Assert.Equal("", Value("Select [Result] from [Placement units]"))
     End Sub
 
     ' ---------------------------------------------------------------- costs, notes, documents

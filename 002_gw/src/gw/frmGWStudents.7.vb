@@ -238,6 +238,7 @@ Partial Public Class frmGWStudents
         End If
         ' A PDF is written only for emailing, and only when a document was chosen and the student
         ' has an address.
+        On Error GoTo EmailError
         If bEmail And Trim(txtEmail.Text) <> "" And sFilename <> "" Then
             cpd1.ExportToPDF(sFilename, False)
             send_email(sEmailedDoc, sFilename)
@@ -249,6 +250,7 @@ Partial Public Class frmGWStudents
         bEmail = False
         vsiStudent.SelectedIndex = 9
         Exit Sub
+EmailError:
         sReplyerror = sReplyerror & "An emailing error occurred "
         Resume Next
     End Sub
@@ -307,6 +309,7 @@ Partial Public Class frmGWStudents
         End Try
         ' Disposing the message also releases the attachment's hold on the PDF file.
         oMail.Dispose()
+        SmtpClient.Dispose()
         If bDo = False Then MsgBox("Email sent", MsgBoxStyle.OkOnly)
         ' The form closes after any send attempt, sent or failed; the two early exits above leave
         ' it open.
@@ -328,7 +331,7 @@ Partial Public Class frmGWStudents
             ' Both branches accept the same letters, N, A, M, E, X and Y, and react the same way;
             ' only the order of the letter list differs.
             If Val(grdSummary.Cell(iRow, 1).Text) < 90000 Then
-                If InStr("NAEXMY", grdSummary.Cell(iRow, iCol).Text) = 0 And grdSummary.Cell(iRow, iCol).Text <> "" Then
+                If (InStr("NAEXMY", grdSummary.Cell(iRow, iCol).Text) = 0 Or Len(grdSummary.Cell(iRow, iCol).Text) > 1) And grdSummary.Cell(iRow, iCol).Text <> "" Then
                     MsgBox("Invalid result. Select from :" & vbCr & "  N = Not achieved" & vbCr & " A = Achieved" & vbCr & " M = Merit" & vbCr & " E = Excellence" & vbCr & " X = Not taken" & vbCr & " Y = Failed to sit")
                     grdSummary.Cell(iRow, iCol).Text = ""
                 ElseIf grdSummary.Cell(iRow, iCol).Text = "X" Then
@@ -337,7 +340,7 @@ Partial Public Class frmGWStudents
                     grdSummary.Cell(iRow, 7).Text = grdSummary.Cell(iRow, 4).Text
                 End If
             Else
-                If InStr("NAXMYE", grdSummary.Cell(iRow, iCol).Text) = 0 And grdSummary.Cell(iRow, iCol).Text <> "" Then
+                If (InStr("NAXMYE", grdSummary.Cell(iRow, iCol).Text) = 0 Or Len(grdSummary.Cell(iRow, iCol).Text) > 1) And grdSummary.Cell(iRow, iCol).Text <> "" Then
                     MsgBox("Invalid result. Select from :" & vbCr & "  N = Not achieved" & vbCr & " A = Achieved" & vbCr & " M = Merit" & vbCr & " E = Excellence" & vbCr & " X = Not taken" & vbCr & " Y = Failed to sit")
                     grdSummary.Cell(iRow, iCol).Text = ""
                 ElseIf grdSummary.Cell(iRow, iCol).Text = "X" Then
