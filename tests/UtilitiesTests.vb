@@ -117,9 +117,9 @@ Public Class UtilitiesTests
         u.cmdEOY.PerformClick()
         Assert.True(u.Label6.Visible)
         Answers.Enqueue(DialogResult.No)
-        Answers.Enqueue(DialogResult.No)
         u.cmdRollover.PerformClick()
-        Pump(Function() Messages.Where(Function(s) s.StartsWith("All done!")).Count() = 2)
+        Pump(Function() u.Label104.Text.EndsWith("Meg"))
+        Assert.Equal(1, Messages.Where(Function(s) s.StartsWith("All done!")).Count())
         Assert.Equal("Kept", Value("Select [Family name] from [Students]", "2025"))
         Assert.Equal("Acme", Value("Select group_concat([Employer]) from [Employers]", "2025"))
         Assert.Equal("Dr Who", Value("Select group_concat([Doctor]) from [Doctors]", "2025"))
@@ -136,9 +136,9 @@ Public Class UtilitiesTests
         u.cmdEOY.PerformClick()
         u.optEmp3.Checked = True
         Answers.Enqueue(DialogResult.No)
-        Answers.Enqueue(DialogResult.No)
         u.cmdRollover.PerformClick()
-        Pump(Function() Messages.Where(Function(s) s.StartsWith("All done!")).Count() = 2)
+        Pump(Function() u.Label104.Text.EndsWith("Meg"))
+        Assert.Equal(1, Messages.Where(Function(s) s.StartsWith("All done!")).Count())
         Assert.Equal("False", Value("Select [Current] from [Employers] where [Employer] = 'Acme'", "2025"))
     End Sub
 
@@ -349,7 +349,7 @@ Public Class UtilitiesTests
         Dim u = Utilities(m)
         u.cmdCompact.PerformClick()
         u.Button7.PerformClick()
-        Pump(Function() u.Label104.Visible)
+        Pump(Function() u.Label104.Text.EndsWith("Meg"))
         Assert.True(New FileInfo(gw.dbname).Length < lBefore / 2)
         Assert.Equal("Kept", Value("Select [Family name] from [Students]"))
         Assert.False(u.Label96.Visible)

@@ -351,8 +351,8 @@ Partial Public Class frmGWUtilities
 
         End If
         ' With iCompact at 0, Timer4 finishes by calling End_of_Process to offer the switch to the
-        ' new year.
-        iCompact = 0
+        ' new year. When the file already existed, that offer was made above, so it is not repeated.
+        iCompact = If(bAlreadycopied, 1, 0)
         ' compact works on whatever dbname holds now. That is the new year file when it was just
         ' copied, otherwise the current year unless the user switched to the new one above.
         compact()
