@@ -85,8 +85,11 @@ Partial Public Class frmGWUtilities
                 ' gw.dbname is repointed at each selected year's file before that year's
                 ' connection is opened. The value saved in dbname is put back after the loop.
                 gw.dbname = gw.sApppath + "\gw" + sYear + ".mdb"
+                Dim adc As WDABase = Nothing
+                Dim adself As WDABase = Nothing
+                Dim adscd As WDABase = Nothing
                 Try
-                    Dim adc As New WDABase
+                    adc = New WDABase
                     adc.OpenConnection("")
                     adc.SQL = s
                     adc.InitialiseCommand()
@@ -135,7 +138,7 @@ Partial Public Class frmGWUtilities
 
                             If chkShowkids.Checked = True Then
                                 'See if students placed
-                                Dim adself As New WDABase
+                                adself = New WDABase
                                 adself.OpenConnection("")
                                 ' Item(0) is the employer's key and is placed unquoted, so it must
                                 ' be numeric.
@@ -147,7 +150,7 @@ Partial Public Class frmGWUtilities
                                 adself.FillDataTable(dt1)
                                 If dt1.Rows.Count > 0 Then
                                     For iCol = 0 To dt1.Rows.Count - 1
-                                        Dim adscd As New WDABase
+                                        adscd = New WDABase
                                         adscd.OpenConnection("")
                                         ' Item(1) of a placement row is used as the student ID.
                                         ' When no student matches, the placement prints nothing.
@@ -168,10 +171,12 @@ Partial Public Class frmGWUtilities
                                         End If
                                         dt2.Dispose()
                                         adscd.Dispose()
+                                        adscd = Nothing
                                     Next
                                 End If
                                 dt1.Dispose()
                                 adself.Dispose()
+                                adself = Nothing
                             End If
 
                             grdResults.Rows = grdResults.Rows + 1
@@ -180,7 +185,11 @@ Partial Public Class frmGWUtilities
                     End If
                     dt.Dispose()
                     adc.Dispose()
+                    adc = Nothing
                 Catch ex As Exception
+                    If adscd IsNot Nothing Then adscd.Dispose()
+                    If adself IsNot Nothing Then adself.Dispose()
+                    If adc IsNot Nothing Then adc.Dispose()
                     MsgBox("Woops, an error occured in the search for " + sYear)
                 End Try
             End If
