@@ -348,6 +348,23 @@ Public Class ConfigurationTests
     End Sub
 
     <Fact>
+    Public Sub Employer_added_after_another_is_shown_starts_without_its_email()
+        Dim f = Config()
+        Run("Insert into [Employers] ([Employer], [Email]) values ('Acme', 'jo@acme.nz')")
+        f.cmdPopups.PerformClick()
+        f.lstPopups.SelectedIndex = 1
+        With f.UcEmployers1
+            .load_employers()
+            ClickCell(.grdEmployers, 1, 1)
+            Assert.Equal("jo@acme.nz", .txtEmpEmail.Text)
+            .cmdAddemployer.PerformClick()
+            Fill(.txtEmployer, "Beta")
+            Fill(.txtEmpEmail, .txtEmpEmail.Text)
+        End With
+        Assert.Equal("", Value("Select [Email] from [Employers] where [Employer] = 'Beta'"))
+    End Sub
+
+    <Fact>
     Public Sub User_added_with_view_only_rights_works_view_only()
         Dim f = Config()
         f.cmdUsers.PerformClick()

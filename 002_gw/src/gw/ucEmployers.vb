@@ -41,6 +41,7 @@ Public Class ucEmployers
     txtEmployer.Text = ""
     txtEmpCell.Text = ""
     txtEmpPhone.Text = ""
+    txtEmpEmail.Text = ""
     txtEmpWeb.Text = ""
     txtEmpContact.Text = ""
     txtEmpGreet.Text = ""
