@@ -347,8 +347,8 @@ Public Class PrintsTests
                                      d.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
                                  Next
                              End Sub
-        ' The dialog opens in the picture's folder, as a person goes there first.
-        f.ofd1.InitialDirectory = Path.GetDirectoryName(sPng)
+        ' The dialog opens in an empty folder, where Mono makes no thumbnails while the path is typed.
+        f.ofd1.InitialDirectory = TempDir()
         tmr.Start()
         Try
             Raise(f.txtLogo, "Click")
