@@ -326,7 +326,7 @@ Public Class ConfigurationTests
         Dim f = Config()
         Dim lAnna = Student("Smith", "Anna")
         With New gw.WDABase
-            .update("Insert into [Placements] ([Student ID], [Title], [Costs]) values (" & lAnna & ", 'Retail', '01/02/2025|Boots|25.00|Equipment|~')")
+            .update("Insert into [Placements] ([Student ID], [Title], [Costs]) values (" & lAnna & ", 'Retail', '01/02/2025|Boots|25.00|Equipment|~02/02/2025|Gloves|~')")
             .Dispose()
         End With
         Dim sSeen As String = ""
@@ -343,7 +343,25 @@ Public Class ConfigurationTests
         Raise(f.txtStuds7, "Click")
         Assert.StartsWith("Cost Category : Purchase of equipment/clothing", sSeen)
         Assert.Contains("|Smith, Anna|01/02/2025|Placement : Retail|Boots|25.00|", sSeen)
+        Assert.Contains("|Gloves|0.00|", sSeen)
         Assert.EndsWith("|Total cost||||25.00", sSeen)
+    End Sub
+
+    <Fact>
+    Public Sub Employer_added_after_another_is_shown_starts_without_its_email()
+        Dim f = Config()
+        Run("Insert into [Employers] ([Employer], [Email]) values ('Acme', 'jo@acme.nz')")
+        f.cmdPopups.PerformClick()
+        f.lstPopups.SelectedIndex = 1
+        With f.UcEmployers1
+            .load_employers()
+            ClickCell(.grdEmployers, 1, 1)
+            Assert.Equal("jo@acme.nz", .txtEmpEmail.Text)
+            .cmdAddemployer.PerformClick()
+            Fill(.txtEmployer, "Beta")
+            Fill(.txtEmpEmail, .txtEmpEmail.Text)
+        End With
+        Assert.Equal("", Value("Select [Email] from [Employers] where [Employer] = 'Beta'"))
     End Sub
 
     <Fact>

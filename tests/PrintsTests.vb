@@ -97,6 +97,22 @@ Public Class PrintsTests
         f.txtDate2.Text = "18/01/2026"
         f.cmdGeneratelist.PerformClick()
         Assert.DoesNotContain("Out on", f.cpd2.Text)
+        f.cmdPredesigned.PerformClick()
+        f.txtDate1.Text = ""
+        f.txtDate2.Text = "12/01/2026"
+        f.cmdGeneratelist.PerformClick()
+        Assert.Contains("Out on 12/01/2026" & vbCrLf & "Smith, Anna", f.cpd2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Gender_analysis_leaves_out_a_student_without_a_year()
+        Dim f = Prints()
+        Student("Smith", "Anna", "12")
+        Student("Brown", "Tom", "")
+        f.cmdPredesigned.PerformClick()
+        f.optList26.Checked = True
+        f.cmdGeneratelist.PerformClick()
+        Assert.Contains("A total of 1 student(s) were omitted", f.cpd2.Text)
     End Sub
 
     <Fact>
@@ -331,8 +347,8 @@ Public Class PrintsTests
                                      d.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open").PerformClick()
                                  Next
                              End Sub
-        ' The dialog opens in the picture's folder, as a person goes there first.
-        f.ofd1.InitialDirectory = Path.GetDirectoryName(sPng)
+        ' The dialog opens in an empty folder, where Mono makes no thumbnails while the path is typed.
+        f.ofd1.InitialDirectory = TempDir()
         tmr.Start()
         Try
             Raise(f.txtLogo, "Click")
