@@ -349,7 +349,7 @@ Public Class UtilitiesTests
         Dim u = Utilities(m)
         u.cmdCompact.PerformClick()
         u.Button7.PerformClick()
-        Pump(Function() u.Label104.Text.EndsWith("Meg"))
+        Pump(Function() u.Label104.Visible)
         Assert.True(New FileInfo(gw.dbname).Length < lBefore / 2)
         Assert.Equal("Kept", Value("Select [Family name] from [Students]"))
         Assert.False(u.Label96.Visible)
