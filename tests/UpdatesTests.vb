@@ -142,6 +142,32 @@ Public Class UpdatesTests
     End Sub
 
     <Fact>
+    Public Sub Updater_says_when_the_site_or_the_download_fails_and_installs_nothing()
+        File.WriteAllLines(Path.Combine(AppDir, "usertemp.txt"), {"user", "101111", "logon", "site", "Update gw.exe"})
+        WatchBoxes()
+        Messages.Clear()
+        For Each sFolder In {"none/", "missing/"}
+            Using s As New Site, f As New GWUpdater.frmGWUpdater
+                s.Texts("missing/gwversion.txt") = "1.0.1 20250301"
+                GWUpdater.My.MySettings.Default("DownloadSite") = s.Url & sFolder
+                f.Show()
+                Dim tEnd = Now.AddSeconds(20)
+                Do Until Messages.Count > 0 OrElse Now > tEnd
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                Loop
+                Assert.Equal(1, Messages.Count)
+                Assert.False(f.Label2.Visible Or f.Timer4.Enabled)
+                Messages.Clear()
+            End Using
+        Next
+        Assert.True(File.Exists(Path.Combine(AppDir, "gw.exe")))
+        GWUpdater.My.MySettings.Default.Reload()
+        File.Delete(Path.Combine(AppDir, "usertemp.txt"))
+        File.Delete(Path.Combine(AppDir, "gwupdate.msi"))
+    End Sub
+
+    <Fact>
     Public Sub Updater_asked_only_for_the_standards_downloads_them_and_starts_gw_again()
         Dim sDir As String = Run_updater("Update standards.txt")
         Assert.Equal(File.ReadAllBytes(Path.Combine(Site.Folder, "standards.txt")), File.ReadAllBytes(Path.Combine(sDir, "standards.txt")))

@@ -7,6 +7,7 @@ Public Class frmGWUpdater
     Dim bGetGWexe As Boolean
     Dim bGetStandards As Boolean
     Dim sFaults As String
+    Dim bDownloaded As Boolean
     WithEvents client1 As New WebClient
     Dim style4 As String = "####0.00"
 
@@ -107,6 +108,7 @@ Public Class frmGWUpdater
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Timer1.Enabled = False
+        Try
         If bGetStandards Then get_standards()
         If bGetGWexe = False Then
             Shell(IO.Path.Combine(sApppath, "gw.exe"), 2, False)
@@ -114,6 +116,10 @@ Public Class frmGWUpdater
             Exit Sub
         End If
         get_version()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         Timer2.Enabled = True
     End Sub
 
@@ -151,10 +157,19 @@ Public Class frmGWUpdater
         End If
     End Function
 
+    Private Sub DownloadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles client1.DownloadFileCompleted
+        If e.Error IsNot Nothing Then sFaults = e.Error.Message
+        bDownloaded = True
+    End Sub
+
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
-        If pb1.Value = 100 Then
+        If bDownloaded Then
             Timer4.Enabled = False
             client1.Dispose()
+            If sFaults <> "" Then
+                MsgBox(sFaults)
+                Exit Sub
+            End If
             Application.DoEvents()
             Label2.Text = "Download successful. Begining installation."
             Label2.Visible = True
