@@ -101,6 +101,10 @@ Public Class UpdatesTests
             f.cmdVersioncheck.PerformClick()
             Assert.False(f.pnlVersion.Visible)
             Assert.StartsWith("You have the latest versions of both", Messages.Last())
+            My.MySettings.Default("DownloadSite") = s.Url & "missing/"
+            f.cmdVersioncheck.PerformClick()
+            Assert.StartsWith("The check for new versions failed", Messages.Last())
+            Assert.False(f.pnlVersion.Visible)
             My.MySettings.Default.Reload()
         End Using
     End Sub

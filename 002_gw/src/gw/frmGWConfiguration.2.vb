@@ -535,6 +535,9 @@ Partial Public Class frmGWConfiguration
             End If
 
         Catch ex As Exception
+            MsgBox("The check for new versions failed" & vbCr & ex.Message)
+            pnlVersion.Visible = False
+            Exit Sub
         End Try
 
         If sNew <> "" Then
