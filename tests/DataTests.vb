@@ -16,6 +16,9 @@ Public Class DataTests
         gw.test_structure(gw.dbname)
         Assert.Equal(iChecks, Table("Select * from [Structests]").Rows.Count)
         Assert.Equal(dtS.Columns.Count, Table("Select * from [Students]").Columns.Count)
+        Run("Delete from [Structests] where [Title] = 'add_2_docs'")
+        gw.test_structure(gw.dbname)
+        Assert.Equal("1", Value("Select count(*) from [Documents] where [Title] = 'Placement Agreement (New)'"))
     End Sub
 
     <Fact>

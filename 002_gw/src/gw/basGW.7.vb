@@ -487,7 +487,7 @@ L0:
         'Add a couple of docs to the database - if they don't exist
         oWDA = New WDABase
         oWDA.OpenConnection("")
-        oWDA.SQL = "Select [Title] from [Placements] where [Title] = 'Placement Agreement (New)'"
+        oWDA.SQL = "Select [Title] from [Documents] where [Title] = 'Placement Agreement (New)'"
         oWDA.InitialiseCommand()
         oWDA.InitialiseDataAdapter()
         oColData = New DataTable
