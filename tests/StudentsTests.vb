@@ -367,7 +367,7 @@ Public Class StudentsTests
     Public Sub The_costs_screen_prints_each_placement_and_course_cost()
         Dim f = Students()
         Dim l = Student("Brown", "Liam", "13")
-        Run("Insert into [Placements] ([Student ID], [Title], [Costs]) values (?, 'Builder', '01/03/2025|Boots|85|||||~')", l)
+        Run("Insert into [Placements] ([Student ID], [Title], [Costs]) values (?, 'Builder', '01/03/2025|Boots|85|Workwear||||~')", l)
         Dim c = Run("Insert into [Courses] ([Course]) values ('Carpentry')")
         Run("Insert into [Student courses] ([Student ID], [Course ID], [Course cost], [Costs]) values (?, ?, '150', '')", l, c)
         Happy(125)
@@ -381,6 +381,11 @@ Public Class StudentsTests
         Assert.Contains("Boots", s)
         Assert.Contains("Basic course cost", s)
         Assert.Contains("Course : Carpentry", s)
+        gw.save_default("Hide cost columns", "1")
+        f.vsiStudent.SelectedIndex = 4
+        f.Button12.PerformClick()
+        Assert.DoesNotContain("Order No", f.cpd1.Text)
+        Assert.Contains("Workwear", f.cpd1.Text)
     End Sub
 
     <Fact>

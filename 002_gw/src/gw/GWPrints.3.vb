@@ -499,6 +499,8 @@ Partial Module GWPrints
                                             sItem = sItem & sOne & "||"
                                         End If
                                     End If
+                                Else
+                                    sItem = sItem & sLeft(sOne, i - 1) & "|"
                                 End If
                             Else
                                 ' An entry with only three fields gets three empty cells, so the
